@@ -1,0 +1,53 @@
+Partial Class H5PAbr4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocumentZus As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents MnuAbr4DruStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Druckerschrift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbr4DruStartZus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckvorschauZus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckenZus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbr4DruStartAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckvorschauAbr1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenAbr1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckenAbrA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListViewEhtNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewIhreEinzEM As System.Windows.Forms.ListView
+    Friend WithEvents LblListViewLohnAnt As System.Windows.Forms.Label
+    Friend WithEvents ButtonListViewZusEnde As System.Windows.Forms.Button
+    Friend WithEvents ListViewZus As System.Windows.Forms.ListView
+    Friend WithEvents LblGroupAbr4NeueVorausJNHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblGroupAbr4IhreZaehlerJNHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblGroupAbr4IhreEinzJNHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblGroupAbr4LohnAntJNHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblTxtAbr4Z1Hilfe As System.Windows.Forms.Label
+    Friend WithEvents PanelAbr4Anzeige As System.Windows.Forms.Panel
+    Friend WithEvents LblListViewIhreEinzEM As System.Windows.Forms.Label
+    Friend WithEvents LblListViewNKAbr As System.Windows.Forms.Label
+    Friend WithEvents MnuAnzStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbr4ZusRueck1234Allg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbr4ZusNeueVoraus As System.Windows.Forms.ToolStripMenuItem
+End Class

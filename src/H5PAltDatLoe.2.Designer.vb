@@ -1,0 +1,49 @@
+Partial Class H5PAltDatLoe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbrWPla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LblAlteSollHilfe As System.Windows.Forms.Label
+    Public WithEvents MnuAltDatLoeAnzStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator45 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents MnuAltDatLoeEnde As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents LblAltDatLoeUeb1 As System.Windows.Forms.Label
+    Friend WithEvents MnuBuchSollKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator49 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusEinzE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListViewObjNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewBanken As System.Windows.Forms.ListView
+    Friend WithEvents ListViewEhtNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewAnzeige As System.Windows.Forms.ListView
+    Friend WithEvents LblListViewAnzeigeHilfe As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents MnuAltDatLoeDruStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Druckerschrift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Druckvorschau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Drucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAltDatLoeAnzEhtStamm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAltDatLoeAnzJour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnsicht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnsichtBsBackColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAnsichtBsFontFelder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAnsichtBsFontMenus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+End Class

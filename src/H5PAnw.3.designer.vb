@@ -1,0 +1,57 @@
+Partial Class H5PAnw
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblAnwEMail As System.Windows.Forms.Label
+    Friend WithEvents TxtAnwEMail As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSolla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSollO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchSollm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchZahl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusJour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinzM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusAusl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMWSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKonto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldogO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldoaO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAusMahn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrWPla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class H5PEht1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusJour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinzM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusAusl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMWSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKonto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldogO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldoaO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMahn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbrWPla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LblEht1Tab0Ort As System.Windows.Forms.Label
+    Friend WithEvents LblEht1Tab0PLZ As System.Windows.Forms.Label
+    Friend WithEvents Druckvorschau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TxtEht1Tab0EMail2 As System.Windows.Forms.TextBox
+    Friend WithEvents LblEht1Tab0EMail2 As System.Windows.Forms.Label
+    Friend WithEvents TxtEht1Tab0Handy2 As System.Windows.Forms.TextBox
+    Friend WithEvents LblEht1Tab0EMail1 As System.Windows.Forms.Label
+    Friend WithEvents LblEht1Tab0EhtNr2Hilfe As System.Windows.Forms.Label
+    Friend WithEvents LblEht1Tab0EhtNr1Hilfe As System.Windows.Forms.Label
+    Friend WithEvents LblEht1Tab0EhtArtHilfe As System.Windows.Forms.Label
+End Class

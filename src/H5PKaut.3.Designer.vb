@@ -1,0 +1,49 @@
+Partial Class H5PKaut
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents MnuKautDruStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Druckerschrift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckvorschauAlleKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenAlleKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckvorschauEinMieter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenEinMieter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintDocument2 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents MnuBuchSollKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListViewObjNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewEhtNr As System.Windows.Forms.ListView
+    Friend WithEvents LblRadioEinMieterHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblRadioHausHilfe As System.Windows.Forms.Label
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAnzStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListViewAnzeige As System.Windows.Forms.ListView
+    Friend WithEvents MnuAusEinzE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAbrWPla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnzEhtStamm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnzEhtKtoAuszug As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnsicht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnsichtBsBackColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAnsichtBsFontFelder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuAnsichtBsFontMenus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,4 @@
+Partial Class H5PObjAu
+    Inherits System.Windows.Forms.Form
+
+End Class

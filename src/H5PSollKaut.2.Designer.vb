@@ -1,0 +1,54 @@
+Partial Class H5PSollKaut
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuDruckStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSollKautEnde As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStAnw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStTermigO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStWordgO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSolla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSollO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSollm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchSollKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchZahl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBuchLoe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusJour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinzM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusAusl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusObjAu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusEinUeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusVorSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMWSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusKonto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldogO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusSaldoaO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAusMahn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrManA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAbrAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSich As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSichSich2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeiteEinrichten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Druckerschrift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Druckvorschau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Drucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+End Class

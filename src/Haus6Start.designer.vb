@@ -1,0 +1,53 @@
+Partial Class Haus6Start
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LblBsFontFelder As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuEnde As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBestellung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblAnwNrHilfe As System.Windows.Forms.Label
+    Friend WithEvents LblObjNrHilfe As System.Windows.Forms.Label
+    Friend WithEvents MnuHilf1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHandbuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents MnuHandbuchNews As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonWebBrowser1Ende As System.Windows.Forms.Button
+    Friend WithEvents LblBsFontMenus As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator45 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuHandbuchDownload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblTestUeb1 As System.Windows.Forms.Label
+    Friend WithEvents LblTestUeb2 As System.Windows.Forms.Label
+    Friend WithEvents LstTestAnzeige As System.Windows.Forms.ListBox
+    Friend WithEvents LblTestBestellung As System.Windows.Forms.Label
+    Friend WithEvents falschMnu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents falschMnuA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblDruSchriftFontStandard As System.Windows.Forms.Label
+    Friend WithEvents LblDruSchriftFontBold As System.Windows.Forms.Label
+    Friend WithEvents ListViewAnwNr As System.Windows.Forms.ListView
+    Friend WithEvents ListViewObjNr As System.Windows.Forms.ListView
+    Friend WithEvents ButtonTestEndeOben As System.Windows.Forms.Button
+    Friend WithEvents MnuAnzStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAnzEhtSuAbr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStObj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStVKto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStEht As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStAnz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStTermigO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStWordgO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuStTestDatenCopy As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MnuBuch As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MnuBuchSolla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents MnuBuchSollO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+End Class
