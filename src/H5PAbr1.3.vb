@@ -199,12 +199,12 @@ Partial Friend Class H5PAbr1
 243:
                                 TVerArt(HVKtoVer) = 1
 244:
-                                H3FormAbr = "E" & Right(H3FormAbr, 1)
+                                H3FormAbr = "E" & VB.Right(H3FormAbr, 1)
                             End If
 248:
                             If TVKtoE1M2(HZalVKtoNr) = 2 Then
                                 TVerArt(HVKtoVer) = 1
-                                H3FormAbr = Left(H3FormAbr, 1) & "M"
+                                H3FormAbr = VB.Left(H3FormAbr, 1) & "M"
                             End If
                         End If
 

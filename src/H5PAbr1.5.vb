@@ -294,10 +294,10 @@ Partial Friend Class H5PAbr1
 7:
             ' The stripped text is only used when the last character is an arrow. Otherwise the
             ' Case Else branches append an arrow to the full text instead.
-            HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+            HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
             'gerade erst angewählte Spalte sofort aktualisiert:
 8:
-            HColZeichenRechts = Right(HColTextGes, 1)
+            HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:
             Select Case e.Column
@@ -427,9 +427,9 @@ Partial Friend Class H5PAbr1
             For Z1 = 0 To ListViewObjNr.Columns.Count - 1
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
                 'wenn sortspalte bis zum klocktippen zurückgesetzt worden wäre:
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns.Item(Z1).Text = HSortSpalte1
                 End If
             Next Z1

@@ -54,7 +54,7 @@ Partial Friend Class H5PAbr1
             ' it spans twelve calendar months. For example, if HObjlNKAbr falls in month M, Von is
             ' in month M+1 and Bis is in month M+12. DateAdd by months keeps the day but clamps it
             ' to the target month's length, so a day 31 can become 30 or 28.
-            HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 1, HObjlNKAbr)
+            HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 1, CDate(HObjlNKAbr))
             DTPAbr1Von.Value = HDateHilfTTMMJJJJ
             ' Only the start is locked. The end stays editable, so a maintainer must not rely on
             ' Bis always being Von plus 11 months.

@@ -415,7 +415,7 @@ ErrorHandler:
 300:    If RadioAbr4NeueVorausJ.Checked Then
             ' The months are counted inclusively, so a period from January to December gives 1 +
             ' 11 = 12.
-            HEhtMonateAnzahl = 1 + DateDiff(DateInterval.Month, HWAbrVon, HWAbrBis)
+            HEhtMonateAnzahl = 1 + DateDiff(DateInterval.Month, CDate(HWAbrVon), CDate(HWAbrBis))
             ' Column 31 holds the net tenant share after the loss-of-rent risk but before input
             ' tax, VAT, payments and outlays, so the new advance is based on the cost share and
             ' not on the balance.

@@ -115,29 +115,29 @@ Partial Friend Class H5PAbr4
                             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HSORTDatumIhreEinz)
                             ' Every row gets one subitem per column, empty ones included, so all
                             ' rows have the same column count as the header.
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
                             LVItemIhreEinzEM.SubItems.Add(HZalText2)  '3
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '4
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '5
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '6
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '7
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '8
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '9
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '4
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '5
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '6
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '7
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '8
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '9
                         End If
                         HZwAlphaFeld = HZalText3
 300:
                         If FunAlphaFeldPruefen(HZwAlphaFeld) Then
                             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HSORTDatumIhreEinz)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
                             LVItemIhreEinzEM.SubItems.Add(HZalText3)  '3
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '4
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '5
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '6
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '7
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '8
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '9
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '4
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '5
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '6
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '7
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '8
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '9
                         End If
 
                     Next IndZal
@@ -152,8 +152,8 @@ Partial Friend Class H5PAbr4
             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HZwSortEndeString)
             LVItemIhreEinzEM.BackColor = Color.WhiteSmoke
             LVItemIhreEinzEM.ForeColor = Color.Black
-            LVItemIhreEinzEM.SubItems.Add(Nothing)
-            LVItemIhreEinzEM.SubItems.Add(Nothing)
+            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+            LVItemIhreEinzEM.SubItems.Add(vbNullString)
             LVItemIhreEinzEM.SubItems.Add("Summe EUR")
             HNumD = SummeENK
             LVItemIhreEinzEM.SubItems.Add(FunNumDru72(HNumD))
@@ -254,27 +254,27 @@ Partial Friend Class H5PAbr4
                         SummeAusl = SummeAusl + HNumD
                         LVItemIhreEinzEM.SubItems.Add(FunNumDru72(HNumD))  '5
                         ' Column 6 stays empty but must be added to keep the row at seven columns.
-                        LVItemIhreEinzEM.SubItems.Add(Nothing)   '6
+                        LVItemIhreEinzEM.SubItems.Add(vbNullString)   '6
 
                         HZwAlphaFeld = HZalText2
                         If FunAlphaFeldPruefen(HZwAlphaFeld) Then
                             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HZwZalDatSortAuf)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
                             LVItemIhreEinzEM.SubItems.Add(HZalText2)  '3
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '4
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '5
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '6
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '4
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '5
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '6
                         End If
                         HZwAlphaFeld = HZalText3
                         If FunAlphaFeldPruefen(HZwAlphaFeld) Then
                             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HZwZalDatSortAuf)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)
                             LVItemIhreEinzEM.SubItems.Add(HZalText3)  '3
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '4
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '5
-                            LVItemIhreEinzEM.SubItems.Add(Nothing)  '6
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '4
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '5
+                            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '6
                         End If
 
                     Next IndZal
@@ -287,14 +287,14 @@ Partial Friend Class H5PAbr4
             LVItemIhreEinzEM = ListViewIhreEinzEM.Items.Add(HZwSortEndeString)
             LVItemIhreEinzEM.BackColor = Color.WhiteSmoke
             LVItemIhreEinzEM.ForeColor = Color.Black
-            LVItemIhreEinzEM.SubItems.Add(Nothing)
-            LVItemIhreEinzEM.SubItems.Add(Nothing)
+            LVItemIhreEinzEM.SubItems.Add(vbNullString)
+            LVItemIhreEinzEM.SubItems.Add(vbNullString)
             LVItemIhreEinzEM.SubItems.Add("Summe EUR")
             HNumD = SummeNk
             LVItemIhreEinzEM.SubItems.Add(FunNumDru72(HNumD))
             HNumD = SummeAusl
             LVItemIhreEinzEM.SubItems.Add(FunNumDru72(HNumD))
-            LVItemIhreEinzEM.SubItems.Add(Nothing)  '6
+            LVItemIhreEinzEM.SubItems.Add(vbNullString)  '6
 
 
             ' Sortierung

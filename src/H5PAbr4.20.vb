@@ -41,7 +41,7 @@ Partial Friend Class H5PAbr4
 
             ' Zuführung zur Rücklage
             LVItemRueck1 = ListViewRueck1.Items.Add(CStr(Nothing))
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HText1 = "Zuführung "
 170:        LVItemRueck1.SubItems.Add(HText1)
 
@@ -73,13 +73,13 @@ Partial Friend Class H5PAbr4
 
             ' - abzgl. Einzahlungen
             LVItemRueck1 = ListViewRueck1.Items.Add(CStr(Nothing))
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
 250:        HText1 = "abzgl. Ihre Einzahlungen"
             LVItemRueck1.SubItems.Add(HText1)
             ' Columns 3 to 7 stay blank so that the amount lands in column 8, "Betrag EUR".
             For Z4 = 3 To 7
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             HNumD = HWEinzELRueck1
@@ -89,7 +89,7 @@ Partial Friend Class H5PAbr4
             ' Guthaben
 260:        LVItemRueck1 = ListViewRueck1.Items.Add(CStr(Nothing))
             LVItemRueck1.BackColor = Color.Gainsboro
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             ' Zero counts as "Guthaben"; only a strictly negative balance is labelled
             ' "Nachzahlung".
@@ -101,7 +101,7 @@ Partial Friend Class H5PAbr4
             LVItemRueck1.SubItems.Add(HText1)
 
             For Z4 = 3 To 7
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             HNumD = HWSuAbrBetrag
@@ -114,7 +114,7 @@ Partial Friend Class H5PAbr4
             LVItemRueck1 = ListViewRueck1.Items.Add(CStr(Nothing))
             ' One item plus 8 subitems fills all 9 columns.
             For Z4 = 1 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Ergänzung 03.12.2015
@@ -122,10 +122,10 @@ Partial Friend Class H5PAbr4
             'Ausgabe für Anleger
             LVItemRueck1 = ListViewRueck1.Items.Add(CStr(Nothing))
             LVItemRueck1.BackColor = Color.Gainsboro
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Entwicklung der Rücklage")
             For Z4 = 3 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Überschriftzeile
@@ -135,7 +135,7 @@ Partial Friend Class H5PAbr4
             LVItemRueck1.SubItems.Add("Buchungen")
             LVItemRueck1.SubItems.Add("Betrag EUR")
             For Z4 = 4 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Abrechnung Rücklage
@@ -152,29 +152,29 @@ Partial Friend Class H5PAbr4
             HAbr4RueckEnd1 = HAbr4RueckEnd1 + HObjRueckAnf1
 
             For Z4 = 4 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTVonDatumRueck1234String)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Einzahlungen für Vorjahr ")
             HNumD = HEinzRueckSu1VorJ
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd1 = HAbr4RueckEnd1 + HEinzRueckSu1VorJ
 
             For Z4 = 4 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTVonDatumRueck1234String)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Einzahlungen für Abr-Jahr ")
             HNumD = HEinzRueckSu1AbrJ
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd1 = HAbr4RueckEnd1 + HEinzRueckSu1AbrJ
 
             For Z4 = 4 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Ausgaben aus der Rücklage 1234
@@ -197,7 +197,7 @@ Partial Friend Class H5PAbr4
                 If HVKtoVer = 41 Or HVKtoVer = 42 Or HVKtoVer = 51 Then
                     ' The day count becomes the row's column-0 text, which is the sort key, so
                     ' withdrawals can be ordered by date.
-                    HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+                    HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                     LVItemRueck1 = ListViewRueck1.Items.Add(FunNumDru60(HNumI))
                     LVItemRueck1.SubItems.Add(HZalDat)
                     LVItemRueck1.SubItems.Add(Trim(HZalText1) & Space(2) & Trim(HZalText2))
@@ -205,7 +205,7 @@ Partial Friend Class H5PAbr4
                     LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
                     HAbr4RueckEnd1 = HAbr4RueckEnd1 + HZalAus
                     For Z4 = 4 To 8
-                        LVItemRueck1.SubItems.Add(Nothing)
+                        LVItemRueck1.SubItems.Add(vbNullString)
                     Next
                 End If
             Next
@@ -221,7 +221,7 @@ Partial Friend Class H5PAbr4
             HNumD = HAbr4RueckEnd1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
             For Z4 = 4 To 8
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Ende Ausgabe Rücklage-Entwicklung, Anleger
@@ -231,7 +231,7 @@ Partial Friend Class H5PAbr4
             ' Columns.Count - 1 blanks plus the item itself fill every column, even if columns are
             ' added later.
             For Z4 = 1 To ListViewRueck1.Columns.Count - 1
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Ihr(en) Anteil(e). 
@@ -239,19 +239,19 @@ Partial Friend Class H5PAbr4
             LVItemRueck1.BackColor = Color.Gainsboro
             LVItemRueck1.ForeColor = Color.Black
 
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Ihre Anteile")
             LVItemRueck1.SubItems.Add("Summe EUR")
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Ihr Anteil EUR")
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             ' The input-tax heading and the amounts in the last column appear only for owners with
             ' HEhtEGewerbeVStJN set. Otherwise the column stays empty.
             If HEhtEGewerbeVStJN = True Then
                 LVItemRueck1.SubItems.Add("Vorst. EUR")
             Else
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             End If
 
             ' Summe Entnahmen
@@ -274,28 +274,28 @@ Partial Friend Class H5PAbr4
             End If
 
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Entnahme aus Rücklage")
             LVItemRueck1.BackColor = Color.LightGray
 
             HNumD = HSuRueckEnt1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HWAntRe
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             If HEhtEGewerbeVStJN = True Then
                 HNumD = HWAntReVSt
                 LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
             Else
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             End If
             ' 1 Leerzeile
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck1.Columns.Count - 1
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Zinserträge brutto eintragen
@@ -308,16 +308,16 @@ Partial Friend Class H5PAbr4
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck1.BackColor = Color.WhiteSmoke
 
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Zinserträge brutto")
             HNumD = HFRe1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HFRe4
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             ' Kapitalertragsteuer eintragen
             SubAbr4Aufteilung()
@@ -326,16 +326,16 @@ Partial Friend Class H5PAbr4
             SubAbr4BetrAnteilEht()
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
 
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("abzgl. Kapitalertragsteuer")
             HNumD = HFRe1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HFRe4
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             ' Solidaritätszuschlag eintragen
 400:        SubAbr4Aufteilung()
@@ -345,20 +345,20 @@ Partial Friend Class H5PAbr4
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck1.BackColor = Color.LightGray
 
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("abzgl. Solidaritätszuschlag")
             HNumD = HFRe1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HFRe4
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck1.Columns.Count - 1
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Sonstige Erträge eintragen
@@ -369,20 +369,20 @@ Partial Friend Class H5PAbr4
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck1.BackColor = Color.Gainsboro
 
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("sonstige Erträge")
             HNumD = HFRe1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HFRe4
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck1.Columns.Count - 1
-                LVItemRueck1.SubItems.Add(Nothing)
+                LVItemRueck1.SubItems.Add(vbNullString)
             Next
 
             ' Endstand Anleger. + Beteiligung
@@ -397,16 +397,16 @@ Partial Friend Class H5PAbr4
             LVItemRueck1 = ListViewRueck1.Items.Add(HSORTBisDatumRueck1234String)
 
             LVItemRueck1.BackColor = Color.Gainsboro
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
             LVItemRueck1.SubItems.Add("Endstand ")
             HNumD = HFRe1
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
             HNumD = HFRe4
             LVItemRueck1.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck1.SubItems.Add(Nothing)
-            LVItemRueck1.SubItems.Add(Nothing)
+            LVItemRueck1.SubItems.Add(vbNullString)
+            LVItemRueck1.SubItems.Add(vbNullString)
 
             ' Sortierung
             HSortSpalte = 0

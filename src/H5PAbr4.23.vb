@@ -35,7 +35,7 @@ Partial Class H5PAbr4
             HVKtoVer = HRueckAuft4
             HText1 = HObjRueckBez4
             SubAbr4Aufteilung()
-            LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.SubItems.Add(vbNullString)
 170:        LVItemRueck4.SubItems.Add("Zuführung ")
             HNumD = HWB1
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
@@ -60,17 +60,17 @@ Partial Class H5PAbr4
             ' This adds to whatever total slot 104 already holds, so each call adds the amount
             ' again.
             TVKtoAbr3(104) += HWB5
-            LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.SubItems.Add(vbNullString)
 250:        HText1 = "abzgl. Ihre Einzahlungen"
             LVItemRueck4.SubItems.Add(HText1)
             ' Five empty cells move the amount into column 8, Betrag EUR.
             For Z4 = 3 To 7
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             HNumD = HWEinzELRueck4
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             HWSuAbrBetrag = HWSuAbrBetrag + HWEinzELRueck4
-260:        LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.BackColor = Color.Gainsboro : LVItemRueck4.SubItems.Add(Nothing)
+260:        LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.BackColor = Color.Gainsboro : LVItemRueck4.SubItems.Add(vbNullString)
             ' Any negative sum shows as an amount due, and zero or more shows as a credit. For
             ' example, a share of -500.00 plus payments of 450.00 gives -50.00, which shows as
             ' Nachzahlung.
@@ -78,7 +78,7 @@ Partial Class H5PAbr4
             Else : HText1 = "Guthaben "
             End If
             LVItemRueck4.SubItems.Add(HText1)
-            For Z4 = 3 To 7 : LVItemRueck4.SubItems.Add(Nothing) : Next Z4
+            For Z4 = 3 To 7 : LVItemRueck4.SubItems.Add(vbNullString) : Next Z4
             HNumD = HWSuAbrBetrag
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             ' Writes the amount due or credit into subitem 36 of the unit row, so LVItemEhtNr must
@@ -87,20 +87,20 @@ Partial Class H5PAbr4
             LVItemEhtNr.SubItems(36).Text = HWSuAbrBetrag.ToString
             LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing))
             For Z4 = 1 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing))
             LVItemRueck4.BackColor = Color.Gainsboro
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Entwicklung der Rücklage")
             For Z4 = 3 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             LVItemRueck4 = ListViewRueck4.Items.Add(CStr(Nothing)) : LVItemRueck4.BackColor = Color.LightGray
             LVItemRueck4.SubItems.Add("Datum")
             LVItemRueck4.SubItems.Add("Buchungen")
             LVItemRueck4.SubItems.Add("Betrag EUR")
-            For Z4 = 4 To 8 : LVItemRueck4.SubItems.Add(Nothing) : Next Z4
+            For Z4 = 4 To 8 : LVItemRueck4.SubItems.Add(vbNullString) : Next Z4
 300:        HAbr4RueckEnd4 = 0
 320:        LVItemRueck4 = ListViewRueck4.Items.Add(HSORTVonDatumRueck1234String)
             LVItemRueck4.SubItems.Add(HAbrVonDatumString)
@@ -109,25 +109,25 @@ Partial Class H5PAbr4
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HAbr4RueckEnd4 + HObjRueckAnf4
             For Z4 = 4 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTVonDatumRueck1234String)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Einzahlungen für Vorjahr ")
             HNumD = HEinzRueckSu4VorJ
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HAbr4RueckEnd4 + HEinzRueckSu4VorJ
             For Z4 = 4 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTVonDatumRueck1234String)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Einzahlungen für Abr-Jahr ")
             HNumD = HEinzRueckSu4AbrJ
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HAbr4RueckEnd4 + HEinzRueckSu4AbrJ
             For Z4 = 4 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
 330:        IndZalEnd = 1000
             ' Slots 1 to 1000 are read, so TAusR1234ZalSatzNr needs an upper bound of at least
@@ -154,7 +154,7 @@ Partial Class H5PAbr4
                     LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
                     HAbr4RueckEnd4 = HAbr4RueckEnd4 + HZalAus
                     For Z4 = 4 To 8
-                        LVItemRueck4.SubItems.Add(Nothing)
+                        LVItemRueck4.SubItems.Add(vbNullString)
                     Next Z4
                 End If
             Next
@@ -165,29 +165,29 @@ Partial Class H5PAbr4
             HNumD = HAbr4RueckEnd4
             LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             For Z4 = 4 To 8
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             ' A spacer row with one empty cell per column keeps the row as wide as the header.
             For Z4 = 1 To ListViewRueck4.Columns.Count - 1
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             ' Aufteilung Strich oben
 350:        LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck4.BackColor = Color.Gainsboro : LVItemRueck4.ForeColor = Color.Black
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Ihre Anteile")
             LVItemRueck4.SubItems.Add("Summe EUR")
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Ihr Anteil EUR")
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             ' The input-tax column header and values appear only when HEhtEGewerbeVStJN is True;
             ' otherwise the cell stays empty.
             If HEhtEGewerbeVStJN = True Then
                 LVItemRueck4.SubItems.Add("Vorst. EUR")
             Else
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             End If
 360:        HVKtoVer = HRueckAuft4
             ' A split type of 0 is replaced by 10 before the split.
@@ -205,23 +205,23 @@ Partial Class H5PAbr4
                 HWAntReVSt = HFRe4
             End If
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Entnahme aus Rücklage")
             LVItemRueck4.BackColor = Color.LightGray
             HNumD = HSuRueckEnt4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HWAntRe : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             If HEhtEGewerbeVStJN = True Then
                 HNumD = HWAntReVSt
                 LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
             Else
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             End If
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck4.Columns.Count - 1
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
 380:        SubAbr4Aufteilung()
             ' The gross interest row is the sum of the interest sum and both tax sums.
@@ -230,44 +230,44 @@ Partial Class H5PAbr4
             SubAbr4BetrAnteilEht()
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck4.BackColor = Color.WhiteSmoke
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Zinserträge brutto")
             HNumD = HFRe1 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HFRe4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             SubAbr4Aufteilung()
             HFRe1 = HSuKESt4
             HFRe3 = HWohAbrTT
             SubAbr4BetrAnteilEht()
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("abzgl. Kapitalertragsteuer")
             HNumD = HFRe1 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HFRe4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
 400:        SubAbr4Aufteilung()
             HFRe1 = HSuSoli4
             HFRe3 = HWohAbrTT
             SubAbr4BetrAnteilEht()
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck4.BackColor = Color.LightGray
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("abzgl. Solidaritätszuschlag")
             HNumD = HFRe1 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HFRe4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck4.Columns.Count - 1
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             SubAbr4Aufteilung()
             HFRe1 = HSuSoErtr4
@@ -275,17 +275,17 @@ Partial Class H5PAbr4
             SubAbr4BetrAnteilEht()
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck4.BackColor = Color.Gainsboro
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("sonstige Erträge")
             HNumD = HFRe1 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HFRe4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             For Z4 = 1 To ListViewRueck4.Columns.Count - 1
-                LVItemRueck4.SubItems.Add(Nothing)
+                LVItemRueck4.SubItems.Add(vbNullString)
             Next Z4
             SubAbr4Aufteilung()
             ' Subtracting the negated withdrawal sum adds HSuRueckEnt4 unchanged; taxes are not
@@ -298,14 +298,14 @@ Partial Class H5PAbr4
             SubAbr4BetrAnteilEht()
             LVItemRueck4 = ListViewRueck4.Items.Add(HSORTBisDatumRueck1234String)
             LVItemRueck4.BackColor = Color.Gainsboro
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
             LVItemRueck4.SubItems.Add("Endstand ")
             HNumD = HFRe1 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             HNumD = HFRe4 : LVItemRueck4.SubItems.Add(FunNumDru72(HNumD))
-            LVItemRueck4.SubItems.Add(Nothing)
-            LVItemRueck4.SubItems.Add(Nothing)
+            LVItemRueck4.SubItems.Add(vbNullString)
+            LVItemRueck4.SubItems.Add(vbNullString)
             ' HSortSpalte is set to the hidden key column before the sorter is assigned, because
             ' assigning a ListViewItemSorter sorts the items at once.
             HSortSpalte = 0

@@ -57,30 +57,30 @@ Partial Class H5PAbr4
             ' The running total starts from the opening balance, replacing the zero set above.
             HAbr4RueckEnd3 = HObjRueckAnf3
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Vorjahr ")
 
             HNumD = HEinzRueckSu3VorJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd3 = HAbr4RueckEnd3 + HEinzRueckSu3VorJ
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Abr-Jahr ")
 
             HNumD = HEinzRueckSu3AbrJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd3 = HAbr4RueckEnd3 + HEinzRueckSu3AbrJ
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '-----------------------------------------------------------------------------------------
 
@@ -155,8 +155,8 @@ Partial Class H5PAbr4
             HNumD = HAbr4RueckEnd3
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '------------------------------------------------------------------------------------------------------------------------
 
@@ -229,28 +229,28 @@ Partial Class H5PAbr4
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd2 = HObjRueckAnf2
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Vorjahr ")
 
             HNumD = HEinzRueckSu2VorJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd2 = HAbr4RueckEnd2 + HEinzRueckSu2VorJ
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Abr-Jahr ")
 
             HNumD = HEinzRueckSu2AbrJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd2 = HAbr4RueckEnd2 + HEinzRueckSu2AbrJ
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '-----------------------------------------------------------------------------------------
 
@@ -305,8 +305,8 @@ Partial Class H5PAbr4
             HNumD = HAbr4RueckEnd2
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '------------------------------------------------------------------------------------------------------------------------
 
@@ -375,30 +375,30 @@ Partial Class H5PAbr4
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HObjRueckAnf4
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Vorjahr ")
 
             HNumD = HEinzRueckSu4VorJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HAbr4RueckEnd4 + HEinzRueckSu4VorJ
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             LVItemZus = ListViewZus.Items.Add(CStr(Nothing))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Einzahlungen für Abr-Jahr ")
 
             HNumD = HEinzRueckSu4AbrJ
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
             HAbr4RueckEnd4 = HAbr4RueckEnd4 + HEinzRueckSu4AbrJ
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '-----------------------------------------------------------------------------------------------
 
@@ -453,8 +453,8 @@ Partial Class H5PAbr4
             HNumD = HAbr4RueckEnd4
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
 
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
             '------------------------------------------------------------------------------------------------------------------------
 

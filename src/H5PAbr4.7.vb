@@ -39,13 +39,13 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       HText1 = "Lohnanteile für sozialversicherungspflichtige Beschäftigungen"
       LVItemLohnAnt.SubItems.Add(HText1)
       ' Three empty subitems fill Ausgaben, Lohnanteile and Ihr Anteil, giving the header row all
       ' six columns.
       For Z4 = 3 To 5
-        LVItemLohnAnt.SubItems.Add(Nothing)
+        LVItemLohnAnt.SubItems.Add(vbNullString)
       Next 'Z4
       ' The sums and HArbeitIhrAnteil start at zero for each group, so each sum row covers only
       ' its own group's rows.
@@ -206,7 +206,7 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt & HZwSortEndeString)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       LVItemLohnAnt.SubItems.Add("Summe")
       HNumD = HSuLohnanteileAusgaben
       LVItemLohnAnt.SubItems.Add(FunNumDru72(HNumD)) 'Ausgaben in EUR
@@ -220,7 +220,7 @@ Partial Friend Class H5PAbr4
       ' This separator row gets one empty subitem per column after column 0. Only the first two
       ' groups get one, since the last sum row ends the list.
       For Z4 = 1 To ListViewLohnAnt.Columns.Count - 1
-        LVItemLohnAnt.SubItems.Add(Nothing)
+        LVItemLohnAnt.SubItems.Add(vbNullString)
       Next 'Z4
 
 300:
@@ -229,11 +229,11 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       HText1 = "Lohnanteile für Dienstleistungen"
       LVItemLohnAnt.SubItems.Add(HText1)
       For Z4 = 3 To 5
-        LVItemLohnAnt.SubItems.Add(Nothing)
+        LVItemLohnAnt.SubItems.Add(vbNullString)
       Next 'Z4
       HSuLohnanteileAusgaben = 0
       HSuLohnanteileLohnanteil = 0
@@ -357,7 +357,7 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt & HZwSortEndeString)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       LVItemLohnAnt.SubItems.Add("Summe")
       HNumD = HSuLohnanteileAusgaben
       LVItemLohnAnt.SubItems.Add(FunNumDru72(HNumD)) 'Ausgaben in EUR
@@ -369,7 +369,7 @@ Partial Friend Class H5PAbr4
 390:
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt & HZwSortEndeString)
       For Z4 = 1 To ListViewLohnAnt.Columns.Count - 1
-        LVItemLohnAnt.SubItems.Add(Nothing)
+        LVItemLohnAnt.SubItems.Add(vbNullString)
       Next 'Z4
 
 400:
@@ -378,11 +378,11 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       HText1 = "Lohnanteile für Handwerker"
       LVItemLohnAnt.SubItems.Add(HText1)
       For Z4 = 3 To 5
-        LVItemLohnAnt.SubItems.Add(Nothing)
+        LVItemLohnAnt.SubItems.Add(vbNullString)
       Next 'Z4
       HSuLohnanteileAusgaben = 0
       HSuLohnanteileLohnanteil = 0
@@ -506,7 +506,7 @@ Partial Friend Class H5PAbr4
       LVItemLohnAnt = ListViewLohnAnt.Items.Add(H35aArt & HZwSortEndeString)
       LVItemLohnAnt.BackColor = Color.Gainsboro
       LVItemLohnAnt.ForeColor = Color.Black
-      LVItemLohnAnt.SubItems.Add(Nothing)
+      LVItemLohnAnt.SubItems.Add(vbNullString)
       LVItemLohnAnt.SubItems.Add("Summe")
       HNumD = HSuLohnanteileAusgaben
       LVItemLohnAnt.SubItems.Add(FunNumDru72(HNumD)) 'Ausgaben in EUR

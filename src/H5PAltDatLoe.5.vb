@@ -135,7 +135,7 @@ Partial Class H5PAltDatLoe
                     ' Index 8 is the "Text" column, counting the zero-width columns. It is cut to
                     ' 25 characters so it does not run into the next column.
                     If Z1 = 8 And Len(HText1) > 25 Then
-                        HText1 = Left(HText1, 25)
+                        HText1 = VB.Left(HText1, 25)
                     End If
                     HDruFeldWeite = ((ListViewAnzeige.Columns.Item(Z1).Width * 100) / HDruLVWeite) * (HDruBlattWeiteGes / 100)
                     If HDruFeldWeite = 0 Then

@@ -137,7 +137,7 @@ Partial Friend Class H5PAnzSt
                                 LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) 'Sortierwert Fläche aufsteigend
                                 '--------------
                                 'Sortierschlüssel Leerstand ab ===============================
-210:                            HNumI = DateDiff(DateInterval.Day, HDate1900, HEhtVBeg)
+210:                            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HEhtVBeg))
                                 ' Days since HDate1900 turn the vacancy start into a number key
                                 ' for column 7.
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI)) 'sortierung "leerstand ab" 

@@ -169,13 +169,13 @@ Partial Friend Class H5PAnzSt
                                 ' by month counts month boundaries only, so two dates in the same
                                 ' month get the same key, and a start one year later gets a key 12
                                 ' higher.
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete1Von)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete1Von))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete1Bis) Then 'SORTAufBis
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete1Bis)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete1Bis))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 ' An end field that isn't a date, such as an empty one, gets
@@ -211,13 +211,13 @@ Partial Friend Class H5PAnzSt
                                 ' Counting from the date up to HDate2100 reverses the order: a
                                 ' start two months later gets a key two lower, so an ascending
                                 ' comparison of this column lists later months first.
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete1Von, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete1Von), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete1Bis) Then 'SORTAbBis
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete1Bis, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete1Bis), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -263,13 +263,13 @@ Partial Friend Class H5PAnzSt
                             ' für Sorts 
                             LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode)) 'SORTAlphacode
                             If IsDate(HEhtMMiete2Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete2Von)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete2Von))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete2Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete2Bis)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete2Bis))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -293,13 +293,13 @@ Partial Friend Class H5PAnzSt
                             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
 
                             If IsDate(HEhtMMiete2Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete2Von, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete2Von), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete2Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete2Bis, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete2Bis), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -342,13 +342,13 @@ Partial Friend Class H5PAnzSt
                             ' für Sorts 
                             LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode)) 'SORTAlphacode
                             If IsDate(HEhtMMiete3Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete3Von)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete3Von))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete3Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete3Bis)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete3Bis))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -372,13 +372,13 @@ Partial Friend Class H5PAnzSt
                             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
 
                             If IsDate(HEhtMMiete3Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete3Von, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete3Von), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete3Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete3Bis, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete3Bis), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -421,13 +421,13 @@ Partial Friend Class H5PAnzSt
                             ' für Sorts 
                             LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode)) 'SORTAlphacode
                             If IsDate(HEhtMMiete4Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete4Von)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete4Von))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete4Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete4Bis)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete4Bis))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -451,13 +451,13 @@ Partial Friend Class H5PAnzSt
                             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
 
                             If IsDate(HEhtMMiete4Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete4Von, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete4Von), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete4Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete4Bis, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete4Bis), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -500,13 +500,13 @@ Partial Friend Class H5PAnzSt
                             ' für Sorts 
                             LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode)) 'SORTAlphacode
                             If IsDate(HEhtMMiete5Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete5Von)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete5Von))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete5Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HDate1900, HEhtMMiete5Bis)
+                                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HEhtMMiete5Bis))
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
@@ -530,13 +530,13 @@ Partial Friend Class H5PAnzSt
                             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
 
                             If IsDate(HEhtMMiete5Von) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete5Von, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete5Von), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
                             End If
                             If IsDate(HEhtMMiete5Bis) Then
-                                HNumI = DateDiff(DateInterval.Month, HEhtMMiete5Bis, HDate2100)
+                                HNumI = DateDiff(DateInterval.Month, CDate(HEhtMMiete5Bis), HDate2100)
                                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))
                             Else
                                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)

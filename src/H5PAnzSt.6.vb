@@ -1,4 +1,4 @@
-Partial Public Class H5PAnzSt
+Partial Class H5PAnzSt
     Inherits System.Windows.Forms.Form
 
 #Region "Subs"
@@ -119,10 +119,10 @@ Partial Public Class H5PAnzSt
                     H5PALLG2.SubSortAlphaFeldAb()
                     LVItemAnzeige.SubItems.Add(H5PKonst.HSortAlphaFeldAbAusgabe)
 175:                LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(Trim(H5PKonst.HEhtName2))
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(H5PKonst.HZwStaEhtNr12SortAb)
                     LVItemAnzeige.SubItems.Add(Trim(H5PKonst.HEhtAlphaCode))
                     H5PKonst.HSortAlphaFeldAbVorgabe = Trim(H5PKonst.HEhtAlphaCode)
@@ -137,10 +137,10 @@ Partial Public Class H5PAnzSt
                     H5PALLG2.SubSortAlphaFeldAb()
                     LVItemAnzeige.SubItems.Add(H5PKonst.HSortAlphaFeldAbAusgabe)
 176:                LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(H5PKonst.HZwStaEhtNr12SortAb)
                     LVItemAnzeige.SubItems.Add(Trim(H5PKonst.HEhtAlphaCode))
                     H5PKonst.HSortAlphaFeldAbVorgabe = Trim(H5PKonst.HEhtAlphaCode)

@@ -248,12 +248,12 @@ Partial Friend Class H5PAnzSt
                         ' Continuation rows leave Woh., code, location and share empty, so those
                         ' show only on the owner's main row. Only the third column carries the
                         ' extra text.
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtName2))
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -284,12 +284,12 @@ Partial Friend Class H5PAnzSt
 
                     'PLZ und Ort
 180:                LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtPLZ) & Space(1) & Trim(HEhtOrt))
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -317,12 +317,12 @@ Partial Friend Class H5PAnzSt
 
                     'Strasse und Hausnummer
 190:                LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtStr))
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -368,12 +368,12 @@ Partial Friend Class H5PAnzSt
 
                     If IndFeldBel > 0 Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtTele1) & Space(1) & Trim(HEhtTele2))
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -416,12 +416,12 @@ Partial Friend Class H5PAnzSt
 
                     If IndFeldBel > 0 Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtHandy1) & Space(1) & Trim(HEhtHandy2))
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -453,12 +453,12 @@ Partial Friend Class H5PAnzSt
 240:                HZwAlphaFeld = Trim(HEhtEMail1)
                     If FunAlphaFeldPruefen(HZwAlphaFeld) Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtEMail1))
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -490,12 +490,12 @@ Partial Friend Class H5PAnzSt
 250:                HZwAlphaFeld = Trim(HEhtEMail2)
                     If FunAlphaFeldPruefen(HZwAlphaFeld) Then
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtEMail2))
-                        LVItemAnzeige.SubItems.Add(Nothing)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                         LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -525,12 +525,12 @@ Partial Friend Class H5PAnzSt
 
                     'Leerzeile als Satztrenner
 300:                LVItemAnzeige = ListViewAnzeige.Items.Add(HZwStaEhtNr12SortAuf)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
 
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
-                    LVItemAnzeige.SubItems.Add(Nothing)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
+                    LVItemAnzeige.SubItems.Add(vbNullString)
                     LVItemAnzeige.SubItems.Add(HZwStaEhtNr12SortAb)
 
                     LVItemAnzeige.SubItems.Add(Trim(HEhtAlphaCode))
@@ -565,9 +565,9 @@ Partial Friend Class H5PAnzSt
             LVItemAnzeige.BackColor = Color.WhiteSmoke
             LVItemAnzeige.ForeColor = Color.Black
 
-            LVItemAnzeige.SubItems.Add(Nothing)
-            LVItemAnzeige.SubItems.Add(Nothing)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
+            LVItemAnzeige.SubItems.Add(vbNullString)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("Summe")
 
             ' The total is the sum of the chosen share over all records that passed the filters.

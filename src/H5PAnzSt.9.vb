@@ -205,12 +205,12 @@ Partial Friend Class H5PAnzSt
 						' The end date is shown only in all-tenant mode. A missing one shows as
 						' blank.
 						If IsDate(H5PKonst.HEhtVEnd) = False Then
-							LVItemAnzeige.SubItems.Add(Nothing)
+							LVItemAnzeige.SubItems.Add(vbNullString)
 						Else
 							LVItemAnzeige.SubItems.Add(H5PKonst.HEhtVEnd)
 						End If
 					Else
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 					End If
 					If RadioAnzStMieterAlle.Checked Then
 						If IsDate(H5PKonst.HEhtVEnd) = False Then
@@ -238,11 +238,11 @@ Partial Friend Class H5PAnzSt
 						' blank display cells. Sorting on any column then keeps a tenant's rows
 						' together, while the detail text sits in column 3.
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName2))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -252,7 +252,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -275,12 +275,12 @@ Partial Friend Class H5PAnzSt
 					
 					
 176:				LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					' The postcode and town row is always added, even when both are blank.
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtPLZ) & Space(1) & VB.Trim(H5PKonst.HEhtOrt))
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 					LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -290,7 +290,7 @@ Partial Friend Class H5PAnzSt
 					LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 					LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					
 					If RadioAnzStMieterAlle.Checked Then
 						If IsDate(H5PKonst.HEhtVEnd) = False Then
@@ -316,11 +316,11 @@ Partial Friend Class H5PAnzSt
 					'Selektion auf leerer Feld
 					If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) Then
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtStr))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -330,7 +330,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -365,13 +365,13 @@ Partial Friend Class H5PAnzSt
 					
 					If ZTele > 0 Then
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						' Both phones share one row, joined by two spaces. If only the second is
 						' present, the text starts with two spaces.
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtTele1) & Space(2) & VB.Trim(H5PKonst.HEhtTele2))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -381,7 +381,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -416,13 +416,13 @@ Partial Friend Class H5PAnzSt
 					
 					If ZHandy > 0 Then
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						' Mobiles follow the same rule as phones: one shared row when at least one
 						' is accepted.
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtHandy1) & Space(2) & VB.Trim(H5PKonst.HEhtHandy2))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -432,7 +432,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -457,11 +457,11 @@ Partial Friend Class H5PAnzSt
 					'Selektion auf leerer Feld
 					If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) Then
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtEMail1))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -471,7 +471,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -496,11 +496,11 @@ Partial Friend Class H5PAnzSt
 					'Selektion auf leerer Feld
 					If FunAlphaFeldPruefen(H5PKonst.HZwAlphaFeld) Then
 						LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtEMail2))
-						LVItemAnzeige.SubItems.Add(Nothing)
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -510,7 +510,7 @@ Partial Friend Class H5PAnzSt
 						LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 						LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 						LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						If RadioAnzStMieterAlle.Checked Then
 							If IsDate(H5PKonst.HEhtVEnd) = False Then
 								LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)
@@ -538,11 +538,11 @@ Partial Friend Class H5PAnzSt
 230:				LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwStaEhtNr12SortAuf)
 					' The blank separator row carries the same keys, so it stays within its
 					' tenant's block when sorted.
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtAlphaCode))
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtLage))
 					LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAuf)
@@ -552,7 +552,7 @@ Partial Friend Class H5PAnzSt
 					LVItemAnzeige.SubItems.Add(HZwEhtLageSortAb)
 					LVItemAnzeige.SubItems.Add(HZwEhtVBegSortAb)
 					LVItemAnzeige.SubItems.Add(VB.Trim(H5PKonst.HEhtName1))
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					If RadioAnzStMieterAlle.Checked Then
 						If IsDate(H5PKonst.HEhtVEnd) = False Then
 							LVItemAnzeige.SubItems.Add(H5PKonst.HZwSortEndeString)

@@ -355,19 +355,19 @@ Partial Friend Class H5PAusl
             HZwAlphaCodeSortAb = HSortAlphaFeldAbAusgabe
             '--------------------------------
 
-            HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+            HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
             HZwZalDatSortAuf = FunNumDru60(HNumI)
 
             ' Counting days up to HDate2100 gives later dates smaller numbers, which is the
             ' descending date key.
-            HNumI = DateDiff(DateInterval.Day, HZalDat, HDate2100)
+            HNumI = DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100)
             HZwZalDatSortAb = FunNumDru60(HNumI)
 
-            HNumI = DateDiff(DateInterval.Month, HDate1900, HZalAbMo)
+            HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HZalAbMo))
             HZwZalAbMoSortAuf = FunNumDru60(HNumI)
 
 
-            HNumI = DateDiff(DateInterval.Month, HZalAbMo, HDate2100)
+            HNumI = DateDiff(DateInterval.Month, CDate(HZalAbMo), HDate2100)
             HZwZalAbMoSortAb = FunNumDru60(HNumI)
 
 

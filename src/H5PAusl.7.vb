@@ -57,7 +57,7 @@ Partial Friend Class H5PAusl
                 Cursor = Cursors.WaitCursor
 
                 ' The period starts the day after HObjlNKAbr and ends today.
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))
                 DTPAuslDatumVon.Value = HDateHilfTTMMJJJJ
                 DTPAuslDatumBis.Value = HTagesDatumTTMMJJJJ
 

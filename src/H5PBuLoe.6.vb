@@ -103,14 +103,14 @@ Partial Friend Class H5PBuLoe
                 '*******************************************************
                 '*** aufsteigend sortbare Werte
                 HNumI = _
-                    CInt(DateDiff(DateInterval.Day, HDate1900, HZalDat))
+                    CInt(DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat)))
                 ' Days since HDate1900 rise with the date while days until HDate2100 fall with it;
                 ' a booking ten days later gets a "von" key ten higher and a "bis" key ten lower,
                 ' so an ascending sort on the second key lists the newest first.
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))  'Datum von
                 '**************************************************
                 HNumI = _
-                    CInt(DateDiff(DateInterval.Day, HZalDat, HDate2100))
+                    CInt(DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100))
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))  'Datum bis
                 '*****************************************************************
                 LVItemAnzeige.SubItems.Add(HZalAbMo)   'Abrechnungsmonat von
@@ -283,8 +283,8 @@ Partial Friend Class H5PBuLoe
 530:            HText1 = ListViewAnzeige.Columns(Z1).Text
                 ' Strips a trailing HPfeilSortAuf from every header first, so after column 0 gets
                 ' its arrow only one header carries it, even on repeated builds.
-                If Right(HText1, 1) = HPfeilSortAuf Then
-                    HText1 = Left(HText1, Len(HText1) - 1)
+                If VB.Right(HText1, 1) = HPfeilSortAuf Then
+                    HText1 = VB.Left(HText1, Len(HText1) - 1)
                     ListViewAnzeige.Columns(Z1).Text = HText1
                 End If
             Next Z1
@@ -418,11 +418,11 @@ Partial Friend Class H5PBuLoe
                 '*******************************************************
                 '*** aufsteigend sortbare Werte
                 HNumI = _
-                    CInt(DateDiff(DateInterval.Day, HDate1900, HZalDat))
+                    CInt(DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat)))
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))  'Datum von
                 '**************************************************
                 HNumI = _
-                    CInt(DateDiff(DateInterval.Day, HZalDat, HDate2100))
+                    CInt(DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100))
                 LVItemAnzeige.SubItems.Add(FunNumDru60(HNumI))  'Datum bis
                 '*****************************************************************
                 LVItemAnzeige.SubItems.Add(HZalAbMo)   'Abrechnungsmonat von
@@ -516,8 +516,8 @@ Partial Friend Class H5PBuLoe
             '*** Entfernen aller Pfeile aus der Kopfleiste:
 520:        For Z1 = 0 To ListViewAnzeige.Columns.Count - 1
                 HText1 = ListViewAnzeige.Columns(Z1).Text
-                If Right(HText1, 1) = HPfeilSortAuf Then
-                    HText1 = Left(HText1, Len(HText1) - 1)
+                If VB.Right(HText1, 1) = HPfeilSortAuf Then
+                    HText1 = VB.Left(HText1, Len(HText1) - 1)
                     ListViewAnzeige.Columns(Z1).Text = HText1
                 End If
             Next Z1

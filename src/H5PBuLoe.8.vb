@@ -339,8 +339,8 @@ Partial Friend Class H5PBuLoe
             End If
 
 6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:         Select Case e.Column
 
@@ -411,10 +411,10 @@ Partial Friend Class H5PBuLoe
                 ' This removes the arrow from every header, the clicked one included, so only the
                 ' new text set below carries an arrow.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf _
                     Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next Z1

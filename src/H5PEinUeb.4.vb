@@ -269,10 +269,10 @@ Partial Friend Class H5PEinUeb
 
             'Vortrag: Kontostand Anfangsbestand
 40:         LVItemAnzeige = ListViewAnzeige.Items.Add("Vortrag")
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
-            LVItemAnzeige.SubItems.Add(Nothing)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
             HNumD = Hilf4
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
@@ -299,16 +299,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         ' The Kontostand cell of a detail row shows only that row's own net,
@@ -329,16 +329,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 12) <> 0 Then
                             HNumD = TAus(Z1, 12)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 11) - TAus(Z1, 12)
@@ -355,16 +355,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 14) <> 0 Then
                             HNumD = TAus(Z1, 14)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 13) - TAus(Z1, 14)
@@ -381,16 +381,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 16) <> 0 Then
                             HNumD = TAus(Z1, 16)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 15) - TAus(Z1, 16)
@@ -407,16 +407,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 18) <> 0 Then
                             HNumD = TAus(Z1, 18)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 17) - TAus(Z1, 18)
@@ -433,16 +433,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 4) <> 0 Then
                             HNumD = TAus(Z1, 4)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 3) - TAus(Z1, 4)
@@ -459,16 +459,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 10) <> 0 Then
                             HNumD = TAus(Z1, 10)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 9) - TAus(Z1, 10)
@@ -486,16 +486,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 6) <> 0 Then
                             HNumD = TAus(Z1, 6)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 5) - TAus(Z1, 6)
@@ -523,16 +523,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -549,16 +549,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 12) <> 0 Then
                             HNumD = TAus(Z1, 12)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 11) - TAus(Z1, 12)
@@ -575,16 +575,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 14) <> 0 Then
                             HNumD = TAus(Z1, 14)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 13) - TAus(Z1, 14)
@@ -601,16 +601,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 16) <> 0 Then
                             HNumD = TAus(Z1, 16)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 15) - TAus(Z1, 16)
@@ -627,16 +627,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 18) <> 0 Then
                             HNumD = TAus(Z1, 18)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 17) - TAus(Z1, 18)
@@ -654,16 +654,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 4) <> 0 Then
                             HNumD = TAus(Z1, 4)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 3) - TAus(Z1, 4)
@@ -681,16 +681,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 10) <> 0 Then
                             HNumD = TAus(Z1, 10)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 9) - TAus(Z1, 10)
@@ -708,16 +708,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 6) <> 0 Then
                             HNumD = TAus(Z1, 6)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 5) - TAus(Z1, 6)
@@ -745,16 +745,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -782,16 +782,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -820,16 +820,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -857,16 +857,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -894,16 +894,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -930,16 +930,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -971,14 +971,14 @@ Partial Friend Class H5PEinUeb
                     If TAus(Z1, 1) <> 0 Then
                         HText1 = Space(1) & HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1)
                         LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                         Hilf2 = Hilf2 + HNumD
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                     End If
 
                 End If
@@ -988,7 +988,7 @@ Partial Friend Class H5PEinUeb
 
             HText1 = " Ausgaben mit Aufteilung"
             LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
             LVItemAnzeige.SubItems.Add(New String("-", 11))
             HNumD = Hilf2
@@ -1006,13 +1006,13 @@ Partial Friend Class H5PEinUeb
             Hilf2 = 0
 
             ' The spacer row still gets six sub-items so the separator columns stay unbroken.
-            LVItemAnzeige = ListViewAnzeige.Items.Add(Nothing)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige = ListViewAnzeige.Items.Add(vbNullString)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
-            LVItemAnzeige.SubItems.Add(Nothing)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
 
             'Ausgaben ohne Aufteilung
             Z1 = 1
@@ -1024,14 +1024,14 @@ Partial Friend Class H5PEinUeb
                     If TAus(Z1, 1) <> 0 Then
                         HText1 = Space(1) & HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1)
                         LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                         Hilf2 = Hilf2 + HNumD
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                     End If
 
                 End If
@@ -1041,7 +1041,7 @@ Partial Friend Class H5PEinUeb
 
             HText1 = " Ausgaben ohne Aufteilung "
             LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             LVItemAnzeige.SubItems.Add("|")
             LVItemAnzeige.SubItems.Add(New String("-", 11))
             HNumD = Hilf2
@@ -1064,7 +1064,7 @@ Partial Friend Class H5PEinUeb
             HNumD = Hilf1
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             LVItemAnzeige.SubItems.Add("|")
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             HNumD = Hilf3
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             LVItemAnzeige.SubItems.Add("|")
@@ -1085,16 +1085,16 @@ Partial Friend Class H5PEinUeb
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf1 = Hilf1 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
-                        LVItemAnzeige.SubItems.Add(Nothing)
+                        LVItemAnzeige.SubItems.Add(vbNullString)
                         If TAus(Z1, 2) <> 0 Then
                             HNumD = TAus(Z1, 2)
                             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
                             Hilf3 = Hilf3 + HNumD
                         Else
-                            LVItemAnzeige.SubItems.Add(Nothing)
+                            LVItemAnzeige.SubItems.Add(vbNullString)
                         End If
                         LVItemAnzeige.SubItems.Add("|")
                         HNumD = TAus(Z1, 1) - TAus(Z1, 2)
@@ -1115,7 +1115,7 @@ Partial Friend Class H5PEinUeb
             HNumD = Hilf1
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             LVItemAnzeige.SubItems.Add("|")
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             HNumD = Hilf3
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             LVItemAnzeige.SubItems.Add("|")

@@ -53,8 +53,8 @@ Partial Class H5PEinzE
             ' Drops the last character on the assumption that it is a sort arrow. The result is
             ' used only when the last character really is an arrow; otherwise the arrow is
             ' appended to the full text.
-            HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-            HColZeichenRechts = Right(HColTextGes, 1)
+            HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+            HColZeichenRechts = VB.Right(HColTextGes, 1)
             '-----------------------------------------------------------------------------------------
             ' Vergleiche , ob Sortierpfeil Auf oder Ab vorhanden, ob Sortierrichtung geändert werden muss
             ' Immer wenn die Überschrift angeklickt wird, wird die Sortier-
@@ -149,9 +149,9 @@ Partial Class H5PEinzE
                 ' Removes the arrow from every header, including the clicked one, so only one
                 ' column shows a sort direction.
                 HSortSpalte1 = ListViewEhtNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewEhtNr.Columns.Item(Z1).Text = HSortSpalte1
                 End If
             Next

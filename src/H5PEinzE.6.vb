@@ -19,8 +19,8 @@ Partial Class H5PEinzE
 
             ' Sicherung erweiterte Zeichenkette nach Art und Reihenfolge bearbeitet
 6:          HColTextGes = ListViewAnzeige.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 100:
             ' Each sortable column has two sort indices, one per direction, so the order used need
@@ -220,10 +220,10 @@ Partial Class H5PEinzE
             ' HPfeilSortAb. Afterwards at most one column shows an arrow.
             For Z1 = 0 To ListViewAnzeige.Columns.Count - 1
                 HSortSpalte1 = ListViewAnzeige.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or _
                     HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewAnzeige.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

@@ -63,7 +63,7 @@ Partial Friend Class H5PEinzM
                     GoTo NaechsteEht
                 End If
 
-170:            LVItemEhtNr = ListViewEhtNr.Items.Add(Nothing)       'Neue Zeile   >>  Haupt-Item
+170:            LVItemEhtNr = ListViewEhtNr.Items.Add(vbNullString)       'Neue Zeile   >>  Haupt-Item
                 HFunAnz1 = H5PKonst.HEhtNr1
                 HFunAnz2 = H5PKonst.HEhtNr2
                 LVItemEhtNr.SubItems.Add(FunAnzEhtNr12(HFunAnz1, HFunAnz2))         '1. Sort

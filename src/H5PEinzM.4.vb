@@ -231,7 +231,7 @@ Partial Friend Class H5PEinzM
 90:
 
                     H5PKonst.HNumI = CInt(
-                        DateDiff(DateInterval.Day, H5PKonst.HDate1900, H5PKonst.HZalDat))
+                        DateDiff(DateInterval.Day, H5PKonst.HDate1900, CDate(H5PKonst.HZalDat)))
                     ' Column 0 text is the booking date's day count, formatted by FunNumDru60.
                     LVItemAnzeige = ListViewAnzeige.Items.Add(H5PALLG2.FunNumDru60(H5PKonst.HNumI))
 

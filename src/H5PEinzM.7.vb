@@ -78,7 +78,7 @@ Partial Friend Class H5PEinzM
                 Cursor = Cursors.WaitCursor
                 ' The date range starts on the day after HObjlNKAbr and ends at
                 ' HTagesDatumTTMMJJJJ.
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))
                 DTPEinzMDatumVon.Value = HDateHilfTTMMJJJJ
                 DTPEinzMDatumBis.Value = HTagesDatumTTMMJJJJ
                 DTPEinzMAbMoVon.Value = HDateHilfTTMMJJJJ

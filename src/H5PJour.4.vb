@@ -360,7 +360,7 @@ Partial Friend Class H5PJour
                     'sortiert von
 
                     HNumI = DateDiff(DateInterval.Day _
-                            , HZalDat, HDate2100)
+                            , CDate(HZalDat), HDate2100)
                     HZwZalDatSortAb = FunNumDru60(HNumI)
 
                     LVItemAnzeige.SubItems.Add(HZwZalDatSortAb)
@@ -369,7 +369,7 @@ Partial Friend Class H5PJour
 
                     'sortiert von
                     HNumI = DateDiff(DateInterval.Month _
-                            , HZalAbMo, HDate2100)
+                            , CDate(HZalAbMo), HDate2100)
                     HZwZalAbMoSortAb = FunNumDru60(HNumI)
                     LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAb)
 

@@ -21,9 +21,9 @@ Partial Friend Class H5PJour
             ' The last character is cut off blindly; this is only the bare title when that
             ' character is a sort arrow, which is why the Case Else branches append to HColTextGes
             ' instead.
-            HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1) 'Merken, falls Sortierpfeil zu @, z.B. "Typ 02" fehlte
+            HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1) 'Merken, falls Sortierpfeil zu @, z.B. "Typ 02" fehlte
 8:
-            HColZeichenRechts = Right(HColTextGes, 1)
+            HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:
             ' The sort state lives in the header's last character. Clicking an ascending header
@@ -90,9 +90,9 @@ Partial Friend Class H5PJour
             ' ever shows an arrow.
             For Z1 = 0 To ListViewObjNr.Columns.Count - 1 'Loop through all of the columns.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     'Die gesamte Spaltentext neu zuweisen
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If

@@ -34,8 +34,8 @@ Partial Friend Class H5PKaut
             HColTextGes = ListViewAnzeige.Columns(e.Column).Text
             ' This assumes the last character is a sort arrow. The result is used only when
             ' HColZeichenRechts really is an arrow.
-            HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-            HColZeichenRechts = Right(HColTextGes, 1)
+            HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+            HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:
             ' Column 0 and any column beyond 7 leave the sort order and the header arrows
@@ -173,9 +173,9 @@ Partial Friend Class H5PKaut
                 ' The loop counter is the shared H5PKonst.Z1, so no other code may rely on Z1
                 ' keeping its value across this loop.
                 HSortSpalte1 = ListViewAnzeige.Columns(H5PKonst.Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewAnzeige.Columns(H5PKonst.Z1).Text = HSortSpalte1
                 End If
             Next H5PKonst.Z1

@@ -54,7 +54,7 @@ Partial Friend Class H5PKonto
 					' Carry-forward rows use HObjlNKAbr as their date.
 					LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
 					LVItemAnzeige.SubItems.Add(HObjlNKAbr)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("Vortrag Rückl.")
 					LVItemAnzeige.SubItems.Add("|")
 					' Negative sums are shown unsigned in the first amount column and added to
@@ -65,10 +65,10 @@ Partial Friend Class H5PKonto
 						HNumD = HEhtERueck1234 * (-1)
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu1 = HEhtSu1 + HNumD
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 					End If
 					If HEhtERueck1234 > 0 Then
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						HNumD = HEhtERueck1234
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu2 = HEhtSu2 + HNumD
@@ -76,12 +76,12 @@ Partial Friend Class H5PKonto
 					' Every row gets the same number of cells, whether through Nothing or "|", so
 					' the later columns stay aligned.
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 
 				End If
 
@@ -98,28 +98,28 @@ Partial Friend Class H5PKonto
 					HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
 					LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
 					LVItemAnzeige.SubItems.Add(HObjlNKAbr)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("Vortrag " + HTextBkOderNk7St)
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("|")
 					If HEhtEVNK + HEhtEVHz < 0 Then
 						HNumD = (HEhtEVNK + HEhtEVHz) * (-1)
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu3 = HEhtSu3 + HNumD
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 					End If
 					If HEhtEVNK + HEhtEVHz > 0 Then
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						HNumD = HEhtEVNK + HEhtEVHz
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu4 = HEhtSu4 + HNumD
 					End If
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 
 				End If
 
@@ -189,8 +189,8 @@ Partial Friend Class H5PKonto
 										' count fixed.
 										If HEhtERueck1234 = 0 Then
 
-											LVItemAnzeige.SubItems.Add(Nothing)
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 
 										Else
 
@@ -199,12 +199,12 @@ Partial Friend Class H5PKonto
 												HNumD = HEhtERueck1234 * (-1)
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu1 = HEhtSu1 + HNumD
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 
 											End If
 											If HEhtERueck1234 > 0 Then
 
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 												HNumD = HEhtERueck1234
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu2 = HEhtSu2 + HNumD
@@ -219,8 +219,8 @@ Partial Friend Class H5PKonto
 
 										If HZalENK + HZalEHz = 0 Then
 
-											LVItemAnzeige.SubItems.Add(Nothing)
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 
 										Else
 
@@ -230,14 +230,14 @@ Partial Friend Class H5PKonto
 												HNumD = (HZalENK + HZalEHz) * (-1)
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu3 = HEhtSu3 + HNumD
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 
 											End If
 
 260:
 											If HZalENK + HZalEHz > 0 Then
 
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 												HNumD = HZalENK + HZalEHz
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu4 = HEhtSu4 + HNumD
@@ -261,7 +261,7 @@ Partial Friend Class H5PKonto
 											HFunAnz1 = HZalVKtoNr
 											LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))
 										Else
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 										End If
 
 330:
@@ -311,28 +311,28 @@ Partial Friend Class H5PKonto
 					HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
 					LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
 					LVItemAnzeige.SubItems.Add(HObjlNKAbr)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("Vortrag Miete")
 					LVItemAnzeige.SubItems.Add("|")
 					If HEhtMVKGSMiete < 0 Then
 						HNumD = HEhtMVKGSMiete * (-1)
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu1 = HEhtSu1 + HNumD
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 					End If
 					If HEhtMVKGSMiete > 0 Then
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						HNumD = HEhtMVKGSMiete
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu2 = HEhtSu2 + HNumD
 					End If
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 
 				End If
 
@@ -344,28 +344,28 @@ Partial Friend Class H5PKonto
 					HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
 					LVItemAnzeige = ListViewAnzeige.Items.Add(FunNumDru60(HNumI))
 					LVItemAnzeige.SubItems.Add(HObjlNKAbr)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("Vortrag " + HTextBkOderNk7St)
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 					LVItemAnzeige.SubItems.Add("|")
 					If HEhtMVNK + HEhtMVHz < 0 Then
 						HNumD = (HEhtMVNK + HEhtMVHz) * (-1)
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu3 = HEhtSu3 + HNumD
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 					End If
 					If HEhtMVNK + HEhtMVHz > 0 Then
-						LVItemAnzeige.SubItems.Add(Nothing)
+						LVItemAnzeige.SubItems.Add(vbNullString)
 						HNumD = HEhtMVNK + HEhtMVHz
 						LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 						HEhtSu4 = HEhtSu4 + HNumD
 					End If
 					LVItemAnzeige.SubItems.Add("|")
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
-					LVItemAnzeige.SubItems.Add(Nothing)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
+					LVItemAnzeige.SubItems.Add(vbNullString)
 
 				End If
 
@@ -427,8 +427,8 @@ Partial Friend Class H5PKonto
 										'------
 										If HZalMKMiete + HZalMGSMiete = 0 Then
 
-											LVItemAnzeige.SubItems.Add(Nothing)
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 
 										Else
 
@@ -437,12 +437,12 @@ Partial Friend Class H5PKonto
 												HNumD = (HZalMKMiete + HZalMGSMiete) * (-1)
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu1 = HEhtSu1 + HNumD
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 											End If
 
 660:
 											If HZalMKMiete + HZalMGSMiete > 0 Then
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 												HNumD = HZalMKMiete + HZalMGSMiete
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu2 = HEhtSu2 + HNumD
@@ -459,8 +459,8 @@ Partial Friend Class H5PKonto
 										' and feed HEhtSu3 or HEhtSu4.
 										If HZalMNK + HZalMHz = 0 Then
 
-											LVItemAnzeige.SubItems.Add(Nothing)
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 
 										Else
 
@@ -468,10 +468,10 @@ Partial Friend Class H5PKonto
 												HNumD = (HZalMNK + HZalMHz) * (-1)
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu3 = HEhtSu3 + HNumD
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 											End If
 											If HZalMNK + HZalMHz > 0 Then
-												LVItemAnzeige.SubItems.Add(Nothing)
+												LVItemAnzeige.SubItems.Add(vbNullString)
 												HNumD = HZalMNK + HZalMHz
 												LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
 												HEhtSu4 = HEhtSu4 + HNumD
@@ -492,7 +492,7 @@ Partial Friend Class H5PKonto
 											HFunAnz1 = HZalVKtoNr
 											LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))
 										Else
-											LVItemAnzeige.SubItems.Add(Nothing)
+											LVItemAnzeige.SubItems.Add(vbNullString)
 										End If
 
 										LVItemAnzeige.SubItems.Add(HZalSatzNr.ToString)

@@ -34,9 +34,9 @@ Partial Class H5PKonto
 
 6:          HColTextGes = ListViewObjNr.Columns(SpaltenNr).Text
 
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:         Select Case SpaltenNr
 
@@ -135,11 +135,11 @@ Partial Class H5PKonto
                 ' Arrows are removed from all headers, the clicked one included, and only then is
                 ' the new text written back. Reversing this order would strip the arrow just set.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
 
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
 
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
 
                 End If
@@ -269,7 +269,7 @@ Partial Class H5PKonto
                 ' numbers carry over from the previous house. The period starts the day after
                 ' HObjlNKAbr, so a value on the last day of a month gives the first of the next
                 ' month.
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, +1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, +1, CDate(HObjlNKAbr))
 
                 ' Anzeige füllen !
                 DTPKontoAlleVon.Value = HDateHilfTTMMJJJJ
@@ -522,8 +522,8 @@ Partial Class H5PKonto
 
 
             HColTextGes = ListViewEhtNr.Columns(SpaltenNr).Text
-            HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-            HColZeichenRechts = Right(HColTextGes, 1)
+            HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+            HColZeichenRechts = VB.Right(HColTextGes, 1)
 10:         Select Case SpaltenNr
 
                 Case Is = 1
@@ -638,13 +638,13 @@ Partial Class H5PKonto
 40:         For Z1 = 0 To ListViewEhtNr.Columns.Count - 1
 
                 HSortSpalte1 = ListViewEhtNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
 
                 ' Every arrow is stripped before the clicked header gets its new text, so only one
                 ' column ever shows an arrow.
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
 
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewEhtNr.Columns(Z1).Text = HSortSpalte1
 
                 End If

@@ -258,9 +258,9 @@ ERR_H5PKontoAnz_Load:
 		' HEhtEM "E" builds owner rows from reserve fields and "M" builds tenant rows from rent
 		' fields. Any other value adds no rows, leaving the header and zero totals.
 		If H5PKonst.HEhtEM = "E" Then
-			LVItemAnzeige = ListViewAnzeige.Items.Add(Nothing)
+			LVItemAnzeige = ListViewAnzeige.Items.Add(vbNullString)
 			LVItemAnzeige.SubItems.Add(H5PKonst.HObjlNKAbr)
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			LVItemAnzeige.SubItems.Add("Vortrag")
 			LVItemAnzeige.SubItems.Add("|")
 			
@@ -271,9 +271,9 @@ ERR_H5PKontoAnz_Load:
 				H5PKonst.HNumD = HEhtERueck1234 * (-1)
 				LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 				H5PKonst.HEhtSu1 = H5PKonst.HEhtSu1 + H5PKonst.HNumD
-				LVItemAnzeige.SubItems.Add(Nothing)
+				LVItemAnzeige.SubItems.Add(vbNullString)
 			Else
-				LVItemAnzeige.SubItems.Add(Nothing)
+				LVItemAnzeige.SubItems.Add(vbNullString)
 				H5PKonst.HNumD = HEhtERueck1234
 				LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 				H5PKonst.HEhtSu2 = H5PKonst.HEhtSu2 + H5PKonst.HNumD
@@ -286,16 +286,16 @@ ERR_H5PKontoAnz_Load:
 				H5PKonst.HNumD = (H5PKonst.HEhtEVNK + H5PKonst.HEhtEVHz) * (-1)
 				LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 				H5PKonst.HEhtSu3 = H5PKonst.HEhtSu3 + H5PKonst.HNumD
-				LVItemAnzeige.SubItems.Add(Nothing)
+				LVItemAnzeige.SubItems.Add(vbNullString)
 			Else
-				LVItemAnzeige.SubItems.Add(Nothing)
+				LVItemAnzeige.SubItems.Add(vbNullString)
 				H5PKonst.HNumD = H5PKonst.HEhtEVNK + H5PKonst.HEhtEVHz
 				LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 				H5PKonst.HEhtSu4 = H5PKonst.HEhtSu4 + H5PKonst.HNumD
 			End If
 			LVItemAnzeige.SubItems.Add("|")
-			LVItemAnzeige.SubItems.Add(Nothing)
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			
 196:
 			
@@ -337,8 +337,8 @@ ERR_H5PKontoAnz_Load:
                             ' after the sign flip, so exactly one of the two branches below adds
                             ' its two cells.
                             If HEhtERueck1234 = 0 Then
-                                LVItemAnzeige.SubItems.Add(Nothing)
-                                LVItemAnzeige.SubItems.Add(Nothing)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
                             Else
 300:
                                 ' ZAL63 turns the sign, so the same stored amount lands on the
@@ -355,11 +355,11 @@ ERR_H5PKontoAnz_Load:
                                     H5PKonst.HNumD = HEhtERueck1234 * (-1)
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu1 = H5PKonst.HEhtSu1 + H5PKonst.HNumD
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                 End If
 
                                 If HEhtERueck1234 > 0 Then
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                     H5PKonst.HNumD = (HEhtERueck1234)
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu2 = H5PKonst.HEhtSu2 + H5PKonst.HNumD
@@ -369,8 +369,8 @@ ERR_H5PKontoAnz_Load:
 
 310:
                             If (H5PKonst.HZalENK + H5PKonst.HZalEHz + H5PKonst.HZalAusl) = 0 Then
-                                LVItemAnzeige.SubItems.Add(Nothing)
-                                LVItemAnzeige.SubItems.Add(Nothing)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
                             Else
                                 ' For ZAL63, the operating and heating fields are negated in place
                                 ' in H5PKonst. HZalAusl is added with its stored sign for both
@@ -384,11 +384,11 @@ ERR_H5PKontoAnz_Load:
                                     H5PKonst.HNumD = (H5PKonst.HZalENK + H5PKonst.HZalEHz + H5PKonst.HZalAusl) * (-1)
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu3 = H5PKonst.HEhtSu3 + H5PKonst.HNumD
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                 End If
 
                                 If (H5PKonst.HZalENK + H5PKonst.HZalEHz + H5PKonst.HZalAusl) > 0 Then
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                     H5PKonst.HNumD = H5PKonst.HZalENK + H5PKonst.HZalEHz + H5PKonst.HZalAusl
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu4 = H5PKonst.HEhtSu4 + H5PKonst.HNumD
@@ -406,7 +406,7 @@ ERR_H5PKontoAnz_Load:
                                 H5PKonst.HFunAnz1 = H5PKonst.HZalVKtoNr
                                 LVItemAnzeige.SubItems.Add(H5PALLG2.FunAnz3N(H5PKonst.HFunAnz1))
                             Else
-                                LVItemAnzeige.SubItems.Add(Nothing)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
                             End If
 
                             ' Text2 and Text3 each get their own continuation row, but only when
@@ -437,9 +437,9 @@ LNaechIndZal:
             ' Tenant opening row: the rent balance HEhtMVKGSMiete, and operating plus heating
             ' HEhtMVNK + HEhtMVHz. A negative balance goes to Belastung; zero or positive goes to
             ' Gutschrift.
-            LVItemAnzeige = ListViewAnzeige.Items.Add(Nothing)  '
+            LVItemAnzeige = ListViewAnzeige.Items.Add(vbNullString)  '
             LVItemAnzeige.SubItems.Add(H5PKonst.HObjlNKAbr)    'Datum Spalte1
-            LVItemAnzeige.SubItems.Add(Nothing)         'Abrmonat Spalte2
+            LVItemAnzeige.SubItems.Add(vbNullString)         'Abrmonat Spalte2
             LVItemAnzeige.SubItems.Add("Vortrag")       'Text Spalte3
             LVItemAnzeige.SubItems.Add("|")
 
@@ -448,10 +448,10 @@ LNaechIndZal:
                 H5PKonst.HNumD = H5PKonst.HEhtMVKGSMiete * (-1)    'Vortrag in Belastung stellen
                 LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))     'Spalte4  maske
                 H5PKonst.HEhtSu1 = H5PKonst.HEhtSu1 + H5PKonst.HNumD     'Spalte6
-                LVItemAnzeige.SubItems.Add(Nothing)         'Spalte5
+                LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte5
                 'SaldoVJ zu lasten 
             Else
-                LVItemAnzeige.SubItems.Add(Nothing)         'Spalte4
+                LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte4
                 H5PKonst.HNumD = H5PKonst.HEhtMVKGSMiete    'Vortrag in Gutschrift stellen
                 LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))     'Spalte5
                 H5PKonst.HEhtSu2 = H5PKonst.HEhtSu2 + H5PKonst.HNumD     'Spalte6
@@ -463,16 +463,16 @@ LNaechIndZal:
                 H5PKonst.HNumD = (H5PKonst.HEhtMVNK + H5PKonst.HEhtMVHz) * (-1)    'Vortrag in Belastung stellen
                 LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))     'Spalte8
                 H5PKonst.HEhtSu3 = H5PKonst.HEhtSu3 + H5PKonst.HNumD     'Spalte10
-                LVItemAnzeige.SubItems.Add(Nothing)         'Spalte9
+                LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte9
             Else
-                LVItemAnzeige.SubItems.Add(Nothing)
+                LVItemAnzeige.SubItems.Add(vbNullString)
                 H5PKonst.HNumD = H5PKonst.HEhtMVNK + H5PKonst.HEhtMVHz
                 LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                 H5PKonst.HEhtSu4 = H5PKonst.HEhtSu4 + H5PKonst.HNumD     'Spalte11
             End If
             LVItemAnzeige.SubItems.Add("|")                   'Spalte12
-            LVItemAnzeige.SubItems.Add(Nothing)               'Spalte13
-            LVItemAnzeige.SubItems.Add(Nothing)               'Spalte14
+            LVItemAnzeige.SubItems.Add(vbNullString)               'Spalte13
+            LVItemAnzeige.SubItems.Add(vbNullString)               'Spalte14
 
             'Summe Vj_Saldo=========================================================
 
@@ -509,8 +509,8 @@ LNaechIndZal:
                             LVItemAnzeige.SubItems.Add("|")                    'Spalte5
 
                             If (H5PKonst.HZalMKMiete + H5PKonst.HZalMGSMiete) = 0 Then      'Der ZAlSatz hat nichts dazu , wenn beides 0
-                                LVItemAnzeige.SubItems.Add(Nothing)         'Spalte6  maske
-                                LVItemAnzeige.SubItems.Add(Nothing)         'Spalte7
+                                LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte6  maske
+                                LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte7
                             Else  'mindestens einer mit Wert
 
 650:
@@ -527,10 +527,10 @@ LNaechIndZal:
                                     H5PKonst.HNumD = (H5PKonst.HZalMKMiete + H5PKonst.HZalMGSMiete) * (-1)
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))     'Spalte6  maske
                                     H5PKonst.HEhtSu1 = H5PKonst.HEhtSu1 + H5PKonst.HNumD     'Spalte8
-                                    LVItemAnzeige.SubItems.Add(Nothing)         'Spalte7
+                                    LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte7
                                 Else
 660:
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                     H5PKonst.HNumD = H5PKonst.HZalMKMiete + H5PKonst.HZalMGSMiete
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu2 = H5PKonst.HEhtSu2 + H5PKonst.HNumD     'Spalte9
@@ -539,8 +539,8 @@ LNaechIndZal:
                             LVItemAnzeige.SubItems.Add("|")                   'Spalte10
 
                             If (H5PKonst.HZalMNK + H5PKonst.HZalMHz + H5PKonst.HZalAusl) = 0 Then
-                                LVItemAnzeige.SubItems.Add(Nothing)
-                                LVItemAnzeige.SubItems.Add(Nothing)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
+                                LVItemAnzeige.SubItems.Add(vbNullString)
                             Else
                                 If H5PKonst.HZalSKZ = "ZAL63" Then
                                     H5PKonst.HZalMNK = H5PKonst.HZalMNK * (-1)
@@ -551,11 +551,11 @@ LNaechIndZal:
                                     H5PKonst.HNumD = (H5PKonst.HZalMNK + H5PKonst.HZalMHz + H5PKonst.HZalAusl) * (-1)
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu3 = H5PKonst.HEhtSu3 + H5PKonst.HNumD     'Spalte13
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                 End If
 
                                 If (H5PKonst.HZalMNK + H5PKonst.HZalMHz + H5PKonst.HZalAusl) > 0 Then    'Vortrag in Belastung stellen
-                                    LVItemAnzeige.SubItems.Add(Nothing)
+                                    LVItemAnzeige.SubItems.Add(vbNullString)
                                     H5PKonst.HNumD = H5PKonst.HZalMNK + H5PKonst.HZalMHz + H5PKonst.HZalAusl
                                     LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
                                     H5PKonst.HEhtSu4 = H5PKonst.HEhtSu4 + H5PKonst.HNumD     'SpalteErstelldatum
@@ -608,18 +608,18 @@ ERR_SubListViewAnzeigeAufbauAlle:
         ' text in column 3 and no amounts, so it adds nothing to the totals. Within its month it
         ' ties with the other rows of that month.
         LVItemAnzeige = ListViewAnzeige.Items.Add(H5PALLG2.FunNumDru60(H5PKonst.HNumI))         'Spalte1 Datum
-        LVItemAnzeige.SubItems.Add(Nothing)       'Datum Spalte2
-        LVItemAnzeige.SubItems.Add(Nothing)      'Abrmonat Spalte3
+        LVItemAnzeige.SubItems.Add(vbNullString)       'Datum Spalte2
+        LVItemAnzeige.SubItems.Add(vbNullString)      'Abrmonat Spalte3
         LVItemAnzeige.SubItems.Add(H5PKonst.HZalText2oder3)            'Text Spalte4 Text1C
         LVItemAnzeige.SubItems.Add("|")                  'Spalte5
-        LVItemAnzeige.SubItems.Add(Nothing)         'Spalte6  maske Spalte6
-        LVItemAnzeige.SubItems.Add(Nothing)         'Spalte7
+        LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte6  maske Spalte6
+        LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte7
         LVItemAnzeige.SubItems.Add("|")                   'Spalte8
-        LVItemAnzeige.SubItems.Add(Nothing)         'Spalte9
-        LVItemAnzeige.SubItems.Add(Nothing)
+        LVItemAnzeige.SubItems.Add(vbNullString)         'Spalte9
+        LVItemAnzeige.SubItems.Add(vbNullString)
         LVItemAnzeige.SubItems.Add("|")
-        LVItemAnzeige.SubItems.Add(Nothing)
-        LVItemAnzeige.SubItems.Add(Nothing)
+        LVItemAnzeige.SubItems.Add(vbNullString)
+        LVItemAnzeige.SubItems.Add(vbNullString)
         Exit Sub
 ERR_SubListViewAnzeigeAufbauText23:
         H5PKonst.HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SubListViewAnzeigeAufbauText23 !" & vbCrLf & "Fehlerzeile = " & VB.Information.Err.Erl
@@ -675,12 +675,12 @@ ERR_SubListViewAnzeigeAufbauText23:
 72:
 		' The header row has an empty key, as does the opening-balance row. Both therefore sort
 		' ahead of every month row, but their order against each other is not fixed by the key.
-		LVItemAnzeige = ListViewAnzeige.Items.Add(Nothing) '
+		LVItemAnzeige = ListViewAnzeige.Items.Add(vbNullString) '
 		LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke
 		LVItemAnzeige.ForeColor = System.Drawing.Color.Black
 		Dim i As Short
 		For i = 1 To 3
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 		Next i
 		LVItemAnzeige.SubItems.Add("|")
 		LVItemAnzeige.SubItems.Add("Belastung")
@@ -689,8 +689,8 @@ ERR_SubListViewAnzeigeAufbauText23:
 		LVItemAnzeige.SubItems.Add("Belastung")
 		LVItemAnzeige.SubItems.Add("Gutschrift")
 		LVItemAnzeige.SubItems.Add("|")
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		
 		'##### erstzeile Vortrag + zahlungszeilen
 		'as direkte ausgabe, Summen zuweisen, SaldoVj festlegen
@@ -723,8 +723,8 @@ ERR_SubListViewAnzeigeAufbauText23:
 		LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwSortEndeString)
 		LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke
 		LVItemAnzeige.ForeColor = System.Drawing.Color.Black
-		LVItemAnzeige.SubItems.Add(Nothing) 'Spalte1  Datum
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString) 'Spalte1  Datum
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		LVItemAnzeige.SubItems.Add("Summe EUR  ")     'Insgesamt Gesamtsaldo EUR
 		LVItemAnzeige.SubItems.Add("|")
 		H5PKonst.HNumD = H5PKonst.HEhtSu1
@@ -737,16 +737,16 @@ ERR_SubListViewAnzeigeAufbauText23:
 		H5PKonst.HNumD = H5PKonst.HEhtSu4
 		LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		LVItemAnzeige.SubItems.Add("|")
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		
 		'##### zeile Saldo
 90:
 		LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwSortEndeString)
 		LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke
 		LVItemAnzeige.ForeColor = System.Drawing.Color.Black
-		LVItemAnzeige.SubItems.Add(Nothing) 'Spalte1  Datum
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString) 'Spalte1  Datum
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		LVItemAnzeige.SubItems.Add("Einzelsalden EUR   ") ' Saldoeigentümer
 		LVItemAnzeige.SubItems.Add("|")
 		' Each pair is netted on its own, and equal sums show 0 under Gutschrift. Example:
@@ -754,9 +754,9 @@ ERR_SubListViewAnzeigeAufbauText23:
 		If H5PKonst.HEhtSu1 > H5PKonst.HEhtSu2 Then
 			H5PKonst.HNumD = H5PKonst.HEhtSu1 - H5PKonst.HEhtSu2
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 		Else
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			H5PKonst.HNumD = H5PKonst.HEhtSu2 - H5PKonst.HEhtSu1
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		End If
@@ -764,9 +764,9 @@ ERR_SubListViewAnzeigeAufbauText23:
 		If H5PKonst.HEhtSu3 > H5PKonst.HEhtSu4 Then
 			H5PKonst.HNumD = H5PKonst.HEhtSu3 - H5PKonst.HEhtSu4
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 		Else
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			H5PKonst.HNumD = H5PKonst.HEhtSu4 - H5PKonst.HEhtSu3
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		End If
@@ -774,14 +774,14 @@ ERR_SubListViewAnzeigeAufbauText23:
 		LVItemAnzeige.SubItems.Add("|")          'bez. welcher Ehts
 		
 		'neuer Bezug IBAN immer blick,wenn Zahlungen
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		
 		'##### zweiter Teil saldo wenn ehts-sallden größer, zweite zeile    Gesamtsaldo
 		LVItemAnzeige = ListViewAnzeige.Items.Add(H5PKonst.HZwSortEndeString)
 		LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke
 		LVItemAnzeige.ForeColor = System.Drawing.Color.Black
-		LVItemAnzeige.SubItems.Add(Nothing) 'Spalte1  Datum
+		LVItemAnzeige.SubItems.Add(vbNullString) 'Spalte1  Datum
 		Dim HEigeSaldoJE, HEigeSaldoJV As Decimal
 		' The overall balance nets all charges against all credits. Example: charges 1 500 and
 		' credits 1 650 give "Saldo zu Ihren Gunsten EUR" 150. Exactly one of the three tests
@@ -789,9 +789,9 @@ ERR_SubListViewAnzeigeAufbauText23:
 		HEigeSaldoJE = H5PKonst.HEhtSu1 + H5PKonst.HEhtSu3
 		HEigeSaldoJV = H5PKonst.HEhtSu2 + H5PKonst.HEhtSu4
 		If HEigeSaldoJE = HEigeSaldoJV Then
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			LVItemAnzeige.SubItems.Add("Saldo EUR")
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			H5PKonst.HNumD = 0
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		End If
@@ -801,7 +801,7 @@ ERR_SubListViewAnzeigeAufbauText23:
 			H5PKonst.HNumD = HGesSaldo
 			H5PKonst.HText1 = "Ihren Lasten EUR"
 			LVItemAnzeige.SubItems.Add(H5PKonst.HText1)
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		End If
 		If HEigeSaldoJV > HEigeSaldoJE Then  'Guthaben Eigy
@@ -810,18 +810,18 @@ ERR_SubListViewAnzeigeAufbauText23:
 			H5PKonst.HNumD = HGesSaldo
 			H5PKonst.HText1 = "Ihren Gunsten EUR"
 			LVItemAnzeige.SubItems.Add(H5PKonst.HText1)
-			LVItemAnzeige.SubItems.Add(Nothing)
+			LVItemAnzeige.SubItems.Add(vbNullString)
 			LVItemAnzeige.SubItems.Add(H5PALLG2.FunNumDru72(H5PKonst.HNumD))
 		End If
 		
 		'###### spalten restliche leer
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
-		LVItemAnzeige.SubItems.Add(Nothing)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
+		LVItemAnzeige.SubItems.Add(vbNullString)
 		' Compare reads H5PKonst.HSortSpalte on every call, so it must be set before the sorter is
 		' assigned. Column 0 is the hidden month key.
 		H5PKonst.HSortSpalte = 0

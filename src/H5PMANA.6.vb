@@ -16,8 +16,8 @@ Partial Friend Class H5PManA
             End If
 
 6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
             'Nicht sortierbare Spalten ausschließen
 10:
             ' The last header character holds the sort arrow. Each sortable column has one key for
@@ -108,9 +108,9 @@ Partial Friend Class H5PManA
             ' is stripped here too, so its new text has to be written after this loop.
             For Z1 = 0 To ListViewObjNr.Columns.Count - 1
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next Z1
@@ -239,8 +239,8 @@ Partial Friend Class H5PManA
             If e.Column = 0 Then Exit Sub
 
 6:          HColTextGes = ListViewEhtNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
             'Nicht sortierbare Spalten ausschließen
             If e.Column = 1 Then 'Konto-Text
                 Select Case HColZeichenRechts
@@ -329,9 +329,9 @@ Partial Friend Class H5PManA
 1600:
             For Z1 = 0 To ListViewEhtNr.Columns.Count - 1
                 HSortSpalte1 = ListViewEhtNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewEhtNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next Z1

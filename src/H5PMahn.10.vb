@@ -58,8 +58,8 @@ Partial Friend Class H5PMahn
                                     ' Example: ERueck -300, -50, 0, 0 gives -350, so the payment
                                     ' column shows 350 and HEhtSu1 grows by 350.
                                     If HEhtERueck1234 = 0 Then
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     Else
                                         ' For ZAL63 only the local sum is negated. The record
                                         ' fields stay unchanged, so the payment or Vortrag split
@@ -74,10 +74,10 @@ Partial Friend Class H5PMahn
                                             ' not reset in this routine, so totals build up over
                                             ' every record added in the pass.
                                             HEhtSu1 += HNumD
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                         End If
                                         If HEhtERueck1234 > 0 Then 'Vortrag
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                             HNumD = HEhtERueck1234
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu2 += HNumD
@@ -87,8 +87,8 @@ Partial Friend Class H5PMahn
                                     '-
                                     '//         NK HZ Ausl NK Mahn Inkasso
                                     If HZalENK + HZalEHz + HZalAusl = 0 Then
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     Else
                                         ' Here ENK and EHz are negated in the record fields
                                         ' themselves, while HZalAusl keeps its stored sign.
@@ -102,10 +102,10 @@ Partial Friend Class H5PMahn
                                             HNumD = (HZalENK + HZalEHz + HZalAusl) * -1
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu3 += HNumD
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                         End If
                                         If HZalENK + HZalEHz + HZalAusl > 0 Then 'Vortrag
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                             HNumD = (HZalENK + HZalEHz + HZalAusl)
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu4 += HNumD
@@ -123,7 +123,7 @@ Partial Friend Class H5PMahn
                                         HFunAnz1 = HZalVKtoNr
                                         LVItemKontoauszug.SubItems.Add(FunAnz3N(HFunAnz1))
                                     Else
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     End If
                                     '-
                                     LVItemKontoauszug.SubItems.Add(HZalSatzNr.ToString)
@@ -184,8 +184,8 @@ LblSub1710:
                                     LVItemKontoauszug.SubItems.Add("|")
                                     '
                                     If HZalMKMiete + HZalMGSMiete = 0 Then
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     Else
 250:
                                         '//         Kaltmiete + GS-Miete
@@ -200,13 +200,13 @@ LblSub1710:
                                             HNumD = (HZalMKMiete + HZalMGSMiete) * -1
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu1 += HNumD
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                         End If
 260:
                                         ' Both tests use the sum after any ZAL63 negation, so
                                         ' exactly one of them is true in this Else.
                                         If HZalMKMiete + HZalMGSMiete > 0 Then 'Vortrag
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                             HNumD = HZalMKMiete + HZalMGSMiete
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu2 += HNumD
@@ -216,8 +216,8 @@ LblSub1710:
                                     '//         F NK HZ AuslCin
 270:
                                     If HZalMNK + HZalMHz + HZalAusl = 0 Then
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     Else
                                         ' Only MNK and MHz are negated in place. HZalAusl enters
                                         ' the sum with its stored sign, as in the "E" branch.
@@ -229,10 +229,10 @@ LblSub1710:
                                             HNumD = (HZalMNK + HZalMHz + HZalAusl) * -1
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu3 += HNumD
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                         End If
                                         If HZalMNK + HZalMHz + HZalAusl > 0 Then 'Vortrag
-                                            LVItemKontoauszug.SubItems.Add(Nothing)
+                                            LVItemKontoauszug.SubItems.Add(vbNullString)
                                             HNumD = (HZalMNK + HZalMHz + HZalAusl)
                                             LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                             HEhtSu4 += HNumD
@@ -251,7 +251,7 @@ LblSub1710:
                                         HFunAnz1 = HZalVKtoNr
                                         LVItemKontoauszug.SubItems.Add(FunAnz3N(HFunAnz1))
                                     Else
-                                        LVItemKontoauszug.SubItems.Add(Nothing)
+                                        LVItemKontoauszug.SubItems.Add(vbNullString)
                                     End If
                                     '-
 320:

@@ -114,9 +114,9 @@ Partial Friend Class H5PMahn
 
 6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
 
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:         Select Case e.Column
                 ' Each header toggles between two values of HSortSpalte. A first click, or a click
@@ -255,9 +255,9 @@ Partial Friend Class H5PMahn
                 ' Markers are stripped from every header, the clicked one included, before its new
                 ' text is written. Only one header then carries an arrow.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

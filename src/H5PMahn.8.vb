@@ -89,7 +89,7 @@ Partial Friend Class H5PMahn
 
                 ' The day after the last settlement is the default start. For example, 31.12.2011
                 ' becomes 01.01.2012.
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, HObjlNKAbr)                 ' Datum in CDate HOjlnKAbr01.01.2012 + 1 Tag
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))                 ' Datum in CDate HOjlnKAbr01.01.2012 + 1 Tag
 
                 ' DateTimePicker Datumfelder füllen
                 DTPMahnAlleVon.Value = HDateHilfTTMMJJJJ                                ' der Tag nach der letzten Kontoabrechnung ist die Voreinstellung
@@ -480,22 +480,22 @@ Partial Friend Class H5PMahn
             LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))   ' FunNumDru60 ->NumI60, die letzen 3 Stellen mit Punkt
             ' ListViewKontoauszug.Items.Add (kompletter Satz, alle Spaltenwerte)
             ' die Übersicht wiederholen
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
             LVItemKontoauszug.SubItems.Add(HZalText2oder3)
             LVItemKontoauszug.SubItems.Add("|")                                     ' "|"
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
             LVItemKontoauszug.SubItems.Add("|")                                     ' "|"
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
             LVItemKontoauszug.SubItems.Add("|")                                     ' "|"
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
             LVItemKontoauszug.SubItems.Add("|")                                     ' "|"
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
-            LVItemKontoauszug.SubItems.Add(Nothing)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
+            LVItemKontoauszug.SubItems.Add(vbNullString)
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SubListViewKontoauszugAufbauText23 !" & vbCrLf & _
                               "Fehlerzeile = " & Err.Erl.ToString

@@ -21,14 +21,14 @@ Partial Class H5PMahn
             '---- Rückstände
             '------------------------
             If HEhtERueck1234 <> 0 Then
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlNKAbr)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
                 ' The first column holds the number of days from HDate1900 to the date, not the
                 ' date itself; a date 45 days after HDate1900 gives 45. The readable date follows
                 ' in the next column.
                 LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                 LVItemKontoauszug.SubItems.Add(HObjlNKAbr)
                 ' Carry-over rows have no month, so this cell stays empty.
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("Vortrag Rückl.")
                 LVItemKontoauszug.SubItems.Add("|")
                 '---- EUR Soll
@@ -42,11 +42,11 @@ Partial Class H5PMahn
                     HEhtSu1 = HEhtSu1 + HNumD
                     ' Each amount block adds exactly two cells, one of them empty, so the
                     ' following separator and later columns stay under their headers.
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                 End If
                 '---- EUR Haben
                 If HEhtERueck1234 > 0 Then
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                     HNumD = HEhtERueck1234
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu2 = HEhtSu2 + HNumD
@@ -54,52 +54,52 @@ Partial Class H5PMahn
                 ' The empty cells pad the carry-over row to 16 subitems, the same width as the
                 ' rent payment rows.
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
             End If
             '------------------------
             '---- Verbrauchskosten
             '------------------------
             If HEhtEVNK + HEhtEVHz <> 0 Then
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlNKAbr)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
                 LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                 LVItemKontoauszug.SubItems.Add(HObjlNKAbr)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("Vortrag Hausgeld")
                 LVItemKontoauszug.SubItems.Add("|")
                 ' This balance belongs in the second debit/credit pair, so the first pair stays
                 ' empty.
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("|")
                 '---- EUR Soll
                 If HEhtEVNK + HEhtEVHz < 0 Then
                     HNumD = (HEhtEVNK + HEhtEVHz) * -1
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu3 = HEhtSu3 + HNumD
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                 End If
                 '---- EUR Haben
                 If HEhtEVNK + HEhtEVHz > 0 Then
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                     HNumD = HEhtEVNK + HEhtEVHz
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu4 = HEhtSu4 + HNumD
                 End If
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
             End If
 180:
             '------------------------
@@ -124,7 +124,7 @@ Partial Class H5PMahn
                             HZalAbMoDate = HZalAbMo
                             If HZalAbMoDate < HEingabeAbMoVonDate Then GoTo Weiter
                             If HZalAbMoDate > HEingabeAbMoBisDate Then GoTo Weiter
-220:                        HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+220:                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                             LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                             LVItemKontoauszug.SubItems.Add(HZalDat)
                             LVItemKontoauszug.SubItems.Add(HZalAbMo)
@@ -133,18 +133,18 @@ Partial Class H5PMahn
                             ' This overwrites the carry-over total computed above.
                             HEhtERueck1234 = HZalERueck1 + HZalERueck2 + HZalERueck3 + HZalERueck4
                             If HEhtERueck1234 = 0 Then
-                                LVItemKontoauszug.SubItems.Add(Nothing)
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             Else
 300:                            If HZalSKZ = "ZAL63" Then HEhtERueck1234 = -HEhtERueck1234
                                 If HEhtERueck1234 < 0 Then
                                     HNumD = HEhtERueck1234 * -1
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu1 = HEhtSu1 + HNumD
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                 End If
                                 If HEhtERueck1234 > 0 Then
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                     HNumD = HEhtERueck1234
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu2 = HEhtSu2 + HNumD
@@ -153,8 +153,8 @@ Partial Class H5PMahn
                             LVItemKontoauszug.SubItems.Add("|")
                             ' The zero test runs before the ZAL63 sign flip below.
                             If HZalENK + HZalEHz + HZalAusl = 0 Then
-                                LVItemKontoauszug.SubItems.Add(Nothing)
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             Else
 250:                            If HZalSKZ = "ZAL63" Then
                                     ' ZAL63 flips only HZalENK and HZalEHz, while HZalAusl keeps
@@ -167,10 +167,10 @@ Partial Class H5PMahn
                                     HNumD = (HZalENK + HZalEHz + HZalAusl) * -1
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu3 = HEhtSu3 + HNumD
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                 End If
 260:                            If HZalENK + HZalEHz + HZalAusl > 0 Then
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                     HNumD = HZalENK + HZalEHz + HZalAusl
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu4 = HEhtSu4 + HNumD
@@ -188,7 +188,7 @@ Partial Class H5PMahn
                                 HFunAnz1 = HZalVKtoNr
                                 LVItemKontoauszug.SubItems.Add(FunAnz3N(HFunAnz1))
                             Else
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             End If
 320:                        LVItemKontoauszug.SubItems.Add(HZalSatzNr.ToString)
                             '----
@@ -217,10 +217,10 @@ Weiter:
             '---- Mieten
             '------------------------
             If HEhtMVKGSMiete <> 0 Then
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlNKAbr)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
                 LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                 LVItemKontoauszug.SubItems.Add(HObjlNKAbr)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("Vortrag Miete")
                 LVItemKontoauszug.SubItems.Add("|")
                 '---- EUR Soll
@@ -228,61 +228,61 @@ Weiter:
                     HNumD = HEhtMVKGSMiete * -1
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu1 = HEhtSu1 + HNumD
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                 End If
                 '---- EUR Haben
                 If HEhtMVKGSMiete > 0 Then
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                     HNumD = HEhtMVKGSMiete
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu2 = HEhtSu2 + HNumD
                 End If
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
             End If
             '------------------------
             '---- NK oder BK7St
             '------------------------
             If HEhtMVNK + HEhtMVHz <> 0 Then
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HObjlNKAbr)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HObjlNKAbr))
                 LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                 LVItemKontoauszug.SubItems.Add(HObjlNKAbr)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 ' HTextBkOderNk7St supplies the wording after "Vortrag".
                 LVItemKontoauszug.SubItems.Add("Vortrag " & HTextBkOderNk7St)
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
                 LVItemKontoauszug.SubItems.Add("|")
                 '---- EUR Soll
                 If HEhtMVNK + HEhtMVHz < 0 Then
                     HNumD = (HEhtMVNK + HEhtMVHz) * -1
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu3 = HEhtSu3 + HNumD
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                 End If
                 '---- EUR Haben
                 If HEhtMVNK + HEhtMVHz > 0 Then
-                    LVItemKontoauszug.SubItems.Add(Nothing)
+                    LVItemKontoauszug.SubItems.Add(vbNullString)
                     HNumD = HEhtMVNK + HEhtMVHz
                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                     HEhtSu4 = HEhtSu4 + HNumD
                 End If
                 LVItemKontoauszug.SubItems.Add("|")
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
-                LVItemKontoauszug.SubItems.Add(Nothing)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
+                LVItemKontoauszug.SubItems.Add(vbNullString)
             End If
             '------------------------
             '---- Mietzahlungen
@@ -298,7 +298,7 @@ Weiter:
                             HZalAbMoDate = HZalAbMo
                             If HZalAbMoDate < HEingabeAbMoVonDate Then GoTo Weiter1
                             If HZalAbMoDate > HEingabeAbMoBisDate Then GoTo Weiter1
-620:                        HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+620:                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                             LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                             LVItemKontoauszug.SubItems.Add(HZalDat)
                             LVItemKontoauszug.SubItems.Add(HZalAbMo)
@@ -306,8 +306,8 @@ Weiter:
                             LVItemKontoauszug.SubItems.Add("|")
 
                             If HZalMKMiete + HZalMGSMiete = 0 Then
-                                LVItemKontoauszug.SubItems.Add(Nothing)
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             Else
 650:                            If HZalSKZ = "ZAL63" Then
                                     ' Both rent parts are flipped together, so a sum that tested
@@ -321,10 +321,10 @@ Weiter:
                                     ' In the rent branch the first pair and HEhtSu1/HEhtSu2 carry
                                     ' rent, the same totals the owner branch uses for reserves.
                                     HEhtSu1 = HEhtSu1 + HNumD
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                 End If
 660:                            If HZalMKMiete + HZalMGSMiete > 0 Then
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                     HNumD = HZalMKMiete + HZalMGSMiete
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu2 = HEhtSu2 + HNumD
@@ -333,8 +333,8 @@ Weiter:
                             LVItemKontoauszug.SubItems.Add("|")
 
 670:                        If HZalMNK + HZalMHz + HZalAusl = 0 Then
-                                LVItemKontoauszug.SubItems.Add(Nothing)
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             Else
                                 If HZalSKZ = "ZAL63" Then
                                     HZalMNK = -HZalMNK
@@ -344,10 +344,10 @@ Weiter:
                                     HNumD = (HZalMNK + HZalMHz + HZalAusl) * -1
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu3 = HEhtSu3 + HNumD
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                 End If
                                 If HZalMNK + HZalMHz + HZalAusl > 0 Then
-                                    LVItemKontoauszug.SubItems.Add(Nothing)
+                                    LVItemKontoauszug.SubItems.Add(vbNullString)
                                     HNumD = HZalMNK + HZalMHz + HZalAusl
                                     LVItemKontoauszug.SubItems.Add(FunNumDru72(HNumD))
                                     HEhtSu4 = HEhtSu4 + HNumD
@@ -356,9 +356,9 @@ Weiter:
                             LVItemKontoauszug.SubItems.Add("|")
                             ' These three empty cells give rent payment rows the same 16-subitem
                             ' width as the carry-over rows.
-                            LVItemKontoauszug.SubItems.Add(Nothing)
-                            LVItemKontoauszug.SubItems.Add(Nothing)
-                            LVItemKontoauszug.SubItems.Add(Nothing)
+                            LVItemKontoauszug.SubItems.Add(vbNullString)
+                            LVItemKontoauszug.SubItems.Add(vbNullString)
+                            LVItemKontoauszug.SubItems.Add(vbNullString)
                             '-------
 710:                        HBK = HZalBk
                             SubBkAkt16Teil4()
@@ -367,7 +367,7 @@ Weiter:
                                 HFunAnz1 = HZalVKtoNr
                                 LVItemKontoauszug.SubItems.Add(FunAnz3N(HFunAnz1))
                             Else
-                                LVItemKontoauszug.SubItems.Add(Nothing)
+                                LVItemKontoauszug.SubItems.Add(vbNullString)
                             End If
 720:                        LVItemKontoauszug.SubItems.Add(HZalSatzNr.ToString)
                             '---

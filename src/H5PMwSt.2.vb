@@ -27,11 +27,11 @@ Partial Friend Class H5PMwSt
             '1. Spalte
             LVItemAnzeige = ListViewAnzeige.Items.Add(HZwZalDatSortAuf)
             '2. Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '3. Spalte
             LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAuf)
             '4. Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '5. Spalte
             LVItemAnzeige.SubItems.Add(HZalText2oder3)
             '6. Spalte
@@ -41,35 +41,35 @@ Partial Friend Class H5PMwSt
             SubSortBetrAuf(HSortBetrAuf)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr)
             '7. Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '8.Spalte
             HSortBetrAuf = HZalMMwSt
             SubSortBetrAuf(HSortBetrAuf)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr)
             '9.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '10.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '11.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '12.Spalte
             LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAuf)
             '13.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '14.Spalte
             LVItemAnzeige.SubItems.Add(HGewBkIBAN)
             '15.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '16.Spalte
             HFunAnz1 = HZalVKtoNr
             ' FunAnz3N takes its argument through HFunAnz1, so set HFunAnz1 right before each use.
             LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1))
             '17.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '18.Spalte
             LVItemAnzeige.SubItems.Add(TVKtoKurz(HZalVKtoNr))
             '19.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '20.Spalte
             LVItemAnzeige.SubItems.Add(HZalText1)
             '21.Spalte
@@ -93,7 +93,7 @@ Partial Friend Class H5PMwSt
             SubSortBetrAb(HSortBetrAb)
             LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr)
             '26.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
             '27.Spalte
             LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAb)
             '28.Spalte
@@ -108,7 +108,7 @@ Partial Friend Class H5PMwSt
             SubSortAlphaFeldAb()
             LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe)
             '31.Spalte
-            LVItemAnzeige.SubItems.Add(Nothing)
+            LVItemAnzeige.SubItems.Add(vbNullString)
 
         Catch ex As Exception
             ' HSubFehlerText1 has to be set before SubFehlermeldung is called.

@@ -128,14 +128,14 @@ Partial Class H5PMwSt
                 HZwIBANSortAb = HSortAlphaFeldAbAusgabe
 
                 ' Datum aufbereiten
-                HNumI = DateDiff(DateInterval.Day, HDate1900, HZalDat)
+                HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
 170:            HZwZalDatSortAuf = FunNumDru60(HNumI)                            'Datum aufsteigend sortiert
                 ' The item text is the ascending date key: days since HDate1900, formatted by
                 ' FunNumDru60.
                 LVItemAnzeige = ListViewAnzeige.Items.Add(HZwZalDatSortAuf)           'Datum
                 LVItemAnzeige.SubItems.Add(HZalDat)
 
-                HNumI = DateDiff(DateInterval.Month, HDate1900, HZalAbMo)
+                HNumI = DateDiff(DateInterval.Month, HDate1900, CDate(HZalAbMo))
                 HZwZalAbMoSortAuf = FunNumDru60(HNumI)                           'Zal-AbMo aufsteigend sortiert
                 LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAuf)
                 LVItemAnzeige.SubItems.Add(HZalAbMo)
@@ -182,14 +182,14 @@ Partial Class H5PMwSt
                 LVItemAnzeige.SubItems.Add(HZalText1)
 
                 'Datum absteigend sortiert
-                HNumI = DateDiff(DateInterval.Day, HZalDat, HDate2100)
+                HNumI = DateDiff(DateInterval.Day, CDate(HZalDat), HDate2100)
                 ' Days left until HDate2100, so a later booking date gives a smaller key.
                 HZwZalDatSortAb = FunNumDru60(HNumI)                        'Zal-Datum absteigend sortiert
                 LVItemAnzeige.SubItems.Add(HZwZalDatSortAb)
 
                 'Buchungsdatum (Absteigend)--------
                 'AbMo AH   abs.
-                HNumI = DateDiff(DateInterval.Month, HZalAbMo, HDate2100)
+                HNumI = DateDiff(DateInterval.Month, CDate(HZalAbMo), HDate2100)
                 HZwZalAbMoSortAb = FunNumDru60(HNumI)       'Zal-AbMonat absteigend sortiert
                 LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAb)
 

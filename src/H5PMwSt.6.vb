@@ -31,9 +31,9 @@ Partial Friend Class H5PMwSt
 
 6:          HColTextGes = ListViewObjNr.Columns.Item(e.Column).Text
 
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
             'Bestimmung Column und Sortierkriterium
 
@@ -122,11 +122,11 @@ Partial Friend Class H5PMwSt
                 ' was built from the old text beforehand, so this loop must run before the new
                 ' header text is written.
                 HSortSpalte1 = ListViewObjNr.Columns.Item(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or _
                    HSortSpalte2 = HPfeilSortAb Then
 
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns.Item(Z1).Text = HSortSpalte1
 
                 End If
@@ -237,7 +237,7 @@ Partial Friend Class H5PMwSt
                 ListViewAnzeige.Items.Clear()
 
                 'DTPicker füllen für Mitwirkung des Hauertagesdatum
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))
 
                 ' The start date is one day after HObjlNKAbr; a HObjlNKAbr on the 31st of a month
                 ' gives the 1st of the next. Setting DTPMwStDatumBis raises its TextChanged
@@ -274,9 +274,9 @@ Partial Friend Class H5PMwSt
 
 6:          HColTextGes = ListViewAnzeige.Columns.Item(e.Column).Text
 
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
             'Bestimmung Column und Sortierkriterium
 
@@ -438,11 +438,11 @@ Partial Friend Class H5PMwSt
                 ' As in ListViewObjNr, the arrows are stripped from all headers before the clicked
                 ' one gets its new text.
                 HSortSpalte1 = ListViewAnzeige.Columns.Item(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or _
                    HSortSpalte2 = HPfeilSortAb Then
 
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewAnzeige.Columns.Item(Z1).Text = HSortSpalte1
 
                 End If

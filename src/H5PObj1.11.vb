@@ -84,7 +84,7 @@ Partial Friend Class H5PObj1
             ' are first rounded to whole numbers. Example: margin 20, date column 170, width 40.6
             ' gives 149.4, rounded to 149, then \ 2 = 74 mm.
             H5PKonst.XPos = (H5PKonst.XPosDatumSeite + H5PKonst.HSysDruRandLinks - _
-                 e.Graphics.MeasureString(H5PKonst.HTextUeb1, FontTitelFett, Nothing, StringFormat.GenericTypographic).Width) \ 2
+                 e.Graphics.MeasureString(H5PKonst.HTextUeb1, FontTitelFett, 0, StringFormat.GenericTypographic).Width) \ 2
 
             ' Keeps the title's start in XPos1, because XPos is moved to the date column straight
             ' after. The underline drawn later needs this start.
@@ -100,7 +100,7 @@ Partial Friend Class H5PObj1
 
             ' The same measurement as in the centring step, with GenericTypographic, so the
             ' underline is exactly as wide as the drawn title without extra padding.
-            H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, FontTitelFett, Nothing, StringFormat.GenericTypographic).Width
+            H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, FontTitelFett, 0, StringFormat.GenericTypographic).Width
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' The underline starts at the title's start and is exactly as long as the measured
             ' title width.

@@ -299,10 +299,10 @@ Partial Class H5PSaldoaO
             H5PKonst.HColTextGes = ListViewAnzeige.Columns(e.Column).Text ' in .Text wird Name geändert 
 7:
             ' Teilt den Namen aus der akt. Spalte in Text und Pfeil auf, ggeb.falls wird der Pfeil genutzt
-            H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+            H5PKonst.HColTextOhneSortPfeil = VB.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 8:
             ' Rechts-Zeichen im HColZeichenRechts, das den Sorter bedient
-            H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+            H5PKonst.HColZeichenRechts = VB.Right(H5PKonst.HColTextGes, 1)
             ' 28.01.13 vor der Sortierung den "zuvor" geklickten Namen bef.
 100:
             ' Only column 1 sorts. A click on any other column leaves at once, so its header and
@@ -352,11 +352,11 @@ Partial Class H5PSaldoaO
                 H5PKonst.HSortSpalte1 = ListViewAnzeige.Columns(H5PKonst.Z1).Text ' Spaltenname
                 ' Z1, HSortSpalte1 and HSortSpalte2 are shared fields in H5PKonst, not locals. Any
                 ' other code using them is overwritten by this loop.
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1) ' Spaltenname abzgl. Sort-Pfeil
+                H5PKonst.HSortSpalte2 = VB.Right(H5PKonst.HSortSpalte1, 1) ' Spaltenname abzgl. Sort-Pfeil
                 ' Problem hier nach Umformung der Schleife 28.01.13 :
                 If H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAuf Or H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAb Then
                     ' Pfeil ist vorhanden, diesen abschneiden und mit Text ersetzen
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = VB.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ' geänderten Spaltenname wieder lesen
                     ListViewAnzeige.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If

@@ -111,7 +111,7 @@ Partial Friend Class H5PSaldogO
 
                 ' The start date is one month after HObjlNKAbr. Both start pickers are then
                 ' disabled, so the user can only move the end date.
-                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 1, HObjlNKAbr)
+                HDateHilfTTMMJJJJ = DateAdd(DateInterval.Month, 1, CDate(HObjlNKAbr))
                 DTPSaldogOAlleVon.Value = HDateHilfTTMMJJJJ
                 ' Only the last seven characters of the day's date are converted, so for a
                 ' TT.MM.JJJJ value the day is dropped and the month and year remain.

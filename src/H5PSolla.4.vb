@@ -193,10 +193,10 @@ ERRORHandler:
 7:      'HColTextOhneSortPfeil= letzte Spalten-Überschrift ohne Arrow Up - Down 
         ' The last header character is the direction marker. The shortened text is used only in
         ' the arrow cases, while a header without an arrow keeps its full text under Case Else.
-        H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+        H5PKonst.HColTextOhneSortPfeil = VB.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 
 8:      'Nur Arrow UP oder Arrow Down feststellen
-        H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+        H5PKonst.HColZeichenRechts = VB.Right(H5PKonst.HColTextGes, 1)
 
         'Spaltennummer für Sortierung
 10:
@@ -366,11 +366,11 @@ ERRORHandler:
         ' just one column shows a direction. Reversing this order would strip the arrow just set.
         For H5PKonst.Z1 = 0 To Me.ListViewObjNr.Columns.Count() - 1
             H5PKonst.HSortSpalte1 = Me.ListViewObjNr.Columns(H5PKonst.Z1).Text
-            H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+            H5PKonst.HSortSpalte2 = VB.Right(H5PKonst.HSortSpalte1, 1)
 
             If H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAuf Or _
                 H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAb Then
-                H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                H5PKonst.HSortSpalte1 = VB.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                 Me.ListViewObjNr.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
             End If
 
@@ -540,7 +540,7 @@ ERRORHandler:
                     HZwString1 = H5PKonst.HZalText1 & H5PKonst.HZalText2 & H5PKonst.HZalText3
 
                     ' '==== Satz verarbeiten ? =================================================
-                    If Asc(Left(HZwString1, 1)) < 32 Then
+                    If Asc(VB.Left(HZwString1, 1)) < 32 Then
                         'Sätze mit Steuerzeichen am Anfang nicht verarbeiten
                         H5PKonst.HBuTextSp = False
                     ElseIf HZwString1 = Space(45) Then
@@ -556,7 +556,7 @@ ERRORHandler:
                             ' first one in file order is kept.
                             HZwString2 = LVItemBuTexte.SubItems(0).Text
 
-                            If Asc(Left(HZwString2, 1)) < 32 Then
+                            If Asc(VB.Left(HZwString2, 1)) < 32 Then
                                 H5PKonst.HBuTextSp = False
                             ElseIf HZwString2 = Space(45) Then
                                 H5PKonst.HBuTextSp = False

@@ -241,8 +241,8 @@ FehlerZeile:
         End If
 
 6:      HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:      HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:      HColZeichenRechts = Right(HColTextGes, 1)
+7:      HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:      HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:     Select Case e.Column
             ' Sortierung prüfen und umstellen --- Gegenstück am Anfang der RoutineSort() beachten !!
@@ -306,9 +306,9 @@ FehlerZeile:
             ' Strip the arrow from every caption, including the clicked one. The clicked caption
             ' then receives HColTextGes, so afterwards only that column shows an arrow.
             HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-            HSortSpalte2 = Right(HSortSpalte1, 1)
+            HSortSpalte2 = VB.Right(HSortSpalte1, 1)
             If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                 ListViewObjNr.Columns(Z1).Text = HSortSpalte1
             End If
         Next Z1

@@ -18,7 +18,7 @@ Partial Friend Class H5PSollm
                 ' Booking texts are split into three fields of 15 characters each. For example, a
                 ' 40-character text gives characters 1–15, 16–30 and 31–40. Anything past
                 ' character 45 is not shown in any field.
-                TxtSollmText1.Text = Left(HText1, 15)
+                TxtSollmText1.Text = VB.Left(HText1, 15)
                 ' Mid with a start position past the end of the text returns an empty string, so
                 ' short texts leave the second and third fields empty instead of failing.
                 TxtSollmText2.Text = Mid(HText1, 16, 15)

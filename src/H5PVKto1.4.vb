@@ -214,8 +214,8 @@ Partial Class H5PVKto1
             End If
 
             HColTextGes = ListViewVKtoNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:         Select Case e.Column
                 Case 1
@@ -337,9 +337,9 @@ Partial Class H5PVKto1
 
 20:         For Z1 = 0 To ListViewVKtoNr.Columns.Count - 1
                 HSortSpalte1 = ListViewVKtoNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewVKtoNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

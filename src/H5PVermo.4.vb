@@ -71,8 +71,8 @@ Partial Friend Class H5PVermo
                 ListViewObjNr.BringToFront()
             End If
 6:          HColTextGes = ListViewObjNr.Columns(e.Column).Text
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 10:         Select Case e.Column
                 ' The last header character is the current arrow. HPfeilSortAuf switches to the
                 ' second key and shows HPfeilSortAb. HPfeilSortAb or no arrow gives the first key
@@ -194,10 +194,10 @@ Partial Friend Class H5PVermo
                 ' Strips the arrow from every header, including the clicked one, so after the next
                 ' step only one header shows an arrow.
                 HSortSpalte1 = ListViewObjNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf _
                 Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewObjNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next
@@ -268,11 +268,11 @@ Partial Friend Class H5PVermo
                     Cursor = Cursors.Default
                     Exit Sub
                 End If
-150:            HText1 = DateAdd(DateInterval.Year, -1, HTagesDatumTTMMJJJJ)
+150:            HText1 = DateAdd(DateInterval.Year, -1, CDate(HTagesDatumTTMMJJJJ))
                 ' The four rightmost characters of the date text must be the year. This and the
                 ' CDate below assume a day-first format, so the end date becomes 31 December of
                 ' the year before HTagesDatumTTMMJJJJ.
-                HText1 = Right(HText1, 4)
+                HText1 = VB.Right(HText1, 4)
                 HText1 = "31.12." & HText1
                 DTPVermoDatumBis.Value = CDate(HText1)
 

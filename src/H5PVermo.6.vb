@@ -20,9 +20,9 @@ Partial Class H5PVermo
 
 6:          H5PKonst.HColTextGes = ListViewBanken.Columns(e.Column).Text
 
-7:          H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+7:          H5PKonst.HColTextOhneSortPfeil = VB.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 
-8:          H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+8:          H5PKonst.HColZeichenRechts = VB.Right(H5PKonst.HColTextGes, 1)
 
 10:         Select Case e.Column
 
@@ -133,11 +133,11 @@ Partial Class H5PVermo
                 ' clicked header gets its new text only after this loop; setting it earlier would
                 ' strip the new arrow again.
                 H5PKonst.HSortSpalte1 = ListViewBanken.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = VB.Right(H5PKonst.HSortSpalte1, 1)
                 ' Only a trailing HPfeilSortAuf or HPfeilSortAb is removed. Headers ending in any
                 ' other character keep their full text.
                 If H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAuf Or H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAb Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = VB.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewBanken.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next H5PKonst.Z1
@@ -167,9 +167,9 @@ Partial Class H5PVermo
         Try
 6:          H5PKonst.HColTextGes = ListViewGuthaben.Columns(e.Column).Text
 
-7:          H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+7:          H5PKonst.HColTextOhneSortPfeil = VB.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 
-8:          H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+8:          H5PKonst.HColZeichenRechts = VB.Right(H5PKonst.HColTextGes, 1)
 
 100:        Select Case e.Column
 
@@ -296,9 +296,9 @@ Partial Class H5PVermo
                 ' As in the bank list, the arrows are cleared before the clicked header is
                 ' written.
                 H5PKonst.HSortSpalte1 = ListViewGuthaben.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = VB.Right(H5PKonst.HSortSpalte1, 1)
                 If H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAuf Or H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAb Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = VB.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewGuthaben.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next H5PKonst.Z1
@@ -323,9 +323,9 @@ Partial Class H5PVermo
         Try
 6:          H5PKonst.HColTextGes = ListViewRueckstaende.Columns(e.Column).Text
 
-7:          H5PKonst.HColTextOhneSortPfeil = Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
+7:          H5PKonst.HColTextOhneSortPfeil = VB.Left(H5PKonst.HColTextGes, Len(H5PKonst.HColTextGes) - 1)
 
-8:          H5PKonst.HColZeichenRechts = Right(H5PKonst.HColTextGes, 1)
+8:          H5PKonst.HColZeichenRechts = VB.Right(H5PKonst.HColTextGes, 1)
 
 100:        Select Case e.Column
 
@@ -445,9 +445,9 @@ Partial Class H5PVermo
 
 1600:       For H5PKonst.Z1 = 0 To ListViewRueckstaende.Columns.Count - 1
                 H5PKonst.HSortSpalte1 = ListViewRueckstaende.Columns(H5PKonst.Z1).Text
-                H5PKonst.HSortSpalte2 = Right(H5PKonst.HSortSpalte1, 1)
+                H5PKonst.HSortSpalte2 = VB.Right(H5PKonst.HSortSpalte1, 1)
                 If H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAuf Or H5PKonst.HSortSpalte2 = H5PKonst.HPfeilSortAb Then
-                    H5PKonst.HSortSpalte1 = Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
+                    H5PKonst.HSortSpalte1 = VB.Left(H5PKonst.HSortSpalte1, Len(H5PKonst.HSortSpalte1) - 1)
                     ListViewRueckstaende.Columns(H5PKonst.Z1).Text = H5PKonst.HSortSpalte1
                 End If
             Next H5PKonst.Z1

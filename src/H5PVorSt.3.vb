@@ -390,31 +390,31 @@ Fehler:
         LVItemAnzeige = ListViewAnzeige.Items.Add(HZwZalDatSortAuf) 'Jan11 34 Datum oder Text bzw. Zahlung im Positionstext
         ' Each empty subitem keeps a column slot, so every value stays under its header;
         ' adding or dropping one shifts all later columns.
-        LVItemAnzeige.SubItems.Add(Nothing) '34 Pos.-Text 1 Text
+        LVItemAnzeige.SubItems.Add(vbNullString) '34 Pos.-Text 1 Text
         LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAuf) '37 Monat im Auszug
-        LVItemAnzeige.SubItems.Add(Nothing) '37 Monat im Auszug
+        LVItemAnzeige.SubItems.Add(vbNullString) '37 Monat im Auszug
         LVItemAnzeige.SubItems.Add(HZalText2oder3) 'Jan11 59 Zahlungstext
         ' The shared sort-amount field is set before each SubSortBetrAuf call, and
         ' HSortBetrAusgabeStr is read straight after, before the next call overwrites it.
         H5PKonst.HSortBetrAuf = HIlf2
         SubSortBetrAuf(HSortBetrAuf)
         LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) '40 Hilfstext f. Zahlungsbetrag 
-        LVItemAnzeige.SubItems.Add(Nothing) '40 Hilfstext f. Zahlungsbetrag 
-        LVItemAnzeige.SubItems.Add(Nothing) '40 Hilfstext f. Zahlungsbetrag 
-        LVItemAnzeige.SubItems.Add(Nothing) '40 Hilfstext f. Zahlungsbetrag 
+        LVItemAnzeige.SubItems.Add(vbNullString) '40 Hilfstext f. Zahlungsbetrag 
+        LVItemAnzeige.SubItems.Add(vbNullString) '40 Hilfstext f. Zahlungsbetrag 
+        LVItemAnzeige.SubItems.Add(vbNullString) '40 Hilfstext f. Zahlungsbetrag 
         H5PKonst.HSortBetrAuf = HZalAusVSt
         SubSortBetrAuf(HSortBetrAuf)
         LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) '40 Hilfstext f. Zahlungsbetrag 
-        LVItemAnzeige.SubItems.Add(Nothing) '43 für Aussteller der Rech.
+        LVItemAnzeige.SubItems.Add(vbNullString) '43 für Aussteller der Rech.
         LVItemAnzeige.SubItems.Add(HZwSortEndeString) '46 Empfänger/Absender
-        LVItemAnzeige.SubItems.Add(Nothing) '46 Empfänger/Absender
+        LVItemAnzeige.SubItems.Add(vbNullString) '46 Empfänger/Absender
         LVItemAnzeige.SubItems.Add(HGewBkIBAN) 'Jan11 Empfänger/Absender-IBAN
-        LVItemAnzeige.SubItems.Add(Nothing) 'Jan11 Empfänger/Absender-IBAN
+        LVItemAnzeige.SubItems.Add(vbNullString) 'Jan11 Empfänger/Absender-IBAN
         HFunAnz1 = HZalVKtoNr
         LVItemAnzeige.SubItems.Add(FunAnz3N(HFunAnz1)) '92 Kontonr.
-        LVItemAnzeige.SubItems.Add(Nothing) '92 Kontonr.
+        LVItemAnzeige.SubItems.Add(vbNullString) '92 Kontonr.
         LVItemAnzeige.SubItems.Add(TVKtoKurz(HZalVKtoNr)) 'Jan11 98 Konto-Kurzbez.
-        LVItemAnzeige.SubItems.Add(Nothing) 'Jan11 98 Konto-Kurzbez.
+        LVItemAnzeige.SubItems.Add(vbNullString) 'Jan11 98 Konto-Kurzbez.
         LVItemAnzeige.SubItems.Add(HZalText1) 'Jan11 9 Zahlungstext
         LVItemAnzeige.SubItems.Add(HZwZalDatSortAb) 'Jan11 10 Datum oder Text
         LVItemAnzeige.SubItems.Add(HZwZalAbMoSortAb) 'Jan11 13 Monat im Auszug
@@ -426,11 +426,11 @@ Fehler:
         H5PKonst.HSortBetrAb = HIlf2
         SubSortBetrAb(HSortBetrAb)
         LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) '16
-        LVItemAnzeige.SubItems.Add(Nothing) '17
+        LVItemAnzeige.SubItems.Add(vbNullString) '17
         H5PKonst.HSortBetrAb = HZalAusVSt
         SubSortBetrAb(HSortBetrAb)
         LVItemAnzeige.SubItems.Add(HSortBetrAusgabeStr) 'Jan11 19(18) Hilfstext für Zahlungsbetrag
-        LVItemAnzeige.SubItems.Add(Nothing) 'Jan11 20(19) 
+        LVItemAnzeige.SubItems.Add(vbNullString) 'Jan11 20(19) 
         LVItemAnzeige.SubItems.Add(HZwIBANSortAb) 'Jan11 Empfänger/Absender-IBAN
         ' Subtracting from 100 reverses the order of account numbers up to 100: account 7
         ' gives 93 and account 12 gives 88, so sorting this column ascending lists accounts in
@@ -442,7 +442,7 @@ Fehler:
         LVItemAnzeige.SubItems.Add(HSortAlphaFeldAbAusgabe) '22 Selektierkriterium
         ' The last subitem is empty, so the deletion routine finds no record number for this
         ' row and never deletes it.
-        LVItemAnzeige.SubItems.Add(Nothing) 'Jan11 
+        LVItemAnzeige.SubItems.Add(vbNullString) 'Jan11 
 
         Exit Sub
 Fehler:

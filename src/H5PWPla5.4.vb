@@ -148,8 +148,8 @@ Partial Friend Class H5PWPla5
 220:        For H5PKonst.Z1 = 2 To ListViewEhtNr.Columns.Count - 1
                 ' Any other header ending in the arrow has that one character removed.
                 H5PKonst.HText1 = ListViewEhtNr.Columns(H5PKonst.Z1).Text '11.04.08
-                If Right(H5PKonst.HText1, 1) = H5PKonst.HPfeilSortAuf Then '11.04.08
-                    H5PKonst.HText1 = Left(H5PKonst.HText1, Len(H5PKonst.HText1) - 1) : ListViewEhtNr.Columns(H5PKonst.Z1).Text = H5PKonst.HText1 '11.04.08
+                If VB.Right(H5PKonst.HText1, 1) = H5PKonst.HPfeilSortAuf Then '11.04.08
+                    H5PKonst.HText1 = VB.Left(H5PKonst.HText1, Len(H5PKonst.HText1) - 1) : ListViewEhtNr.Columns(H5PKonst.Z1).Text = H5PKonst.HText1 '11.04.08
                 End If '11.04.08
             Next H5PKonst.Z1
 

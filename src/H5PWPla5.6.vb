@@ -233,9 +233,9 @@ Partial Friend Class H5PWPla5
             LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
             ' Empty cells keep the total in the last column, under the amounts from
             ' SubWPla5Einzelzeile.
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
             'öpla UmSteBtr Su Krpe Spe. Su
             HNumD = HWSu1
             LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
@@ -246,7 +246,7 @@ Partial Friend Class H5PWPla5
 
             'Gemeinschaftslasten Zwischentexte Leerzeilen
             For Z4 = 1 To ListViewWPla.Columns.Count - 1
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
             Next Z4
 
             '3. Hinweiszeile Text Monatliches Hausgeld ..
@@ -266,13 +266,13 @@ Partial Friend Class H5PWPla5
             LVItemWPla.BackColor = Color.Gainsboro
             LVItemWPla.ForeColor = Color.Black
             'öpla vorf
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
             'öpla neuf
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
 
             ' Hilf2 adds up the instalments shown below for the "Hausgeld EUR" total row.
             Hilf2 = 0
@@ -310,11 +310,11 @@ Partial Friend Class H5PWPla5
             LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
             'öpla Spalte aktuelles Hausgeld ist noch frei und wird vom Hausbesorger veändert
             Hilf2 += HWNkHzjE
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
             ' The new amounts go into columns 11 to 15 of the current unit's row, and
             ' SubWPla5AbschlaegeSpeichern reads them back from there. LVItemEhtNr must point to
             ' that unit's row at this point.
@@ -341,11 +341,11 @@ Partial Friend Class H5PWPla5
                 LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 'öpla Spalte aktuelles Hausgeld ist noch frei und wird vom Hausbesorger veändert
                 Hilf2 += HWRueck1jE
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
 
                 LVItemEhtNr.SubItems(12).Text = HWRueck1jE.ToString
             End If
@@ -368,11 +368,11 @@ Partial Friend Class H5PWPla5
                 LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 'öpla Spalte aktuelles Hausgeld ist noch frei und wird vom Hausbesorger veändert
                 Hilf2 += HWRueck2jE
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
 
                 LVItemEhtNr.SubItems(13).Text = HWRueck2jE.ToString
             End If
@@ -395,11 +395,11 @@ Partial Friend Class H5PWPla5
                 LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 'öpla Spalte aktuelles Hausgeld ist noch frei und wird vom Hausbesorger veändert
                 Hilf2 += HWRueck3jE
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
 
                 LVItemEhtNr.SubItems(14).Text = HWRueck3jE.ToString
 
@@ -423,11 +423,11 @@ Partial Friend Class H5PWPla5
                 LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 'öpla Spalte aktuelles Hausgeld ist noch frei und wird vom Hausbesorger veändert
                 Hilf2 += HWRueck4jE
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
 
                 LVItemEhtNr.SubItems(15).Text = HWRueck4jE.ToString
 
@@ -441,11 +441,11 @@ Partial Friend Class H5PWPla5
             HNumD = Hilf2
             LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
             'öpla neuf
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
 
             SubWPla5AbschlussEMZahlung()
         Catch ex As Exception

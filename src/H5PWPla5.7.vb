@@ -27,9 +27,9 @@ Partial Class H5PWPla5
             End If
             HNumD = HSuAlt : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
             HNumD = HSuNeu : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
             HNumD = HWSu1 : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
 
 
@@ -49,11 +49,11 @@ Partial Class H5PWPla5
 210:
                 HNumD = HEhtMUmlAusf
                 LVItemWPla = ListViewWPla.Items.Add("Umlageausfallwagnis " & FunNumDru22(HNumD) & "%")
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
                 HNumD = Hilf1 : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 ' The surcharge is added before the second sum row and the advance calculation, so
                 ' both include it.
@@ -65,17 +65,17 @@ Partial Class H5PWPla5
                 LVItemWPla.ForeColor = Color.Black
                 HNumD = HSuAlt : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
                 HNumD = HSuNeu : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
+                LVItemWPla.SubItems.Add(vbNullString)
                 HNumD = HWSu1 : LVItemWPla.SubItems.Add(FunNumDru72(HNumD))
             End If
 
 
 300:
-            LVItemWPla = ListViewWPla.Items.Add(Nothing)
+            LVItemWPla = ListViewWPla.Items.Add(vbNullString)
             For Z4 = 1 To ListViewWPla.Columns.Count - 1
-                LVItemWPla.SubItems.Add(Nothing)
+                LVItemWPla.SubItems.Add(vbNullString)
             Next
 
 350:
@@ -103,12 +103,12 @@ Partial Class H5PWPla5
             HNumD = Hilf1 : HText3 = HText3 & FunNumDru72(HNumD)
 400:
             LVItemWPla = ListViewWPla.Items.Add(HText3)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
-            LVItemWPla.SubItems.Add(Nothing)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
+            LVItemWPla.SubItems.Add(vbNullString)
 
             ' SubWPla5ZusAusUndEin reads this cell back as the WP-Umlagen payment and scales it by
             ' the period count. LVItemEhtNr must already point to this tenant's row, and the text
@@ -154,26 +154,26 @@ Partial Class H5PWPla5
                 ' Every row gets one empty subitem per remaining column so all rows have the same
                 ' cell count.
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
                 HText1 = HGewBkBez
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
                 HText1 = "IBAN " & HGewBkIBAN & Space(4)
                 HText1 = HText1 & "BIC " & HGewBkBIC
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
                 LVItemWPla = ListViewWPla.Items.Add("Kontoinhaber: " & HGewBkKtoInh)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
-                LVItemWPla = ListViewWPla.Items.Add(Nothing)
+                LVItemWPla = ListViewWPla.Items.Add(vbNullString)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
             End If
 
@@ -182,31 +182,31 @@ Partial Class H5PWPla5
                 HText1 = "Der Lastschrifteinzug erfolgt vom Konto: "
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
 
                 HText1 = Trim(HEhtLastBkBez)
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
 
                 HText1 = "IBAN " & HEhtLastBkIBAN & Space(4)
                 HText1 = HText1 & "BIC " & HEhtLastBkBIC
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
 
                 HText1 = "Kontoinhaber: " & HEhtLastBkInh
                 LVItemWPla = ListViewWPla.Items.Add(HText1)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
 
-                LVItemWPla = ListViewWPla.Items.Add(Nothing)
+                LVItemWPla = ListViewWPla.Items.Add(vbNullString)
                 For Z1 = 1 To ListViewWPla.Columns.Count - 1
-                    LVItemWPla.SubItems.Add(Nothing)
+                    LVItemWPla.SubItems.Add(vbNullString)
                 Next
             End If
 
@@ -268,12 +268,12 @@ Partial Class H5PWPla5
                     Hilf1 = TVKtoWPla(Z1)
                     If Hilf1 = 0 Then
                     Else
-                        LVItemZus = ListViewZus.Items.Add(Nothing)
+                        LVItemZus = ListViewZus.Items.Add(vbNullString)
                         HFunAnz1 = Z1 : LVItemZus.SubItems.Add(FunAnz2N(HFunAnz1))
                         LVItemZus.SubItems.Add(TVKtoKurz(Z1))
                         HNumD = Hilf1 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                         HSu1 = HSu1 + Hilf1
-                        LVItemZus.SubItems.Add(Nothing)
+                        LVItemZus.SubItems.Add(vbNullString)
                     End If
                 End If
             Next
@@ -282,67 +282,67 @@ Partial Class H5PWPla5
             ' only when it is nonzero.
             If HObjEM = "E" Then
                 If HWPla4RueckSu1 <> 0 Then
-                    LVItemZus = ListViewZus.Items.Add(Nothing)
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus = ListViewZus.Items.Add(vbNullString)
+                    LVItemZus.SubItems.Add(vbNullString)
                     LVItemZus.SubItems.Add(HObjRueckBez1)
                     HNumD = HWPla4RueckSu1 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                     HSu1 = HSu1 + HWPla4RueckSu1
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus.SubItems.Add(vbNullString)
                 End If
                 If HWPla4RueckSu2 <> 0 Then
-                    LVItemZus = ListViewZus.Items.Add(Nothing)
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus = ListViewZus.Items.Add(vbNullString)
+                    LVItemZus.SubItems.Add(vbNullString)
                     LVItemZus.SubItems.Add(HObjRueckBez2)
                     HNumD = HWPla4RueckSu2 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                     HSu1 = HSu1 + HWPla4RueckSu2
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus.SubItems.Add(vbNullString)
                 End If
                 If HWPla4RueckSu3 <> 0 Then
-                    LVItemZus = ListViewZus.Items.Add(Nothing)
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus = ListViewZus.Items.Add(vbNullString)
+                    LVItemZus.SubItems.Add(vbNullString)
                     LVItemZus.SubItems.Add(HObjRueckBez3)
                     HNumD = HWPla4RueckSu3 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                     HSu1 = HSu1 + HWPla4RueckSu3
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus.SubItems.Add(vbNullString)
                 End If
                 If HWPla4RueckSu4 <> 0 Then
-                    LVItemZus = ListViewZus.Items.Add(Nothing)
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus = ListViewZus.Items.Add(vbNullString)
+                    LVItemZus.SubItems.Add(vbNullString)
                     LVItemZus.SubItems.Add(HObjRueckBez4)
                     HNumD = HWPla4RueckSu4 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                     HSu1 = HSu1 + HWPla4RueckSu4
-                    LVItemZus.SubItems.Add(Nothing)
+                    LVItemZus.SubItems.Add(vbNullString)
                 End If
             End If
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.BackColor = Color.Gainsboro
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Summe EUR")
             HNumD = HSu1 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             For Z4 = 1 To ListViewZus.Columns.Count - 1
-                LVItemZus.SubItems.Add(Nothing)
+                LVItemZus.SubItems.Add(vbNullString)
             Next
 
 140:
             ' Hilf4 collects all tenant payments, and Hilf1 holds one row's payment at a time.
             Hilf4 = 0
             Hilf1 = 0
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.BackColor = Color.LightGray
             LVItemZus.SubItems.Add("Einzahlungen")
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
 160:
             ' This loop leaves LVItemEhtNr on the last row of ListViewEhtNr.
             For IndEhtAnf = 0 To ListViewEhtNr.Items.Count - 1 Step 1
                 LVItemEhtNr = ListViewEhtNr.Items(IndEhtAnf)
-                LVItemZus = ListViewZus.Items.Add(Nothing)
+                LVItemZus = ListViewZus.Items.Add(vbNullString)
                 HText1 = LVItemEhtNr.SubItems(1).Text
                 LVItemZus.SubItems.Add(HText1)
                 HText1 = LVItemEhtNr.SubItems(4).Text
@@ -388,45 +388,45 @@ Partial Class H5PWPla5
 
                 HNumD = Hilf1 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
                 Hilf4 = Hilf4 + Hilf1
-                LVItemZus.SubItems.Add(Nothing)
+                LVItemZus.SubItems.Add(vbNullString)
 
             Next
 
 
 250:
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.BackColor = Color.Gainsboro
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             LVItemZus.SubItems.Add("Summe EUR")
             HNumD = Hilf4 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             For Z4 = 1 To ListViewZus.Columns.Count - 1
-                LVItemZus.SubItems.Add(Nothing)
+                LVItemZus.SubItems.Add(vbNullString)
             Next
 
 260:
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.BackColor = Color.LightGray
             LVItemZus.SubItems.Add("Zusammenstellung")
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
+            LVItemZus.SubItems.Add(vbNullString)
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.SubItems.Add("alle Ausgaben")
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             HNumD = HSu1 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.SubItems.Add("alle Einzahlungen")
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             HNumD = Hilf4 : LVItemZus.SubItems.Add(FunNumDru72(HNumD))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
 
-            LVItemZus = ListViewZus.Items.Add(Nothing)
+            LVItemZus = ListViewZus.Items.Add(vbNullString)
             LVItemZus.BackColor = Color.Gainsboro
             ' Equal totals show "Unterdeckung" with an amount of 0.
             If Hilf4 > HSu1 Then
@@ -435,13 +435,13 @@ Partial Class H5PWPla5
                 HText1 = "Unterdeckung"
             End If
             LVItemZus.SubItems.Add(HText1)
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
             ' The shown amount is payments minus expenses: positive for over-coverage, negative
             ' for under-coverage. Example: 1260 - 1259.25 = 0.75.
             HNumD = HSu1 - Hilf4
             HNumD = HNumD * -1
             LVItemZus.SubItems.Add(FunNumDru72(HNumD))
-            LVItemZus.SubItems.Add(Nothing)
+            LVItemZus.SubItems.Add(vbNullString)
 
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name _

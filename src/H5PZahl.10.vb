@@ -305,9 +305,9 @@ Partial Class H5PZahl
             ' the program.
             HColTextGes = ListViewVKtoNr.Columns(e.Column).Text
 
-7:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+7:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-8:          HColZeichenRechts = Right(HColTextGes, 1)
+8:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 10:         Select Case e.Column
                 ' Each column follows the cycle: no arrow to ascending, ascending to descending,
@@ -419,9 +419,9 @@ Partial Class H5PZahl
                 ' This loop also strips the clicked column's old arrow. Its new text is written
                 ' only after the loop, so that arrow survives.
                 HSortSpalte1 = ListViewVKtoNr.Columns(Z1).Text
-                HSortSpalte2 = Right(HSortSpalte1, 1)
+                HSortSpalte2 = VB.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Left(HSortSpalte1, Len(HSortSpalte1) - 1)
+                    HSortSpalte1 = VB.Left(HSortSpalte1, Len(HSortSpalte1) - 1)
                     ListViewVKtoNr.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

@@ -118,7 +118,7 @@ Partial Friend Class H5PZahl
 			' Bookings are allowed from the day after the last settlement date. If the settlement
 			' ends on a month's last day, the first of the next month passes, because the check
 			' below is a strict less-than.
-			HDateHilfTTMMJJJJ = DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, HObjlNKAbr)
+			HDateHilfTTMMJJJJ = DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(HObjlNKAbr))
 			If HEingabeAbMoDate < HDateHilfTTMMJJJJ Then ' Aufpassen wegen Datums-Satz + 1 Tag !!!
 				HText1 = "Abrechnungsmonat nicht zugelassen! "
 				' Mode W reports owner and tenant flats separately. Modes U, E, K, A and O each

@@ -146,7 +146,7 @@ Partial Friend Class H5PZahl
 330:                If HZalSKZ = "ZAL61" Or HZalSKZ = "ZAL62" Then
                         HBuTextSp = True
                         HZwString1 = HZalText1 & HZalText2 & HZalText3
-340:                    If Asc(Left(HZwString1, 1)) < 32 Then   '.......................Leerzeichen o. NullString
+340:                    If Asc(VB.Left(HZwString1, 1)) < 32 Then   '.......................Leerzeichen o. NullString
                             HBuTextSp = False
                         Else
 350:                        If HZwString1 = Space(45) Then '.......................Leerzeichen o. NullString
@@ -155,7 +155,7 @@ Partial Friend Class H5PZahl
 360:                            For IndBuTexte = 0 To CShort(ListViewBuTexte.Items.Count - 1)
                                     LVItemBuTexte = ListViewBuTexte.Items.Item(IndBuTexte)
                                     HZwString2 = LVItemBuTexte.SubItems(0).Text
-                                    If Asc(Left(HZwString2, 1)) < 32 Then   '.......................Leerzeichen o. NullString
+                                    If Asc(VB.Left(HZwString2, 1)) < 32 Then   '.......................Leerzeichen o. NullString
                                         HBuTextSp = False
                                     Else
 370:                                    If HZwString2 = Space(45) Then '.......................Leerzeichen o. NullString
@@ -304,9 +304,9 @@ Partial Friend Class H5PZahl
 
 3:          HColTextGes = ListViewBuTexte.Columns(HMarkierteSpalte).Text
 
-4:          HColTextOhneSortPfeil = Left(HColTextGes, Len(HColTextGes) - 1)
+4:          HColTextOhneSortPfeil = VB.Left(HColTextGes, Len(HColTextGes) - 1)
 
-5:          HColZeichenRechts = Right(HColTextGes, 1)
+5:          HColZeichenRechts = VB.Right(HColTextGes, 1)
 
 
 12:         Select Case HColZeichenRechts   '............................................Sort-Pfeil heruntersetzen
@@ -380,7 +380,7 @@ Partial Friend Class H5PZahl
                 FileClose(DNr6Eht)
 
                 If HEhtSKZ = "EHT61" Then
-170:                LVItemEhtNr = ListViewEhtNr.Items.Add(Nothing)
+170:                LVItemEhtNr = ListViewEhtNr.Items.Add(vbNullString)
                     HFunAnz1 = HEhtNr1
                     HFunAnz2 = HEhtNr2
                     LVItemEhtNr.SubItems.Add(FunAnzEhtNr12(HFunAnz1, HFunAnz2))
