@@ -7,7 +7,7 @@ Partial Friend Class H5PTestdatenCopy
 	''' <summary>
 	''' Must end with a backslash, since file names are appended directly.
 	''' </summary>
-	Private Haus6DatenTestLw As String = "C:\ProgramData\HAUS6DatenTest\"
+	Private Haus6DatenTestLw As String = Environ("ProgramData") & "\HAUS6DatenTest\"
 	Dim HFileInfo As IO.FileInfo
 	Dim HDirectoryInfo As IO.DirectoryInfo
 	Dim LVItemEchtObjNr As ListViewItem

@@ -34,6 +34,7 @@ Partial Friend Class Haus6Start
             ' Z1 is only a match counter for the OS check. The four prefixes exclude each other,
             ' so it ends as 0 or 1.
             H5PKonst.Z1 = 0
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then H5PKonst.Z1 = 1
 
             ' This is a prefix test on OSFullName. "Microsoft Windows 8" also matches 8.1. Windows
             ' 10 and 11 need 20 characters so that the two digits are compared.
@@ -372,7 +373,7 @@ Partial Friend Class Haus6Start
             '----------------------
 135:
             '----------------------
-            H5PKonst.Haus6DatenLw = "C:\ProgramData\"
+            H5PKonst.Haus6DatenLw = Environ("ProgramData") & "\"
 
             ' The constant fixes the edition to "T". Only the "T" branches in the Select Case
             ' blocks below, and in the default manager name, are taken. The data folder becomes
