@@ -8,6 +8,8 @@ Friend Module Program
     Private Worker As Thread
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Queue(Of MsgBoxResult)
+    ' Sets a colour, font or file dialog's choice while it is open; the dialog is then confirmed.
+    Public OnDialog As Action(Of Form)
     Private WithEvents Watch As System.Windows.Forms.Timer
 
     ' Starts the program's own start window on a fresh data folder and leaves it open.
@@ -18,14 +20,22 @@ Friend Module Program
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             f.Dispose()
         Next
-        FileClose()
+        CloseFiles()
         Messages.Clear()
         Answers.Clear()
+        OnDialog = Nothing
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
         Application.DoEvents()
         Return s
     End Function
+
+    ' FileClose() as the program calls it: the Visual Basic run time keeps the file numbers of each
+    ' assembly apart, so a FileClose written in the tests would not close the program's files.
+    Public Sub CloseFiles()
+        GetType(FileSystem).GetMethod("CloseAllFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static,
+            Nothing, {GetType(Reflection.Assembly)}, Nothing).Invoke(Nothing, {GetType(Haus6Start).Assembly})
+    End Sub
 
     Public Sub Run(body As Action)
         If Worker Is Nothing Then
@@ -66,6 +76,9 @@ Friend Module Program
                 Console.Error.WriteLine("MsgBox: " & Messages(Messages.Count - 1))
                 Dim answer = If(Answers.Count > 0, Answers.Dequeue(), MsgBoxResult.Ok)
                 f.DialogResult = CType(answer, DialogResult)
+            ElseIf f.Modal AndAlso OnDialog IsNot Nothing AndAlso f.GetType().Namespace = "System.Windows.Forms" Then
+                OnDialog(f)
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub

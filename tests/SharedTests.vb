@@ -1,0 +1,70 @@
+Public Class SharedTests
+    Private Shared Function Forms() As Global.HAUS6Test.My.MyProject.MyForms
+        Return Global.HAUS6Test.My.MyProject.Forms
+    End Function
+
+    <Fact>
+    Public Sub AnsichtBackColorAndFieldFontAreSavedAndShown()
+        Run(Sub()
+                Dim s = Start()
+                OnDialog = Sub(f) Forms.H5PComDia1.ColorDialog1.Color = Color.FromArgb(10, 20, 30)
+                s.MnuAnsichtBsBackColor.PerformClick()
+                Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), s.BackColor.ToArgb())
+                OnDialog = Sub(f) Forms.H5PComDia1.FontDialog1.Font = New Font("Courier New", 12, FontStyle.Italic)
+                s.MnuAnsichtBsFontFelder.PerformClick()
+                Assert.Equal(12.0F, s.ListViewObjNr.Font.Size)
+                Assert.True(s.ListViewObjNr.Font.Italic)
+                ' read back from the system record, as the next start does
+                SubSys6Open()
+                SubSys6GetH()
+                CloseFiles()
+                Assert.Equal(30, HSysBsBackColorB)
+                Assert.Equal(12.0F, HSysBsFontSizeFelder)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FlatRecordReadsBackWhatWasWritten()
+        Run(Sub()
+                Start()
+                NewHouse(1, "M", "Ringstraße 5", 150, 2)
+                NewFlat(1, 1, "Anna Muster", 62.5D, 0)
+                HEhtVBeg = "01.02.2024"
+                HEhtMMiete1Von = "02.2024"
+                HEhtMKMiete1 = 480.5D
+                HEhtZ1End = 1234.5D
+                SubEht6Open()
+                SubEht6PutH()
+                SubEht6Form()
+                SubEht6GetH()
+                CloseFiles()
+                Assert.Equal("EHT61", HEhtSKZ)
+                Assert.Equal("Anna Muster", Trim(HEhtName1))
+                Assert.Equal(62.5D, HEhtQM)
+                Assert.Equal("01.02.2024", Trim(HEhtVBeg))
+                Assert.Equal(480.5D, HEhtMKMiete1)
+                Assert.Equal(1234.5D, HEhtZ1End)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DistributionKeysSumTheCurrentFlatsOfTheMarkedHouse()
+        Run(Sub()
+                Dim s = Start()
+                NewHouse(3, "E", "Lindenweg 7", 150, 2)
+                NewFlat(1, 1, "Berta Eigen", 62.5D, 40)
+                NewFlat(2, 2, "Carl Eigen", 80, 60)
+                NewFlat(3, 2, "Dora Nachfolger", 80, 60)   ' a later owner of flat 2 counts once
+                SubHaus6StartListViewObjNrFuellen()
+                s.ListViewObjNr.Items(0).Selected = True
+                s.MnuAnzEhtSuAbr.PerformClick()
+                Dim lines = Forms.H5PEhtSuAbr.LstEhtSuAbrAnzeige.Items.Cast(Of String)().ToList()
+                Assert.Contains(lines, Function(l) l.StartsWith("QM-Fläche") AndAlso l.Contains("150,00") AndAlso l.Contains("142,50") AndAlso l.EndsWith("<>"))
+                Assert.Contains(lines, Function(l) l.StartsWith("Wohnungsanzahl") AndAlso Not l.EndsWith("<>"))
+                Assert.Contains(lines, Function(l) l.StartsWith("Prozentsatz-1") AndAlso l.Contains("100,00") AndAlso Not l.EndsWith("<>"))
+                Assert.False(s.Enabled)
+                Forms.H5PEhtSuAbr.Close()
+                Assert.True(s.Enabled)
+            End Sub)
+    End Sub
+End Class
