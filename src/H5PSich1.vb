@@ -548,12 +548,13 @@ ErrorHandler:
         ' MultiSelect is False for this list, so this loop runs at most once and Vorhanden needs
         ' no reset between drives.
         For Each LVItemSichLw In ListViewSichLw.SelectedItems
-            ' Sub-item 1 holds DriveInfo.Name, a root such as "E:\" with its trailing backslash,
-            ' so folder names are appended without a separator.
+            ' Sub-item 1 holds DriveInfo.Name, a root such as "E:\" with its trailing backslash;
+            ' a mount point such as "/media/usb" gets its separator, so folder names are appended.
             HSich1Lw = LVItemSichLw.SubItems(1).Text
             'Prüfen, ob auf dem Laufwerk ein Ordner für die geschützten Daten vorhanden ist
             'sonst selbst anlegen
             HDriveInfo = New System.IO.DriveInfo(HSich1Lw)
+            If Not HSich1Lw.EndsWith(Path.DirectorySeparatorChar) Then HSich1Lw &= Path.DirectorySeparatorChar
             For Each HDirectoryInfo In HDriveInfo.RootDirectory.GetDirectories
                 If HDirectoryInfo.Name = "ProgramData" Then
                     Vorhanden = True
@@ -564,16 +565,16 @@ ErrorHandler:
             End If
             'Prüfen, ob auf dem Laufwerk ein Ordner für die geschützten Haus6Daten vorhanden ist
             'sonst selbst anlegen
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3))
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1))
             If Not HDirectoryInfo.Exists Then  'wenn Haus-Modul-Ordner nicht vorhanden, dann anlegen
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3))
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1))
             End If
 
             'Sicherungsordner bilden
             'oder auf evt. vorhandenen Ordner übergehen
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3) & "HAUS6Sicherung\")
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1) & "HAUS6Sicherung\")
             If Not HDirectoryInfo.Exists Then  'wenn Haus-Modul-Ordner nicht vorhanden, dann anlegen
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3) & "HAUS6Sicherung\")
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1) & "HAUS6Sicherung\")
             End If
 
             'Ordnernamen mit Datum, Stunde und Minute herstellen
@@ -588,16 +589,16 @@ ErrorHandler:
             ' reuses the same folder: the Exists check below skips creating it, and the copies
             ' overwrite the files already there.
             HSicherungsOrdnerNameTeil2 = HText2 & "\"
-            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2)
+            HDirectoryInfo = New System.IO.DirectoryInfo(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2)
             If Not HDirectoryInfo.Exists Then  'wenn Sicherungs-Ordner nicht vorhanden, dann anlegen
                 ' CreateDirectory also creates any missing parent folders and does nothing for an
                 ' existing folder.
-                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2)
+                My.Computer.FileSystem.CreateDirectory(HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2)
             End If
             ' This label text is the copy target read by SubSich1Obj1, not only a display. It ends
             ' with a backslash because HSicherungsOrdnerNameTeil2 does, and file names are
             ' appended to it directly.
-            LblSich1SichObj2.Text = HSich1Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2
+            LblSich1SichObj2.Text = HSich1Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1) & "HAUS6Sicherung\" & HSicherungsOrdnerNameTeil2
         Next LVItemSichLw
 ExitHere:
         Exit Sub

@@ -466,6 +466,7 @@ Friend Class H5PSich2
             Next
 
             HDriveInfo = New DriveInfo(HSich2Lw)
+            If Not HSich2Lw.EndsWith(Path.DirectorySeparatorChar) Then HSich2Lw &= Path.DirectorySeparatorChar
 
 470:
             ' The drive is searched for backups only if its root has a folder named exactly
@@ -493,11 +494,10 @@ Friend Class H5PSich2
 480:
             SichDir1 = Nothing
             ' Builds the backup path by replacing the drive part of the data folder with the
-            ' chosen drive. Mid from position 4 drops the first three characters of Haus6DatenLw.
+            ' chosen drive. Mid drops the root of Haus6DatenLw ("C:\", or "/" on Unix).
             ' For example, with a drive "E:\" and Haus6DatenLw "C:\HAUS6\Daten\", the result is
-            ' "E:\HAUS6\Daten\". This only works if Haus6DatenLw starts with a three-character
-            ' root such as "C:\" and ends with a backslash.
-            SichDir1 = HSich2Lw & Mid(Haus6DatenLw, 4, Haus6DatenLw.Length - 3)
+            ' "E:\HAUS6\Daten\". Haus6DatenLw must end with a backslash.
+            SichDir1 = HSich2Lw & Mid(Haus6DatenLw, Len(Path.GetPathRoot(Haus6DatenLw)) + 1)
             HDirectoryInfo = New DirectoryInfo(SichDir1)
 
             If HDirectoryInfo.Exists = False Then
