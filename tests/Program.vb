@@ -37,6 +37,11 @@ Friend Module Program
             Nothing, {GetType(Reflection.Assembly)}, Nothing).Invoke(Nothing, {GetType(Haus6Start).Assembly})
     End Sub
 
+    ' A FileClose written in a test closes the program's files too.
+    Public Sub FileClose(ParamArray fileNumbers() As Integer)
+        CloseFiles()
+    End Sub
+
     Public Sub Run(body As Action)
         If Worker Is Nothing Then
             Worker = New Thread(AddressOf Loop1)
