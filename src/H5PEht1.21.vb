@@ -55,15 +55,15 @@ Partial Friend Class H5PEht1
             End If
 
             HListViewObjNrHoeheVoll = HH300
-            HListViewObjNrHoeheKlein = HH24 + HH3
-            HListViewObjNrMaxAnz = 1
+            HListViewObjNrHoeheKlein = HH75 + HH21
+            HListViewObjNrMaxAnz = 3
             ListViewObjNr.Left = 0
             ListViewObjNr.Top = MenuStrip2.Top + MenuStrip2.Height + HH3
             ListViewObjNr.Height = HListViewObjNrHoeheKlein
             ListViewObjNr.Width = HW360
             HListViewEhtNrHoeheVoll = HH300
             HListViewEhtNrHoeheKlein = HListViewObjNrHoeheKlein
-            HListViewEhtNrMaxAnz = 1
+            HListViewEhtNrMaxAnz = 3
             ListViewEhtNr.Left = ListViewObjNr.Left + ListViewObjNr.Width + HW6
             ListViewEhtNr.Top = ListViewObjNr.Top
             ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
