@@ -33,14 +33,14 @@ Partial Class H5PSaldoaO
         Help.ShowPopup(Me, H5PKonst.Hilfe, DTPSaldoaONurVortraegeBis.PointToScreen(New Point(100, 20)))
     End Sub
 
-    Private Sub MnuBuchSollKaut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchSollKaut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchSollKaut.Click
         ' <MnuBuchSollKaut = Aufruf in Fmr : H5PSaldoaO>
         FileClose()
         Me.Close()
         H5PSollKaut.Show()
     End Sub
 
-    Private Sub ButtonSaldoaOAlleAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSaldoaOAlleAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSaldoaOAlleAnzNeu.Click
         ' <ButtonSaldoaOAlleAnzNeu = Aufruf in Fmr : H5PSaldoaO>
         If RadioSaldoaOAlleBis.Checked = False Then
             RadioSaldoaOAlleBis.Checked = True
@@ -49,7 +49,7 @@ Partial Class H5PSaldoaO
         End If
     End Sub
 
-    Private Sub ButtonSaldoaONurMonatAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSaldoaONurMonatAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSaldoaONurMonatAnzNeu.Click
         ' <ButtonSaldoaONurMonatAnzNeu = Aufruf in Fmr : H5PSaldoaO>
         If RadioSaldoaONurMonat.Checked = False Then
             RadioSaldoaONurMonat.Checked = True
@@ -58,7 +58,7 @@ Partial Class H5PSaldoaO
         End If
     End Sub
 
-    Private Sub ButtonSaldoaONurVortraegeAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSaldoaONurVortraegeAnzNeu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSaldoaONurVortraegeAnzNeu.Click
         ' <ButtonSaldoaONurVortraegeAnzNeu = Aufruf in Fmr : H5PSaldoaO>
         If RadioSaldoaONurVortraegeBis.Checked = False Then
             RadioSaldoaONurVortraegeBis.Checked = True
@@ -100,14 +100,14 @@ Partial Class H5PSaldoaO
         Help.ShowPopup(Me, H5PKonst.Hilfe, ListViewAnzeige.PointToScreen(New Point(700, 20)))
     End Sub
 
-    Private Sub MnuAusEinzE_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusEinzE_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
         ' <MnuAusEinzE = Aufruf in Fmr : H5PSaldoaO>
         FileClose()
         Me.Close()
         H5PEinzE.Show()
     End Sub
 
-    Private Sub MnuAbrWPla_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbrWPla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAbrWPla.Click
         ' <MnuAbrWPla1 = Aufruf in Fmr : H5PSaldoaO>
         FileClose()
         Me.Close()
@@ -291,7 +291,7 @@ Partial Class H5PSaldoaO
         RadioSaldoaONurVortraegeBis.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewAnzeige_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewAnzeige_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewAnzeige.ColumnClick
         ' <ListViewAnzeige = Aufruf in Fmr : H5PSaldoaO>
         Try ' --------------------------------------- für Fehlerbehandlung
 6:
@@ -377,7 +377,7 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub MnuAnzStEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStEhtStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
         ' <MnuAnzStEhtStamm = Aufruf in Fmr : H5PSaldoaO>
 100:
         Try ' --------------------------------------- für Fehlerbehandlung
@@ -440,7 +440,7 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
         ' <MnuAnzStObj = Aufruf in Fmr : H5PSaldoaO>
 100:
         Try ' --------------------------------------- für Fehlerbehandlung
@@ -486,7 +486,7 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnzEhtKtoAuszug.Click
         '<MnuAnzEhtKtoAuszug1 = Aufruf in Fmr : H5PSaldoaO>
 111:
         Try ' --------------------------------------- für Fehlerbehandlung
@@ -556,7 +556,7 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
         ' <MnuAnsichtBsBackColor = Aufruf in Fmr : H5PSaldoaO>
         Try ' --------------------------------------- für Fehlerbehandlung
 34:
@@ -574,7 +574,7 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
         ' <MnuAnsichtBsFontFelder = Aufruf in Fmr : H5PSaldoaO>
         Try ' --------------------------------------- für Fehlerbehandlung
 50:

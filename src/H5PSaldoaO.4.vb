@@ -6,7 +6,7 @@ Partial Class H5PSaldoaO
 
     Public WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
 
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
 40:
         Try
             Call Haus6Start.SubBsSchriftMenus()
@@ -43,7 +43,7 @@ Partial Class H5PSaldoaO
         ListViewAnzeige.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
 
         ' Closes all FileOpen files before this form closes and the next screen opens.
         FileClose()
@@ -105,7 +105,7 @@ Partial Class H5PSaldoaO
     Private Sub RadioSaldoaONurVortraegeBis_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioSaldoaONurVortraegeBis.Enter
         RadioSaldoaONurVortraegeBis.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
         FileClose()
         Me.Close()
         H5PAltDatLoe.Show()
