@@ -10,7 +10,7 @@ Partial Friend Class H5PSaldoaO
             Me.KeyPreview = True
             SubBsFelderAkt()
             ListViewEhtNr.Visible = False
-            DTPSaldoaOAlleBis.Value = CDate(Strings.Right(HTagesDatumTTMMJJJJ, 7))
+            DTPSaldoaOAlleBis.Value = Today
             DTPSaldoaONurVortraegeBis.Value = DTPSaldoaOAlleBis.Value
             DTPSaldoaONurMonat.Value = DTPSaldoaOAlleBis.Value
             RadioSaldoaOAlleEht.Checked = True
