@@ -20,4 +20,33 @@ Partial Friend Class H5PManA
         End Function
     End Class
 
+    ''' <summary>
+    ''' Fields and lists take Haus6Start's enter colour on focus or mouse-over and its leave colour after.
+    ''' </summary>
+    Private Sub SubFeldEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Enter, ListViewEhtNr.MouseEnter, ListViewObjNr.Enter, ListViewObjNr.MouseEnter, ListViewVKtoNr.Enter, ListViewVKtoNr.MouseEnter, TxtManAEhtAnteil.Enter, TxtManAEhtVStBetr.Enter
+        sender.BackColor = Haus6Start.LblColorEnter.BackColor
+    End Sub
+    Private Sub SubFeldLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblManABisHilfe.MouseLeave, LblManASpHilfe.MouseLeave, LblManASuHilfe.MouseLeave, LblManAVonHilfe.MouseLeave, ListViewEhtNr.Leave, ListViewEhtNr.MouseLeave, ListViewObjNr.Leave, ListViewObjNr.MouseLeave, ListViewVKtoNr.Leave, ListViewVKtoNr.MouseLeave, TxtManAEhtAnteil.Leave, TxtManAEhtAnteil.MouseLeave, TxtManAEhtVStBetr.MouseLeave
+        sender.BackColor = Haus6Start.LblColorLeave.BackColor
+    End Sub
+
+    Private Sub MnuManAEnde_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuManAEnde.Click
+        FileClose() : Close()
+    End Sub
+    Private Sub MnuAusVermo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
+        FileClose() : Close() : H5PVermo.Show()
+    End Sub
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
+        FileClose() : Close() : H5PAltDatLoe.Show()
+    End Sub
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
+        Haus6Start.SubBsBackColor() : Me.BackColor = Haus6Start.BackColor
+    End Sub
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
+        Haus6Start.SubBsSchriftFelder() : SubBsFelderAkt()
+    End Sub
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
+        Haus6Start.SubBsSchriftMenus() : MenuStrip1.Font = Haus6Start.LblBsFontMenus.Font
+    End Sub
+
 End Class
