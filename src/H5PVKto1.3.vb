@@ -4,7 +4,7 @@ Imports System.Math
 Partial Friend Class H5PVKto1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.SelectedIndexChanged
         Try
 88:
             If ListViewVKtoNr.Items.Count = 0 Then Exit Try
@@ -60,7 +60,7 @@ Partial Friend Class H5PVKto1
     End Sub
 
     Private Sub ListViewObjNr_ColumnClick(ByVal sender As Object,
-                     ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+                     ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
         Try
             ' Column 0 is the marker column and is never sorted.
             If e.Column = 0 Then Exit Try
@@ -220,7 +220,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.SelectedIndexChanged
         Try
 90:
             If ListViewObjNr.Items.Count = 0 Then Exit Try
@@ -330,12 +330,12 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub TxtVKto1Bem_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtVKto1Bem_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtVKto1Bem.Enter
         ' Surrounding spaces are trimmed when the field gets focus, before the user edits it.
         TxtVKto1Bem.Text = Trim(TxtVKto1Bem.Text)
     End Sub
 
-    Private Sub Drucken_Click(sender As Object, e As EventArgs)
+    Private Sub Drucken_Click(sender As Object, e As EventArgs) Handles Drucken.Click
 111:
         Try
             ' The print kind must be set before printing starts, because the same PrintDocument1
@@ -360,7 +360,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub Druckvorschau_Click(sender As Object, e As EventArgs)
+    Private Sub Druckvorschau_Click(sender As Object, e As EventArgs) Handles Druckvorschau.Click
         HDruKZ = "KTO"
         ' The preview renders the document itself. A printed copy is made only if the dialog
         ' returns OK.
@@ -374,7 +374,7 @@ Partial Friend Class H5PVKto1
         End If
     End Sub
 
-    Private Sub Druckerschrift_Click(sender As Object, e As EventArgs)
+    Private Sub Druckerschrift_Click(sender As Object, e As EventArgs) Handles Druckerschrift.Click
         Try
 111:
             ' The mode is set before the dialog form is shown, so the form sees "DS" when it
@@ -390,7 +390,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub LblVKto1NrHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblVKto1NrHilfe_Click(sender As Object, e As EventArgs) Handles LblVKto1NrHilfe.Click
         Hilfe = "Konto-Nr.: 1-99"
         Hilfe = Hilfe & vbCrLf & vbCrLf & "Alle Konten erhalten eine HAUS6-Konto-Nr. von 1 - 99"
         Hilfe = Hilfe & vbCrLf & "Es gibt keine festen Kontenplan."
@@ -402,7 +402,7 @@ Partial Friend Class H5PVKto1
 
     End Sub
 
-    Private Sub LblVKto1BemHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblVKto1BemHilfe_Click(sender As Object, e As EventArgs) Handles LblVKto1BemHilfe.Click
         Hilfe = "Hier ist Platz für eine kurze Bemerkung."
         Help.ShowPopup(Me, Hilfe, TxtVKto1Bem.PointToScreen(New Point(100, 20)))
     End Sub

@@ -5,7 +5,7 @@ Partial Class H5PVKto1
 
     '+**************************************************************************************************
 
-    Private Sub ButtonVKto1Abbruch_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonVKto1Abbruch_Click(sender As Object, e As EventArgs) Handles ButtonVKto1Abbruch.Click
 350:    Try
             ZKeyPress = 0
             ' An empty list gives nothing to load and no message.
@@ -57,7 +57,7 @@ Partial Class H5PVKto1
 
     '+**************************************************************************************************
 
-    Private Sub ButtonVKto1Abbruch_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonVKto1Abbruch_MouseEnter(sender As Object, e As EventArgs) Handles ButtonVKto1Abbruch.MouseEnter
         ' All hover colours are read from the labels on Haus6Start, so the colour scheme is
         ' changed in one place. Every MouseEnter sets the enter colour and the matching MouseLeave
         ' restores the leave colour.
@@ -66,61 +66,61 @@ Partial Class H5PVKto1
 
     '+**************************************************************************************************
 
-    Private Sub ButtonVKto1Abbruch_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonVKto1Abbruch_MouseLeave(sender As Object, e As EventArgs) Handles ButtonVKto1Abbruch.MouseLeave
         ButtonVKto1Abbruch.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1NrHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblVKto1NrHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblVKto1NrHilfe.MouseEnter
         LblVKto1NrHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1AusgabenTragenHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblVKto1AusgabenTragenHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblVKto1AusgabenTragenHilfe.MouseEnter
         LblVKto1AusgabenTragenHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1BemHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblVKto1BemHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblVKto1BemHilfe.MouseEnter
         LblVKto1BemHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1MwStProzHilfe_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LblVKto1MwStProzHilfe_MouseEnter(sender As Object, e As EventArgs) Handles LblVKto1MwStProzHilfe.MouseEnter
         LblVKto1MwStProzHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1AusgabenTragenHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblVKto1AusgabenTragenHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblVKto1AusgabenTragenHilfe.MouseLeave
         LblVKto1AusgabenTragenHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1BemHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblVKto1BemHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblVKto1BemHilfe.MouseLeave
         LblVKto1BemHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1MwStProzHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblVKto1MwStProzHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblVKto1MwStProzHilfe.MouseLeave
         LblVKto1MwStProzHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub LblVKto1NrHilfe_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LblVKto1NrHilfe_MouseLeave(sender As Object, e As EventArgs) Handles LblVKto1NrHilfe.MouseLeave
         LblVKto1NrHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub TxtVKto1Bem_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub TxtVKto1Bem_MouseEnter(sender As Object, e As EventArgs) Handles TxtVKto1Bem.MouseEnter
         TxtVKto1Bem.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
     '+**************************************************************************************************
@@ -141,7 +141,7 @@ Partial Class H5PVKto1
     End Sub
     '+**************************************************************************************************
 
-    Private Sub TxtVKto1Bem_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub TxtVKto1Bem_MouseLeave(sender As Object, e As EventArgs) Handles TxtVKto1Bem.MouseLeave
         TxtVKto1Bem.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -165,25 +165,25 @@ Partial Class H5PVKto1
 
     '+**************************************************************************************************
 
-    Private Sub RadioVKto1E_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioVKto1E_MouseEnter(sender As Object, e As EventArgs) Handles RadioVKto1E.MouseEnter
         RadioVKto1E.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub RadioVKto1M_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RadioVKto1M_MouseEnter(sender As Object, e As EventArgs) Handles RadioVKto1M.MouseEnter
         RadioVKto1M.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub RadioVKto1E_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioVKto1E_MouseLeave(sender As Object, e As EventArgs) Handles RadioVKto1E.MouseLeave
         RadioVKto1E.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
     '+**************************************************************************************************
 
-    Private Sub RadioVKto1M_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub RadioVKto1M_MouseLeave(sender As Object, e As EventArgs) Handles RadioVKto1M.MouseLeave
         RadioVKto1M.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -201,7 +201,7 @@ Partial Class H5PVKto1
 
     '+********************************************************************************************************************************************************************
 
-    Private Sub ListViewVKtoNr_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewVKtoNr_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewVKtoNr.ColumnClick
 
         ' The sort state lives only in the header text: its last character is the arrow, and the
         ' next click reads it back from there.

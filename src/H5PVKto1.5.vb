@@ -37,7 +37,7 @@ Partial Friend Class H5PVKto1
             Return HX1
         End Function
     End Class
-    Private Sub LblCboVKto1VerHilfe_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LblCboVKto1VerHilfe_Click(sender As System.Object, e As System.EventArgs) Handles LblCboVKto1VerHilfe.Click
         HText2 = "Hier bestimmen Sie die weitere Verarbeitung der Zahlungen:" & vbCrLf & vbCrLf
         ' With nothing selected there is no text to explain, so no popup is shown.
         If CboVKto1Ver.SelectedIndex < 0 Then Exit Sub
@@ -256,7 +256,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub MnuAnzEhtSuAbr_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuAnzEhtSuAbr_Click(sender As System.Object, e As System.EventArgs) Handles MnuAnzEhtSuAbr.Click
 112:
         Try
             HUebergabeObjNr = H6ObjNr
@@ -275,7 +275,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(sender As System.Object, e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
 34:
         Try
             ' The colour is chosen and kept on Haus6Start, and this form copies it from there. Its
@@ -291,7 +291,7 @@ Partial Friend Class H5PVKto1
 
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(sender As System.Object, e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
 50:
         Try
             Haus6Start.SubBsSchriftFelder()
@@ -307,7 +307,7 @@ Partial Friend Class H5PVKto1
     End Sub
 
 
-    Private Sub MnuAnsichtBsFontMenus_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(sender As System.Object, e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
 40:
         Try
             Haus6Start.SubBsSchriftMenus()
@@ -324,23 +324,23 @@ Partial Friend Class H5PVKto1
 
     End Sub
 
-    Private Sub ButtonKeinKontoErfassen_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonKeinKontoErfassen_Click(sender As System.Object, e As System.EventArgs) Handles ButtonKeinKontoErfassen.Click
         ' The group box is hidden before each choice, so it does not stay over the screen while
         ' entry or the sample accounts run.
         GroupBoxKeinKonto.Visible = False
         SubVKto1Erfassen()
     End Sub
-    Private Sub ButtonKeinKontoMuster_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonKeinKontoMuster_Click(sender As System.Object, e As System.EventArgs) Handles ButtonKeinKontoMuster.Click
         GroupBoxKeinKonto.Visible = False
         SubVKto1MusterHAUS6()
     End Sub
-    Private Sub ButtonKeinKontoAbbruch_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonKeinKontoAbbruch_Click(sender As System.Object, e As System.EventArgs) Handles ButtonKeinKontoAbbruch.Click
         ' Cancel only hides the group box and changes no data.
         GroupBoxKeinKonto.Visible = False
         Exit Sub
     End Sub
 
-    Private Sub ListViewObjNr_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewObjNr_Click(sender As System.Object, e As System.EventArgs) Handles ListViewObjNr.Click
 22:
         Try
             ' The list only counts as open when its height equals HListViewObjNrHoeheVoll exactly.
@@ -375,7 +375,7 @@ Partial Friend Class H5PVKto1
         End Try
     End Sub
 
-    Private Sub ListViewObjNr_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewObjNr_Leave(sender As System.Object, e As System.EventArgs) Handles ListViewObjNr.Leave
 22:
         Try
             ' Leaving the list always collapses it, whether it was open or not. The selected row
@@ -402,31 +402,31 @@ Partial Friend Class H5PVKto1
     ''' Hover and focus use the same two colours, so the list looks the same whether it is pointed
     ''' at or active.
     ''' </summary>
-    Private Sub ListViewObjNr_MouseEnter(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(sender As System.Object, e As System.EventArgs) Handles ListViewObjNr.MouseEnter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewObjNr_MouseLeave(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(sender As System.Object, e As System.EventArgs) Handles ListViewObjNr.MouseLeave
         ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewObjNr_Enter(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewObjNr_Enter(sender As System.Object, e As System.EventArgs) Handles ListViewObjNr.Enter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub ListViewVKtoNr_Enter(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewVKtoNr_Enter(sender As System.Object, e As System.EventArgs) Handles ListViewVKtoNr.Enter
         ListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewVKtoNr_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewVKtoNr_Leave(sender As System.Object, e As System.EventArgs) Handles ListViewVKtoNr.Leave
         ListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewVKtoNr_MouseEnter(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewVKtoNr_MouseEnter(sender As System.Object, e As System.EventArgs) Handles ListViewVKtoNr.MouseEnter
         ListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewVKtoNr_MouseLeave(sender As System.Object, e As System.EventArgs)
+    Private Sub ListViewVKtoNr_MouseLeave(sender As System.Object, e As System.EventArgs) Handles ListViewVKtoNr.MouseLeave
         ListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuAusVermo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(sender As System.Object, e As System.EventArgs) Handles MnuAusVermo.Click
         ' Files opened with FileOpen are closed before this form closes and the next screen is
         ' shown.
         FileClose()
@@ -434,14 +434,14 @@ Partial Friend Class H5PVKto1
         H5PVermo.Show()
     End Sub
 
-    Private Sub LblCboVKto1VerHilfe_MouseEnter(sender As System.Object, e As System.EventArgs)
+    Private Sub LblCboVKto1VerHilfe_MouseEnter(sender As System.Object, e As System.EventArgs) Handles LblCboVKto1VerHilfe.MouseEnter
         LblCboVKto1VerHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub LblCboVKto1VerHilfe_MouseLeave(sender As System.Object, e As System.EventArgs)
+    Private Sub LblCboVKto1VerHilfe_MouseLeave(sender As System.Object, e As System.EventArgs) Handles LblCboVKto1VerHilfe.MouseLeave
         LblCboVKto1VerHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuBuchAltDatLoe_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(sender As System.Object, e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
         ' As in MnuAusVermo_Click, files are closed first, then this form, and only then is the
         ' next screen opened.
         FileClose()
