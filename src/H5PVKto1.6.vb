@@ -82,11 +82,8 @@ Partial Friend Class H5PVKto1
             For Z1 = 7 To 15
                 ListViewVKtoNr.Columns.Add(vbNullString, 0) '(7-15) Sortierhilfsspalten
             Next Z1
+            ' Ohne gespeicherte Konten bleibt die Liste leer; der Bildschirm bietet dann Erfassen oder Muster an
             SubVKtoTLaden()
-            If Not HTVKtoGeladen Then
-                MsgBox("Die Stammdaten für die HAUS6-Konten fehlen In diesem Haus !" & vbNewLine & "Keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
-                Exit Sub
-            End If
 160:        For IndVKtoAnf = 1 To 99
                 If TVKto51(IndVKtoAnf) Then
                     LVItemVKtoNr = ListViewVKtoNr.Items.Add(vbNullString)
