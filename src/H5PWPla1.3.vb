@@ -63,12 +63,12 @@ Partial Class H5PWPla1
     ''' <summary>
     ''' This screen is the budget plan itself, so this item only reports that it is already open.
     ''' </summary>
-    Public Sub MnuAbrWPla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAbrWPla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrWPla.Click
         MsgBox("Sie befinden sich bereits im Programm:" & vbCrLf & H5PKonst.HProgBez, MsgBoxStyle.Information, H5PKonst.HProgBez)
     End Sub
 #End Region
 
-    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
         If Haus6Start.ListViewObjNr.Items.Count = 0 Then
             MsgBox(
    "Noch kein Haus gespeichert !" & vbCrLf _
@@ -87,30 +87,30 @@ Partial Class H5PWPla1
     ''' <summary>
     ''' Unlike the first backup item, this one does not check whether any house is stored.
     ''' </summary>
-    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
         FileClose() ' General.FileClose()  -  alle offenen Dateien schließen 
         Me.Close()
         H5PSich2.Show()
     End Sub
-    Private Sub LblWPla1VonHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1VonHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1VonHilfe.Click
         H5PKonst.Hilfe = "Die Vorgabe für den von-Abrechnungsmonat richtet sich nach dem Feld >letzte Abrechnung< in den Haus-Stammdaten, Register Allgemein."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Der von-Abrechnungsmonat kann geändert werden."
         ' The popup sits 100 by 20 pixels from the top-left corner of the date picker it explains.
         Help.ShowPopup(Me, H5PKonst.Hilfe, DTPWPla1Von.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
-    Private Sub LblWPla1BisHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1BisHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1BisHilfe.Click
         H5PKonst.Hilfe = "Der bis-Abrechnungsmonat kann von Ihnen verändert werden."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Sie können jede beliebige Anzahl von Monaten wählen."
         Help.ShowPopup(Me, H5PKonst.Hilfe, DTPWPla1Bis.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
-    Private Sub MnuBuchSollKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchSollKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchSollKaut.Click
         FileClose() ' General.FileClose()  -  alle offenen Dateien schließen 
         Me.Close()
         H5PSollKaut.Show()
     End Sub
 
-    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
         FileClose() ' General.FileClose()  -  alle offenen Dateien schließen 
         Me.Close()
         H5PEinzE.Show()
@@ -120,7 +120,7 @@ Partial Class H5PWPla1
         Me.Close()
         H5PTermigO.Show()
     End Sub
-    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.SelectedIndexChanged
         Try
 100:        If Me.ListViewObjNr.Items.Count = 0 Then
                 Exit Sub
@@ -262,51 +262,51 @@ Partial Class H5PWPla1
     Private Sub ButtonWPla1Vor_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWPla1Vor.MouseLeave
         ButtonWPla1Vor.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub LblWPla1AltVonHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltVonHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltVonHilfe.Click
         H5PKonst.Hilfe = "Den Vergleichszeitraum des Vorjahres wird von Ihen erfasst."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Die alten Werte der Ausgaben erscheinen im Folgebildschirm in der Spalte >Ausgaben alt EUR<"
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Der alte von-Abrechnungsmonat kann geändert werden."
         Help.ShowPopup(Me, H5PKonst.Hilfe, DTPWPla1AltVon.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
-    Private Sub LblWPla1AltBisHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltBisHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltBisHilfe.Click
         H5PKonst.Hilfe = "Den Vergleichszeitraum des Vorjahres wird von Ihen erfasst."
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Die alten Werte der Ausgaben erscheinen im Folgebildschirm in der Spalte >Ausgaben alt EUR<"
         H5PKonst.Hilfe = H5PKonst.Hilfe & vbCrLf & "Der alte bis-Abrechnungsmonat kann geändert werden."
         Help.ShowPopup(Me, H5PKonst.Hilfe, DTPWPla1AltBis.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
-    Private Sub LblWPla1AltBisHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltBisHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltBisHilfe.MouseEnter
         LblWPla1AltBisHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblWPla1AltVonHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltVonHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltVonHilfe.MouseEnter
         LblWPla1AltVonHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblWPla1BisHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1BisHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1BisHilfe.MouseEnter
         LblWPla1BisHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblWPla1VonHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1VonHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1VonHilfe.MouseEnter
         LblWPla1VonHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub LblWPla1AltBisHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltBisHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltBisHilfe.MouseLeave
         LblWPla1AltBisHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblWPla1AltVonHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1AltVonHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1AltVonHilfe.MouseLeave
         LblWPla1AltVonHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblWPla1BisHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1BisHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1BisHilfe.MouseLeave
         LblWPla1BisHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblWPla1VonHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblWPla1VonHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWPla1VonHilfe.MouseLeave
         LblWPla1VonHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 #Region "Ansicht BackColor, Font Felder Schrift, Art Schrift ..."
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
         Try
 34:         Haus6Start.SubBsBackColor()
             ' The colour is chosen on Haus6Start and then copied here, so this screen matches the
@@ -322,7 +322,7 @@ Partial Class H5PWPla1
 
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
         Try
 50:         Haus6Start.SubBsSchriftFelder()
             SubBsFelderAkt()
@@ -334,7 +334,7 @@ Partial Class H5PWPla1
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
         Try
 40:         Haus6Start.SubBsSchriftMenus()
             ' Both menu strips take the same font.
@@ -380,7 +380,7 @@ Partial Class H5PWPla1
 
     End Sub
 
-    Private Sub MnuAnzEhtSuAbr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtSuAbr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtSuAbr.Click
         Try
 112:        H5PKonst.HUebergabeObjNr = H5PKonst.H6ObjNr
 133:        H5PKonst.HAufrufEhtSuAbr = "WPla1"
@@ -397,11 +397,11 @@ Partial Class H5PWPla1
     End Sub
 #End Region
 
-    Private Sub ListViewObjNr_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseEnter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewObjNr_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseLeave
         ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -409,21 +409,21 @@ Partial Class H5PWPla1
     ''' Focus changes use the same colours as mouse hover, so the list stays highlighted while it
     ''' has focus.
     ''' </summary>
-    Private Sub ListViewObjNr_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Leave
         ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewObjNr_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Enter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
         FileClose() ' General.FileClose()  -  alle offenen Dateien schließen 
         Me.Close()
         H5PVermo.Show()
     End Sub
 
-    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
         FileClose() ' General.FileClose()  -  alle offenen Dateien schließen 
         Me.Close()
         H5PAltDatLoe.Show()
