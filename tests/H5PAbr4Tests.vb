@@ -1,0 +1,79 @@
+' Annual statement (Abrechnung > Abrechnung erstellen): H5PAbr1 picks house and period, H5PAbr4
+' (tenants, M) builds the statement per flat.
+Public Class H5PAbr4Tests
+
+    ' Writes one house with two flats, one account and two bookings through the program's own
+    ' record routines, then reopens the start window so it lists the house.
+    Friend Shared Function StartMitHaus(em As String) As Haus6Start
+        Start()
+        ' Files opened by the program are closed by the program's own FileClose (file numbers
+        ' belong to the assembly that opened them).
+        H6ObjNr = 1
+        HObjEM = em
+        H5PALLG2.SubObj6Form()
+        HObjEM = em
+        HObjStr = "Gartenweg 1"
+        HObjlNKAbr = "31.12.2023"
+        HObjEhtAnz = 2
+        H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6PutH()
+        H5PALLG2.SubVKto6Leersaetze()
+        HVKtoSatzNr = 1
+        H5PALLG2.SubVKto6Open() : H5PALLG2.SubVKto6GetH()
+        HVKtoSKZ = "KTO61" : HVKtoKurz = "Wasser" : HVKtoVer = 1 : HVKtoE1M2 = 2
+        H5PALLG2.SubVKto6PutH()
+        H5PALLG2.SubEht6Open() : H5PALLG2.SubZal6Open()
+        For n = 1 To 2
+            H5PALLG2.SubEht6Form()
+            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtAlphaCode = "Mieter" & n : HEhtEhtAnz = 1
+            HEhtSatzNr = n
+            H5PALLG2.SubEht6PutH()
+            H5PALLG2.SubZal6Form()
+            HZalSKZ = "ZAL61" : HZalVKtoNr = 1 : HZalAus = -300D * n
+            HZalDat = "15.0" & n & ".2024" : HZalAbMo = "0" & n & ".2024"
+            HZalSatzNr = n
+            H5PALLG2.SubZal6PutH()
+        Next
+        Global.HAUS6Test.My.MyProject.Forms.H5PWPla1.MnuWPla1Ende_Click(Nothing, Nothing)
+        Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
+        Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
+        s.Show()
+        s.ListViewObjNr.Items(0).Selected = True
+        Application.DoEvents()
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub AbrechnungMieterZeigtWohnungenUndErgebnisJeWohnung()
+        Run(Sub()
+                Dim s = StartMitHaus("M")
+                s.MnuAbrAbr.PerformClick()
+                Dim a1 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr1
+                a1.ButtonAbr1Vor.PerformClick()
+                Dim a4 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr4
+                Assert.True(a4.Visible)
+                Assert.Equal(2, a4.ListViewEhtNr.Items.Count)
+                a4.ListViewEhtNr.Items(1).Selected = True
+                Application.DoEvents()
+                Dim texte As New List(Of String)
+                For Each it As ListViewItem In a4.ListViewNKAbr.Items
+                    texte.Add(it.Text)
+                Next
+                Assert.Contains("Summe", texte)
+                Assert.Contains(texte, Function(t) t = "Guthaben" Or t = "Nachzahlung")
+                Assert.True(IsNumeric(a4.ListViewEhtNr.Items(1).SubItems(H5PAbr4.KopfEhtNr.EhtLNKEinnahme).Text))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbrechnungBisVorVonWirdAbgewiesen()
+        Run(Sub()
+                Dim s = StartMitHaus("M")
+                s.MnuAbrAbr.PerformClick()
+                Dim a1 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr1
+                a1.DTPAbr1Bis.Value = a1.DTPAbr1Von.Value.AddMonths(-2)
+                a1.ButtonAbr1Vor.PerformClick()
+                Assert.Contains("Abrechnungsmonate von-bis prüfen !", Messages)
+                Assert.False(Global.HAUS6Test.My.MyProject.Forms.H5PAbr4.Visible)
+            End Sub)
+    End Sub
+End Class
