@@ -295,7 +295,7 @@ Partial Friend Class H5PSollO
         DTPSollOAbMo.Value = VB.Right(DTPSollODatum.Value, 7)
     End Sub
 
-    Private Sub SeiteEinrichten_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SeiteEinrichten_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
         SubSys6Open()
         SubSys6GetH()
 
@@ -334,7 +334,7 @@ Partial Friend Class H5PSollO
         FileClose(DNr6Sys)
     End Sub
 
-    Private Sub Druckvorschau_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Druckvorschau_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckvorschau.Click
 
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)
@@ -347,7 +347,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub Drucken_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Drucken_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Drucken.Click
         Try
 111:        PrintDialog1.Document = PrintDocument1
 
@@ -369,7 +369,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub Druckerschrift_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Druckerschrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckerschrift.Click
         ' HComDia1 is set before Show so it already holds "DS" when H5PComDia1 opens.
         HComDia1 = "DS"
         H5PComDia1.Show()

@@ -163,7 +163,7 @@ Fehler:
         H5PManA.Show()
     End Sub
 
-    Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
         If Haus6Start.ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Aufruf" & vbCrLf & ">Stammdaten Häuser/Konten/Wohnungen<" & vbCrLf & ">Häuser bearbeiten<" & vbCrLf & ">Haus erfassen< " & vbCrLf & "möglich !", MsgBoxStyle.Critical, HProgBez)
             Exit Sub
@@ -174,13 +174,13 @@ Fehler:
         End If
     End Sub
 
-    Public Sub MnuAbrWPla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuAbrWPla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrWPla.Click
         FileClose()
         Close()
         H5PWPla1.Show()
     End Sub
 
-    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
         If Haus6Start.ListViewObjNr.Items.Count = 0 Then
             MsgBox("Noch kein Haus gespeichert !" & vbCrLf & "Nur Aufruf" & vbCrLf & ">Stammdaten Häuser/Konten/Wohnungen<" & vbCrLf & ">Häuser bearbeiten<" & vbCrLf & ">Haus erfassen< " & vbCrLf & "möglich !", MsgBoxStyle.Critical, HProgBez)
             Exit Sub
@@ -191,7 +191,7 @@ Fehler:
         End If
     End Sub
 
-    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
         FileClose()
         Close()
         H5PSich2.Show()
@@ -200,12 +200,12 @@ Fehler:
     ''' <summary>
     ''' Page number and resume index start from zero for each print job.
     ''' </summary>
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         SZ = 0
         HDruZ2 = 0
     End Sub
 
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error GoTo Fehler
         Dim HDruFontBold, HDruFont As Drawing.Font
 
@@ -420,13 +420,13 @@ Fehler:
                       LblSollOAbMoHilfe.PointToScreen(New Point(100, 20)))
     End Sub
 
-    Private Sub MnuBuchSollKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchSollKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchSollKaut.Click
         FileClose()
         Close()
         H5PSollKaut.Show()
     End Sub
 
-    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
         FileClose()
         Close()
         H5PEinzE.Show()

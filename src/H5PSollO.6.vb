@@ -8,7 +8,7 @@ Partial Friend Class H5PSollO
 
 #End Region
 
-    Private Sub LblListViewAnzeigeEhtNrHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeEhtNrHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeEhtNrHilfe.Click
 
         Hilfe = "Hier sehen Sie alle Wohnungen, für die eine Sollstellung vorgesehen ist."
 
@@ -23,7 +23,7 @@ Partial Friend Class H5PSollO
 
 #Region "Datum"
 
-    Private Sub ButtonSollOAnzNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSollOAnzNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSollOAnzNeuEhtNr.Click
 
         SubListViewAnzeigeEhtNrFuellen()
 
@@ -42,13 +42,13 @@ Partial Friend Class H5PSollO
 
 #Region "Button Farbe ändern"
 
-    Private Sub ButtonSollOAnzNeu_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonSollOAnzNeu_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSollOAnzNeuEhtNr.MouseEnter
 
         ButtonSollOAnzNeuEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ButtonSollOAnzNeu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonSollOAnzNeu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSollOAnzNeuEhtNr.MouseLeave
 
         ButtonSollOAnzNeuEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
 
@@ -72,7 +72,7 @@ Partial Friend Class H5PSollO
 
 #Region "Label Farbe ändern"
 
-    Private Sub LblListViewAnzeigeEhtNrHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeEhtNrHilfe_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeEhtNrHilfe.MouseEnter
 
         LblListViewAnzeigeEhtNrHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
 
@@ -134,7 +134,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub LblListViewAnzeigeEhtNrHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeEhtNrHilfe_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeEhtNrHilfe.MouseLeave
 
         LblListViewAnzeigeEhtNrHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
 
@@ -179,7 +179,7 @@ Partial Friend Class H5PSollO
 
 #Region "ListView Bucht. Texte"
 
-    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.SelectedIndexChanged
 
 111:
         Try
@@ -228,7 +228,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub ListViewBuTexte_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+    Private Sub ListViewBuTexte_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles ListViewBuTexte.ColumnClick
 
         Try
 
@@ -262,7 +262,7 @@ Partial Friend Class H5PSollO
 
 #Region "ListView Anzeige Ehtn"
 
-    Private Sub ListViewAnzeigeEhtNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+    Private Sub ListViewAnzeigeEhtNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles ListViewAnzeigeEhtNr.ColumnClick
 
         Try
 
@@ -360,7 +360,7 @@ Partial Friend Class H5PSollO
 
 #Region "Kontextmenu"
 
-    Private Sub MnuAnzEhtStamm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtStamm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
 
 100:
         Try
@@ -449,7 +449,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtKtoAuszug.Click
 
 100:
         Try
@@ -533,7 +533,7 @@ Partial Friend Class H5PSollO
         End Try
     End Sub
 
-    Private Sub MnuAnzStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
 
 100:
         Try
@@ -597,7 +597,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsBackColor.Click
 
 34:
         Try
@@ -622,7 +622,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsFontFelder.Click
 
 50:
         Try
@@ -648,7 +648,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsFontMenus.Click
 
 40:
         Try
@@ -680,19 +680,19 @@ Partial Friend Class H5PSollO
 
 #Region "Menue Farben ändern "
 
-    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.MouseEnter
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.MouseLeave
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
 
     End Sub
 
-    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.Leave
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
 
@@ -701,19 +701,19 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.Click
 
         ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
 
     End Sub
 
-    Private Sub ListViewAnzeigeEhtNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewAnzeigeEhtNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewAnzeigeEhtNr.MouseEnter
 
         ListViewAnzeigeEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewAnzeigeEhtNr_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewAnzeigeEhtNr_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewAnzeigeEhtNr.MouseLeave
 
         ListViewAnzeigeEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
 
@@ -737,7 +737,7 @@ Partial Friend Class H5PSollO
 
 #Region "Menue Ausgang"
 
-    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
 
         ' FileClose without arguments closes every file opened with FileOpen. This happens before
         ' this form closes and the next form is shown.
@@ -748,7 +748,7 @@ Partial Friend Class H5PSollO
 
     End Sub
 
-    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
 
         FileClose()
         Close()

@@ -77,6 +77,7 @@ Partial Class H5PSolla
 					Exit Sub
 				End If
 
+				HSoAnz = 0
 				For H5PKonst.IndEhtAnf = 0 To (ListViewAnzeigeEhtNr.Items.Count - 2)
 152:				LVItemAnzeigeEhtNr = ListViewAnzeigeEhtNr.Items(H5PKonst.IndEhtAnf)
 
@@ -136,6 +137,7 @@ Partial Class H5PSolla
 					H5PKonst.HZalSatzNr = CInt(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500 + 1)
 
 					H5PALLG2.SubZal6PutH()
+					HSoAnz += 1
 
 					FileClose(H5PKonst.DNr6Zal)
 

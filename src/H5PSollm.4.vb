@@ -1,7 +1,7 @@
 Partial Friend Class H5PSollm
     Inherits System.Windows.Forms.Form
 
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim SFont1Big, SFont2Small As Font
 
 20:     On Error GoTo FehlerZeile
@@ -175,7 +175,7 @@ FehlerZeile:
         Help.ShowPopup(Me, Hilfe, LblSollmAbMoHilfe.PointToScreen(New Point(100, 20)))
     End Sub
 
-    Private Sub MnuBuchSollKaut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchSollKaut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchSollKaut.Click
         ' Close all open files before leaving this form for another.
         FileClose()
         Me.Close()
@@ -186,13 +186,13 @@ FehlerZeile:
         LblSollmSpEnde.Visible = False
     End Sub
 
-    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
         FileClose()
         Me.Close()
         H5PEinzE.Show()
     End Sub
 
-    Private Sub TxtSollmERueck1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck1.Leave
         TxtSollmERueck1.BackColor = Haus6Start.LblColorLeave.BackColor
         ' Input that is not numeric becomes 0. The field is rewritten in print format before
         ' SubSollmESumme re-totals.
@@ -201,21 +201,21 @@ FehlerZeile:
         SubSollmESumme()
     End Sub
 
-    Private Sub TxtSollmERueck2_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck2.Leave
         TxtSollmERueck2.BackColor = Haus6Start.LblColorLeave.BackColor
         If IsNumeric(TxtSollmERueck2.Text) Then HNumD = TxtSollmERueck2.Text Else HNumD = 0
         TxtSollmERueck2.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub
 
-    Private Sub TxtSollmERueck3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck3.Leave
         TxtSollmERueck3.BackColor = Haus6Start.LblColorLeave.BackColor
         If IsNumeric(TxtSollmERueck3.Text) Then HNumD = TxtSollmERueck3.Text Else HNumD = 0
         TxtSollmERueck3.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub
 
-    Private Sub TxtSollmERueck4_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck4.Leave
         TxtSollmERueck4.BackColor = Haus6Start.LblColorLeave.BackColor
         If IsNumeric(TxtSollmERueck4.Text) Then HNumD = TxtSollmERueck4.Text Else HNumD = 0
         TxtSollmERueck4.Text = FunNumDru72(HNumD)

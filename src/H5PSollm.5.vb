@@ -6,7 +6,7 @@ Partial Friend Class H5PSollm
 #End Region
 
 #Region "Mausklick ListView ObjNrklicked - zB ► setzen, 18.04.2014 "
-    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.SelectedIndexChanged
         'veränd. 18.04.2014 ► setzen 
         'Ab hier = Procedur wg. Mausklick ListView ObjNrklicked - Klick muss auch über Prog. ausgelöst werden können !
 88:
@@ -164,7 +164,7 @@ Muell_Ton063:
 
 #Region "Maus Enter, MouseLeave, Farbe - Wohnuingsstammdaten + Bruttomiete + Nebenkosten"
 
-    Private Sub ListViewEhtNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewEhtNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewEhtNr.ColumnClick
 4:
         Try
             ' Column 0 holds only the "►" marker and is not sortable.
@@ -272,7 +272,7 @@ Muell_Ton063:
     End Sub
 
 
-    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.SelectedIndexChanged
         'veränd. 18.04.2014 ► setzen 
         Try
 500:        If ListViewEhtNr.Items.Count = 0 Then Exit Sub '03.07.2014
@@ -333,19 +333,19 @@ Muell_Ton063:
         TxtSollmENK.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck1.MouseEnter
         TxtSollmERueck1.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck2.MouseEnter
         TxtSollmERueck2.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck3.MouseEnter
         TxtSollmERueck3.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck4.MouseEnter
         TxtSollmERueck4.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -402,19 +402,19 @@ Muell_Ton063:
     End Sub
 
 
-    Private Sub TxtSollmERueck1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck1.MouseLeave
         TxtSollmERueck1.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck2.MouseLeave
         TxtSollmERueck2.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck3.MouseLeave
         TxtSollmERueck3.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck4.MouseLeave
         TxtSollmERueck4.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 

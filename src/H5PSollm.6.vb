@@ -1,7 +1,7 @@
 Partial Friend Class H5PSollm
     Inherits System.Windows.Forms.Form
 
-    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.SelectedIndexChanged
 
 111:
         Try
@@ -41,7 +41,7 @@ Partial Friend Class H5PSollm
 
     End Sub
 
-    Private Sub ListViewBuTexte_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewBuTexte_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewBuTexte.ColumnClick
 
         '*** Sortierung: Mandant-Nummer
 
@@ -71,7 +71,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtKtoAuszug.Click
 
         '* für markierte EHT Kontoauszug anzeigen *
 
@@ -138,7 +138,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub MnuAnzEhtStamm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzEhtStamm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtStamm.Click
 
         '* für markierte EHT Stammdaten anzeigen *
 
@@ -196,7 +196,7 @@ Partial Friend Class H5PSollm
 
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsBackColor.Click
 
         '*** neue  Backcolor übernehmen ***
 
@@ -221,7 +221,7 @@ Partial Friend Class H5PSollm
 
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontFelder.Click
 
         '*** Schriftart für Felder einstellen und in CommonSettings speichern ***
 
@@ -246,7 +246,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
 
         '*** Schriftart für Menüs einstellen und in CommonSettings speichern ***
 
@@ -272,18 +272,18 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.MouseLeave
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
 
     End Sub
-    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.MouseEnter
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewBuTexte_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.Leave
 
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
 
@@ -294,7 +294,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub ListViewBuTexte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.Click
 
         ' A click on a text row shrinks the list again after it was opened to full height by a
         ' column click.
@@ -304,7 +304,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub ListViewObjNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Leave
         '--------------------------------------------------------------------------------
 
 44:
@@ -336,19 +336,19 @@ Partial Friend Class H5PSollm
         End Try
 
     End Sub
-    Private Sub ListViewObjNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseEnter
         '-------------------------------------------------------------------------------------
 
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
-    Private Sub ListViewObjNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.MouseLeave
         '-------------------------------------------------------------------------------------
 
         ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
 
     End Sub
-    Private Sub ListViewObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Click
         '---------------------------------------------------------------------------------
 
 22:
@@ -393,7 +393,7 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub ListViewEhtNr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Click
 
 10:
         Try
@@ -431,14 +431,14 @@ Partial Friend Class H5PSollm
 
     End Sub
 
-    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseEnter
         '-------------------------------------------------------------------------------------
 
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseLeave
         '-------------------------------------------------------------------------------------
 
         ListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
@@ -446,21 +446,21 @@ Partial Friend Class H5PSollm
     End Sub
 
 
-    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Enter
         '------------------------------------------------------------------------------------
 
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewObjNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewObjNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewObjNr.Enter
         '--------------------------------------------------------------------------------
 
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
 
-    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Leave
         '-------------------------------------------------------------------------------
 
 14:
@@ -491,7 +491,7 @@ Partial Friend Class H5PSollm
 
     End Sub
 
-    Private Sub MnuAnStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
 
         ' The current property number is handed to the property master data form before it opens.
         HUebergabeObjNr = H6ObjNr
@@ -502,7 +502,7 @@ Partial Friend Class H5PSollm
         H5PObj1Anz.Show()
 
     End Sub
-    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
 
         '*** zurück zur aufrufenden Form ***
 
@@ -528,16 +528,16 @@ Partial Friend Class H5PSollm
         TxtSollmMNK.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtSollmERueck1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck1.Enter
         TxtSollmERueck1.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtSollmERueck2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSollmERueck2.Enter
         TxtSollmERueck2.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtSollmERueck3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSollmERueck3.Enter
         TxtSollmERueck3.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtSollmERueck4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtSollmERueck4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSollmERueck4.Enter
         TxtSollmERueck4.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
     Private Sub SubSollmMSumme()
@@ -628,7 +628,7 @@ Partial Friend Class H5PSollm
         End Try
 
     End Sub
-    Private Sub ButtonSollmAbbruch_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSollmAbbruch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSollmAbbruch.Click
         '-------------------------------------------------------------------------------------
 
         SubBildschirmGrundst()
@@ -637,19 +637,19 @@ Partial Friend Class H5PSollm
         DTPSollmDatum.Focus()
 
     End Sub
-    Private Sub ButtonSollmAbbruch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSollmAbbruch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSollmAbbruch.MouseEnter
         '---------------------------------------------------------------------------------------------
 
         ButtonSollmAbbruch.BackColor = Haus6Start.LblColorEnter.BackColor
 
     End Sub
-    Private Sub ButtonSollmAbbruch_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSollmAbbruch_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSollmAbbruch.MouseLeave
         '---------------------------------------------------------------------------------------------
 
         ButtonSollmAbbruch.BackColor = Haus6Start.LblColorLeave.BackColor
 
     End Sub
-    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
         '-------------------------------------------------------------------------------------------
 
         FileClose()
