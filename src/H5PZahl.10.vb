@@ -39,23 +39,23 @@ Partial Class H5PZahl
         TxtZahlENK.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlERueck1.MouseLeave
         TxtZahlERueck1.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlERueck2.MouseLeave
         TxtZahlERueck2.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck3_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck3_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlERueck3.MouseLeave
         TxtZahlERueck3.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck4_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck4_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlERueck4.MouseLeave
         TxtZahlERueck4.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlKESt_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlKESt_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlKESt.MouseLeave
         TxtZahlKESt.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -75,7 +75,7 @@ Partial Class H5PZahl
         TxtZahlMNK.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub TxtZahlSoli_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlSoli_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtZahlSoli.MouseLeave
         TxtZahlSoli.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -99,15 +99,15 @@ Partial Class H5PZahl
         TxtZahlVStProz.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.MouseEnter
         ListViewBuTexte.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.MouseLeave
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.Leave
         ' Leaving the list always collapses it, whatever its height was.
         ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
         ListViewBuTexte.BackColor = Haus6Start.LblColorLeave.BackColor
@@ -130,7 +130,7 @@ Partial Class H5PZahl
         H5PJourAnz.Show()
     End Sub
 
-    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnzEhtKtoAuszug_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnzEhtKtoAuszug.Click
 30:     Try
             ' Without unit records there is nothing to show. The cursor is reset because this exit
             ' skips everything that follows.
@@ -160,7 +160,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub MnuAnzObjAu_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnzObjAu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnzObjAu.Click
         Try
 120:        If HVKtoNr < 1 Or HVKtoNr > 99 Then
                 Exit Sub
@@ -180,7 +180,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub MnuAnzEhtStamm_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnzEhtStamm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnzEhtStamm.Click
 111:    Try
             If ListViewEhtNr.Items.Count = 0 Then
                 Exit Sub
@@ -218,7 +218,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsBackColor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsBackColor.Click
 34:     Try
             ' The new colour is chosen on Haus6Start, and this form then copies it.
             Haus6Start.SubBsBackColor()
@@ -232,7 +232,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsFontFelder_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsFontFelder.Click
 50:     Try
             Haus6Start.SubBsSchriftFelder()
             ' SubBsFelderAkt is called after the new field font has been chosen on Haus6Start.
@@ -246,7 +246,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MnuAnsichtBsFontMenus.Click
 40:     Try
             Haus6Start.SubBsSchriftMenus()
             ' Both menu strips take the same font from Haus6Start.
@@ -261,7 +261,7 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewBuTexte_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewBuTexte.Click
         ' Any height other than the full one counts as collapsed, so one click always expands the
         ' list.
         If ListViewBuTexte.Height = HListViewBuTexteHoeheVoll Then
@@ -273,11 +273,11 @@ Partial Class H5PZahl
         End If
     End Sub
 
-    Private Sub ListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewVKtoNr.MouseEnter
         ListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewVKtoNr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewVKtoNr.Click
         If ListViewVKtoNr.Height = HListViewVKtoNrHoeheVoll Then
             ListViewVKtoNr.Height = HListViewVKtoNrHoeheKlein
         Else
@@ -286,11 +286,11 @@ Partial Class H5PZahl
         End If
     End Sub
 
-    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewVKtoNr.SelectedIndexChanged
         SubZahlVKto()
     End Sub
 
-    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs)
+    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles ListViewVKtoNr.ColumnClick
 4:      Try
             ListViewVKtoNr.Height = HListViewVKtoNrHoeheVoll
             ListViewVKtoNr.BringToFront()
@@ -436,16 +436,16 @@ Partial Class H5PZahl
         End Try
     End Sub
 
-    Private Sub ListViewVKtoNr_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewVKtoNr_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewVKtoNr.MouseLeave
         ListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ListViewVKtoNr_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ListViewVKtoNr.Leave
         ListViewVKtoNr.Height = HListViewVKtoNrHoeheKlein
         ListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ButtonListViewVKtoNr_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonListViewVKtoNr_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonListViewVKtoNr.Click
         ' Wird noch nicht benötigt
 
         If ListViewVKtoNr.Height = HListViewVKtoNrHoeheVoll Then
@@ -456,7 +456,7 @@ Partial Class H5PZahl
         End If
     End Sub
 
-    Private Sub ButtonListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ButtonListViewVKtoNr_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonListViewVKtoNr.MouseEnter
         ButtonListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 

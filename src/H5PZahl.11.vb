@@ -4,7 +4,7 @@ Partial Friend Class H5PZahl
 
     'Neue Version !! 28.05.2016
 
-    Private Sub ButtonListViewVKtoNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewVKtoNr_MouseLeave(sender As Object, e As EventArgs) Handles ButtonListViewVKtoNr.MouseLeave
         ' The colours come from labels on Haus6Start, so changing those labels recolours every
         ' field on this screen.
         ButtonListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
@@ -15,7 +15,7 @@ Partial Friend Class H5PZahl
     ''' Sorts the bank list by column 1, 2 or 3 and toggles the direction. The last character of the
     ''' header holds the state: HPfeilSortAuf, HPfeilSortAb or neither.
     ''' </summary>
-    Private Sub ListViewBanken_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewBanken_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewBanken.ColumnClick
 
         Dim HColHead As System.Windows.Forms.ColumnHeader
 
@@ -190,7 +190,7 @@ Partial Friend Class H5PZahl
     ''' The list height is the only open/closed state: full height means open. Opening and closing
     ''' always set Top and Height together.
     ''' </summary>
-    Private Sub ListViewEhtNr_Click(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_Click(sender As Object, e As EventArgs) Handles ListViewEhtNr.Click
 
 33:     Try
 
@@ -236,7 +236,7 @@ Partial Friend Class H5PZahl
 
         End Try
     End Sub
-    Private Sub ListViewEhtNr_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_Leave(sender As Object, e As EventArgs) Handles ListViewEhtNr.Leave
 
 33:     Try
 
@@ -274,11 +274,11 @@ Partial Friend Class H5PZahl
     End Sub
 
 
-    Private Sub ListViewEhtNr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_MouseEnter(sender As Object, e As EventArgs) Handles ListViewEhtNr.MouseEnter
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewEhtNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_MouseLeave(sender As Object, e As EventArgs) Handles ListViewEhtNr.MouseLeave
         ListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -286,7 +286,7 @@ Partial Friend Class H5PZahl
     ''' Same open/close toggle as a click on the list itself, but closing here does not scroll the
     ''' selection into view.
     ''' </summary>
-    Private Sub ButtonListViewEhtNr_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewEhtNr_Click(sender As Object, e As EventArgs) Handles ButtonListViewEhtNr.Click
 
 35:     Try
 
@@ -316,36 +316,36 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ButtonListViewEhtNr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewEhtNr_MouseEnter(sender As Object, e As EventArgs) Handles ButtonListViewEhtNr.MouseEnter
         ButtonListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ButtonListViewEhtNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewEhtNr_MouseLeave(sender As Object, e As EventArgs) Handles ButtonListViewEhtNr.MouseLeave
         ButtonListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewBanken_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_MouseLeave(sender As Object, e As EventArgs) Handles ListViewBanken.MouseLeave
         ListViewBanken.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewBanken_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_MouseEnter(sender As Object, e As EventArgs) Handles ListViewBanken.MouseEnter
         ListViewBanken.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewObjNr_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_MouseEnter(sender As Object, e As EventArgs) Handles ListViewObjNr.MouseEnter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewBanken_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_Leave(sender As Object, e As EventArgs) Handles ListViewBanken.Leave
         ListViewBanken.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewZahlAlt_Leave(sender As Object, e As EventArgs) Handles ListViewZahlAlt.Leave
         ListViewZahlAlt.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub ListViewZahlAlt_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ListViewZahlAlt_MouseEnter(sender As Object, e As EventArgs) Handles ListViewZahlAlt.MouseEnter
         ListViewZahlAlt.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewObjNr_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_MouseLeave(sender As Object, e As EventArgs) Handles ListViewObjNr.MouseLeave
         ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -370,7 +370,7 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ListViewObjNr_Leave(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_Leave(sender As Object, e As EventArgs) Handles ListViewObjNr.Leave
 
 22:     Try
 
@@ -407,7 +407,7 @@ Partial Friend Class H5PZahl
     End Sub
 
 
-    Private Sub ListViewObjNr_Click(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_Click(sender As Object, e As EventArgs) Handles ListViewObjNr.Click
 
 22:     Try
 
@@ -456,33 +456,33 @@ Partial Friend Class H5PZahl
     End Sub
 
 
-    Private Sub ListViewObjNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_Enter(sender As Object, e As EventArgs) Handles ListViewObjNr.Enter
         ListViewObjNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewEhtNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewEhtNr_Enter(sender As Object, e As EventArgs) Handles ListViewEhtNr.Enter
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewVKtoNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewVKtoNr_Enter(sender As Object, e As EventArgs) Handles ListViewVKtoNr.Enter
         ListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewZahlAlt_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewZahlAlt_Enter(sender As Object, e As EventArgs) Handles ListViewZahlAlt.Enter
         ListViewZahlAlt.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ListViewBuTexte_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewBuTexte_Enter(sender As Object, e As EventArgs) Handles ListViewBuTexte.Enter
         ListViewBuTexte.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ButtonListViewVKtoNr_Enter(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewVKtoNr_Enter(sender As Object, e As EventArgs) Handles ButtonListViewVKtoNr.Enter
         ListViewVKtoNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewBanken_Enter(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_Enter(sender As Object, e As EventArgs) Handles ListViewBanken.Enter
         ListViewBanken.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewZahlAlt_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ListViewZahlAlt_MouseLeave(sender As Object, e As EventArgs) Handles ListViewZahlAlt.MouseLeave
         ListViewZahlAlt.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -537,31 +537,31 @@ Partial Friend Class H5PZahl
         Handles TxtZahlVStProz.Enter
         TxtZahlVStProz.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlERueck1_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlERueck1_Enter(sender As Object, e As EventArgs) Handles TxtZahlERueck1.Enter
         TxtZahlERueck1.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlERueck2_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlERueck2_Enter(sender As Object, e As EventArgs) Handles TxtZahlERueck2.Enter
         TxtZahlERueck2.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlERueck3_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlERueck3_Enter(sender As Object, e As EventArgs) Handles TxtZahlERueck3.Enter
         TxtZahlERueck3.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlERueck4_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlERueck4_Enter(sender As Object, e As EventArgs) Handles TxtZahlERueck4.Enter
         TxtZahlERueck4.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlSoli_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlSoli_Enter(sender As Object, e As EventArgs) Handles TxtZahlSoli.Enter
         TxtZahlSoli.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub TxtZahlKESt_Enter(sender As Object, e As EventArgs)
+    Private Sub TxtZahlKESt_Enter(sender As Object, e As EventArgs) Handles TxtZahlKESt.Enter
         TxtZahlKESt.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
 
-    Private Sub ButtonListViewVKtoNr_Leave(sender As Object, e As EventArgs)
+    Private Sub ButtonListViewVKtoNr_Leave(sender As Object, e As EventArgs) Handles ButtonListViewVKtoNr.Leave
         ButtonListViewVKtoNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub MnuAusVermo_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAusVermo_Click(sender As Object, e As EventArgs) Handles MnuAusVermo.Click
 
         ' All open files are closed before this screen closes and the next one is shown.
         FileClose()
@@ -571,10 +571,10 @@ Partial Friend Class H5PZahl
 
     End Sub
 
-    Private Sub ButtonZahlAbbruch_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ButtonZahlAbbruch_MouseEnter(sender As Object, e As EventArgs) Handles ButtonZahlAbbruch.MouseEnter
         ButtonZahlAbbruch.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ButtonZahlAbbruch_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ButtonZahlAbbruch_MouseLeave(sender As Object, e As EventArgs) Handles ButtonZahlAbbruch.MouseLeave
         ButtonZahlAbbruch.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -586,7 +586,7 @@ Partial Friend Class H5PZahl
     ''' <summary>
     ''' Resets the entry fields to blank texts and formatted zeros, then returns to the date field.
     ''' </summary>
-    Private Sub ButtonZahlAbbruch_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonZahlAbbruch_Click(sender As Object, e As EventArgs) Handles ButtonZahlAbbruch.Click
 
 238:    Try
 
@@ -650,7 +650,7 @@ Partial Friend Class H5PZahl
     End Sub
 
 
-    Private Sub MnuBuchAltDatLoe_Click(sender As Object, e As EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(sender As Object, e As EventArgs) Handles MnuBuchAltDatLoe.Click
 
         FileClose()
         Me.Close()

@@ -5,7 +5,7 @@ Partial Friend Class H5PZahl
 #Enable Warning IDE0044 ' Modifizierer "readonly" hinzufügen
 
 
-    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewObjNr.SelectedIndexChanged
 70:     Try
 
             If ListViewObjNr.Items.Count = 0 Then
@@ -203,7 +203,7 @@ Partial Friend Class H5PZahl
         End Try
 
     End Sub
-    Private Sub ListViewBanken_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewBanken.SelectedIndexChanged
 
 111:    Try
 
@@ -272,13 +272,13 @@ Partial Friend Class H5PZahl
         End Try
 
     End Sub
-    Private Sub ListViewZahlAlt_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ListViewZahlAlt_KeyDown(sender As Object, e As KeyEventArgs) Handles ListViewZahlAlt.KeyDown
         If e.KeyCode = Keys.Delete Then
             Call SubZahlLoe()
         End If
     End Sub
 
-    Private Sub LblZahlERueck1Hilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblZahlERueck1Hilfe_Click(sender As Object, e As EventArgs) Handles LblZahlERueck1Hilfe.Click
         If HEhtEM = "E" Then
             Hilfe = "Angezeigt wird je Wohnungseigentümer der zu zahlende Betrag für diese Rücklage."
             Hilfe = Hilfe & vbCrLf & "Der Betrag wird aus den Wohnungs-Stammdaten entnommen."

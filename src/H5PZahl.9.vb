@@ -16,7 +16,7 @@ Partial Friend Class H5PZahl
     '
     '---------------------------------------------------------------------------
     Private Sub ListViewEhtNr_ColumnClick(ByVal sender As Object, _
-                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewEhtNr.ColumnClick
 
         ' Holds the last character of the clicked header. It is compared with HPfeilSortAuf and
         ' HPfeilSortAb to find the column's current sort state.
@@ -211,7 +211,7 @@ ENDE:
     End Sub
 
 
-    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.SelectedIndexChanged
 
         '---SPEICHERN IN LISTVIEW-AUSWAHL-FELDER
 23:
@@ -251,7 +251,7 @@ ENDE:
     '---------------------------------------------------------------------------
 
     Private Sub ListViewBuTexte_ColumnClick(ByVal sender As Object, _
-                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+                                          ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewBuTexte.ColumnClick
 
 111:
         Try
@@ -278,7 +278,7 @@ ENDE:
     End Sub
 
 
-    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewBuTexte_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewBuTexte.SelectedIndexChanged
 
 111:
         Try
@@ -347,7 +347,7 @@ ENDE:
     ''' Shows popup help only when HEhtEM is "M"; for any other value the click does nothing. The
     ''' first assignment replaces whatever text Hilfe held before.
     ''' </summary>
-    Private Sub LblZahlMGSMieteHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMGSMieteHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMGSMieteHilfe.Click
 
         If HEhtEM = "M" Then        'nur für Mieter
             Hilfe = "Angezeigt wird je Mieter der zu zahlende Betrag für die Garagen/Stelplatzmiete."
@@ -371,7 +371,7 @@ ENDE:
 
     End Sub
 
-    Private Sub LblZahlMNKHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMNKHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMNKHilfe.Click
 
         If HEhtEM = "M" Then        'nur für Mieter
             ' HTextBkOderNkVoll is read at click time, so it must be set before the help is
@@ -396,7 +396,7 @@ ENDE:
 
     End Sub
 
-    Private Sub LblZahlMMwStBetrHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMMwStBetrHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMMwStBetrHilfe.Click
 
         If HEhtEM = "M" Then        'nur für Mieter
             Hilfe = "Bei Mietern wird immer mit Brutto-Beträgen einschl. MwSt. gearbeitet."
@@ -409,7 +409,7 @@ ENDE:
     End Sub
 
 
-    Private Sub LblListViewZahlAltHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewZahlAltHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewZahlAltHilfe.MouseEnter
         LblListViewZahlAltHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -438,15 +438,15 @@ ENDE:
         LblZahlENKHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlERueck1Hilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlERueck1Hilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlERueck1Hilfe.MouseEnter
         LblZahlERueck1Hilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlKEStHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlKEStHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlKEStHilfe.MouseEnter
         LblZahlKEStHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlMGSMieteHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMGSMieteHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMGSMieteHilfe.MouseEnter
         LblZahlMGSMieteHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -455,15 +455,15 @@ ENDE:
         LblZahlMKMieteHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlMMwStBetrHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMMwStBetrHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMMwStBetrHilfe.MouseEnter
         LblZahlMMwStBetrHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlMNKHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMNKHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMNKHilfe.MouseEnter
         LblZahlMNKHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlSoliHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlSoliHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlSoliHilfe.MouseEnter
         LblZahlSoliHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -472,7 +472,7 @@ ENDE:
         LblZahlSpHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub LblZahlUeb1Hilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlUeb1Hilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlUeb1Hilfe.MouseEnter
         LblZahlUeb1Hilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -487,7 +487,7 @@ ENDE:
     End Sub
 
     '---
-    Private Sub LblListViewZahlAltHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewZahlAltHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewZahlAltHilfe.MouseLeave
         LblListViewZahlAltHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -516,16 +516,16 @@ ENDE:
         LblZahlENKHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlERueck1Hilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlERueck1Hilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlERueck1Hilfe.MouseLeave
         LblZahlERueck1Hilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlKEStHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlKEStHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlKEStHilfe.MouseLeave
         LblZahlKEStHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
 
-    Private Sub LblZahlMGSMieteHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMGSMieteHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMGSMieteHilfe.MouseLeave
         LblZahlMGSMieteHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -534,15 +534,15 @@ ENDE:
         LblZahlMKMieteHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlMMwStBetrHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMMwStBetrHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMMwStBetrHilfe.MouseLeave
         LblZahlMMwStBetrHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlMNKHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlMNKHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlMNKHilfe.MouseLeave
         LblZahlMNKHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlSoliHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlSoliHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlSoliHilfe.MouseLeave
         LblZahlSoliHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -551,7 +551,7 @@ ENDE:
         LblZahlSpHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub LblZahlUeb1Hilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblZahlUeb1Hilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblZahlUeb1Hilfe.MouseLeave
         LblZahlUeb1Hilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
@@ -590,23 +590,23 @@ ENDE:
         TxtZahlENK.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlERueck1.MouseEnter
         TxtZahlERueck1.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlERueck2.MouseEnter
         TxtZahlERueck2.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlERueck3.MouseEnter
         TxtZahlERueck3.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlERueck4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlERueck4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlERueck4.MouseEnter
         TxtZahlERueck4.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlKESt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlKESt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlKESt.MouseEnter
         TxtZahlKESt.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
@@ -626,7 +626,7 @@ ENDE:
         TxtZahlMNK.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtZahlSoli_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtZahlSoli_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtZahlSoli.MouseEnter
         TxtZahlSoli.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
