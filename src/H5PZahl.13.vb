@@ -77,6 +77,7 @@ Partial Friend Class H5PZahl
     End Sub
 
     Private Sub SubListViewObjNrFuellen()
+        Dim Gewaehlt As Integer
 89:     Try
             ListViewObjNr.Columns.Clear()
             ListViewObjNr.Items.Clear()
@@ -95,15 +96,14 @@ Partial Friend Class H5PZahl
                     LVItemObjNr.SubItems.Add(CStr(Haus6Start.LVItemObjNr.SubItems.Item(Z2).Text))
                 Next Z2
             Next Z1
-190:        For Z1 = 0 To Haus6Start.ListViewObjNr.Items.Count - 1
+190:        For Each LVItemObjNr In Haus6Start.ListViewObjNr.SelectedItems
                 ' Selecting the house starts ListViewObjNr_SelectedIndexChanged, which fills the
-                ' banks, flats, accounts and booking texts of that house.
-                If Haus6Start.ListViewObjNr.Items(Z1).Selected = True Then
-                    ListViewObjNr.Items(Z1).Selected = True
-                    ListViewObjNr.Items(Z1).EnsureVisible()
-                    Exit For
-                End If
-            Next Z1
+                ' banks, flats, accounts and booking texts of that house (and uses Z1 itself).
+                Gewaehlt = LVItemObjNr.Index
+                ListViewObjNr.Items(Gewaehlt).Selected = True
+                ListViewObjNr.Items(Gewaehlt).EnsureVisible()
+                Exit For
+            Next
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SubListViewObjNrFuellen !" & vbCrLf & "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
