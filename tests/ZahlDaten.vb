@@ -32,6 +32,7 @@ Friend Module ZahlDaten
         SubZal6Form()
         HZalSKZ = skz : HZalDat = datum : HZalAbMo = Mid(datum, 4, 7) : HZalBk = bank : HZalText1 = text
         If skz = "ZAL61" Then HZalVKtoNr = 1 : HZalAus = betrag Else HZalVKtoNr = 2 : HZalEhtNr1 = 1 : HZalMKMiete = betrag
+        If skz = "ZAL63" Then HZalVKtoNr = 0 : HZalBk = 0
         SubZal6PutH() : Schliessen()
     End Sub
 

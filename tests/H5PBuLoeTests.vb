@@ -1,0 +1,53 @@
+Public Class H5PBuLoeTests
+    Private Function Oeffnen() As H5PBuLoe
+        Start()
+        NeuesHaus(1, "Lindenstr. 1", "Meier", "Schulz")
+        NeueBuchung(1, "ZAL61", "10.01.2024", -119D, "Wasser")
+        NeueBuchung(1, "ZAL62", "12.01.2024", 500D, "Miete Jan")
+        NeueBuchung(1, "ZAL63", "01.01.2024", -500D, "Soll Jan")
+        NeuesHaus(2, "Bahnhofstr. 7", "Krause")
+        Dim s = NeuStart()
+        s.MnuBuchBuLoe.PerformClick()
+        Application.DoEvents()
+        Return Global.HAUS6Test.My.MyProject.Forms.H5PBuLoe
+    End Function
+
+    <Fact>
+    Public Sub MarkierteZahlungAllerBankenWirdGeloeschtUndListeGedruckt()
+        Run(Sub()
+                Dim b = Oeffnen()
+                Assert.True(b.RadioAlleBanken.Checked)
+                Assert.Equal(2, b.ListViewAnzeige.Items.Count)
+                Dim wasser = b.ListViewAnzeige.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(8).Text.StartsWith("Wasser"))
+                wasser.Selected = True
+                Answers.Enqueue(MsgBoxResult.Yes)
+                b.ButtonAlleBankenLoe.PerformClick()
+                Assert.Contains("1 Zahlungen gelöscht!", Messages)
+                Assert.Empty(Buchungen(1, "ZAL61"))
+                Assert.Equal({500D}, Buchungen(1, "ZAL62"))
+                Assert.Equal(1, b.ListViewAnzeige.Items.Count)
+                Dim seiten = 0
+                AddHandler b.PrintDocument1.EndPrint, Sub() seiten += 1
+                b.PrintDocument1.PrintController = New Drawing.Printing.PreviewPrintController()
+                b.PrintDocument1.Print()
+                Assert.Equal(1, seiten)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SollstellungenWerdenGetrenntGezeigtUndNurMarkierteGeloescht()
+        Run(Sub()
+                Dim b = Oeffnen()
+                b.DTPAlleSollVon.Value = CDate("01.01.2024")
+                b.DTPAlleSollBis.Value = CDate("31.12.2024")
+                b.RadioAlleSoll.Checked = True
+                Assert.Equal(1, b.ListViewAnzeige.Items.Count)
+                b.ButtonAlleSollLoe.PerformClick()
+                Assert.Contains(Messages, Function(m) m.StartsWith("keine Sollstellungen zum Löschen markiert !"))
+                b.ListViewAnzeige.Items(0).Selected = True
+                Answers.Enqueue(MsgBoxResult.No)
+                b.ButtonAlleSollLoe.PerformClick()
+                Assert.Equal({-500D}, Buchungen(1, "ZAL63"))
+            End Sub)
+    End Sub
+End Class
