@@ -136,7 +136,7 @@ Partial Public Class H5PObjAu
     ''' applies after an up arrow: column 1 gives 5 or 1, column 2 gives 6 or 2, column 3 gives 7 or
     ''' 3, and column 4 gives 9 or 8.
     ''' </summary>
-    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewVKtoNr_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewVKtoNr.ColumnClick
         Try
             Dim HColKZ As String
 
@@ -456,7 +456,7 @@ Partial Public Class H5PObjAu
             End
         End Try
     End Sub
-    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewVKtoNr_SelectedIndexChanged(ByVal Sender As Object, ByVal e As System.EventArgs) Handles ListViewVKtoNr.SelectedIndexChanged
         Try
 120:    'Der ausgewählte Eintrag in der ersten Spale wird mit einem Pfeil markiert.
 
@@ -495,7 +495,7 @@ Partial Public Class H5PObjAu
             End
         End Try
     End Sub
-    Private Sub ListViewAnzeige_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ListViewAnzeige_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListViewAnzeige.KeyDown
         If e.KeyCode = Keys.Delete Then
             SubObjAuLoe()
         End If
@@ -516,7 +516,7 @@ Partial Public Class H5PObjAu
     Private Sub DTPObjAuDatumVon_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTPObjAuDatumVon.TextChanged
         ListViewAnzeige.Items.Clear()
     End Sub
-    Private Sub ButtonObjAuAbMoAnzNeu_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonObjAuAbMoAnzNeu_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ButtonObjAuAbMoAnzNeu.Click
         'RadioObjAuAbMo markieren und ","wenn markiert"" Anzeige neu aufbauen
         If RadioObjAuAbMo.Checked = False Then
             ' Setting a radio button that is already checked raises no CheckedChanged. So the
@@ -527,7 +527,7 @@ Partial Public Class H5PObjAu
             SubListViewAufbauStart()
         End If
     End Sub
-    Private Sub ButtonObjAuDatumAnzNeu_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ButtonObjAuDatumAnzNeu.Click
         'RadioObjAuDatum markieren und ","wenn markiert"" Anzeige neu aufbauen
         If RadioObjAuDatum.Checked = False Then
             RadioObjAuDatum.Checked = True
@@ -535,13 +535,13 @@ Partial Public Class H5PObjAu
             SubListViewAufbauStart()
         End If
     End Sub
-    Private Sub MnuAusEinzE_Click(ByVal Sender As Object, ByVal E As System.EventArgs)
+    Private Sub MnuAusEinzE_Click(ByVal Sender As Object, ByVal E As System.EventArgs) Handles MnuAusEinzE.Click
         ' All open files are closed before this form closes and the next one is shown.
         FileClose()
         Me.Close()
         H5PEinzE.Show()
     End Sub
-    Private Sub MnuAbrWPla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAbrWPla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbrWPla.Click
         FileClose()
         Me.Close()
         H5PWPla1.Show()
@@ -549,11 +549,11 @@ Partial Public Class H5PObjAu
     ''' <summary>
     ''' The hover colours are taken from labels on Haus6Start.
     ''' </summary>
-    Private Sub ButtonObjAuDatumAnzNeu_MouseEnter(ByVal Sender As Object, ByVal E As System.EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_MouseEnter(ByVal Sender As Object, ByVal E As System.EventArgs) Handles ButtonObjAuDatumAnzNeu.MouseEnter
         'Hintergrundfarbe vom Button "Anzeige aktualisieren" Teil 1
         ButtonObjAuDatumAnzNeu.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    Private Sub ButtonObjAuDatumAnzNeu_MouseLeave(ByVal Sender As Object, ByVal E As System.EventArgs)
+    Private Sub ButtonObjAuDatumAnzNeu_MouseLeave(ByVal Sender As Object, ByVal E As System.EventArgs) Handles ButtonObjAuDatumAnzNeu.MouseLeave
         'Hintergrundfarbe vom Button "Anzeige aktualisieren" Teil 2
         ButtonObjAuDatumAnzNeu.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
