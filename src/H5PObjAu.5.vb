@@ -791,10 +791,8 @@ Fehler_ExitAus:
                     VKtoListe.Add(CShort(LVItemVKtoNr.SubItems(1).Text))
                 Next
             Else
-                If ListViewVKtoNr.SelectedItems.Count = 0 Then
-                    MsgBox("Bitte ein HAUS6-Konto markieren !", MsgBoxStyle.Information, HProgBez)
-                    Exit Sub
-                End If
+                ' Until an account is marked, the list stays empty.
+                If ListViewVKtoNr.SelectedItems.Count = 0 Then Exit Sub
                 VKtoListe.Add(CShort(ListViewVKtoNr.SelectedItems(0).SubItems(1).Text))
             End If
 

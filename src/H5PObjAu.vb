@@ -30,7 +30,7 @@ Partial Public Class H5PObjAu
     Private HSuVKtoKESt As Decimal
     Private HSuVKtoSoli As Decimal
 
-    Private HTVKtoMaxAnzahl As Integer
+    Private HTVKtoMaxAnzahl As Integer = 1000
     ''' <summary>
     ''' Declared without bounds, so the array is Nothing until a ReDim sizes it, and any element
     ''' access before that throws NullReferenceException. ReDim Preserve can only change the last

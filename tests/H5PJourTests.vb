@@ -41,7 +41,8 @@ Public Class H5PJourTests
                     Case "Wasser"
                         HZalSKZ = "ZAL61" : HZalVKtoNr = 1 : HZalAus = -119D * n : HZalAusVSt = 19D * n
                     Case "Miete"
-                        HZalSKZ = "ZAL62" : HZalVKtoNr = 2 : HZalEhtNr1 = CShort(n) : HZalMKMiete = 500D * n
+                        HZalSKZ = "ZAL62" : HZalVKtoNr = 2 : HZalEhtNr1 = CShort(n)
+                        If em = "E" Then HZalENK = 500D * n Else HZalMKMiete = 500D * n : HZalMMwSt = 95D * (n - 1)
                     Case "Kaution"
                         HZalSKZ = "ZAL62" : HZalVKtoNr = 3 : HZalEhtNr1 = CShort(n) : HZalKaut = 300D * n
                     Case "Auslagen"
@@ -56,6 +57,10 @@ Public Class H5PJourTests
         Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
+        ' No window manager runs on the test display, so the start window's Activated (which sets
+        ' today's date) is raised here as Windows would raise it.
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
+        Application.DoEvents()
         s.ListViewObjNr.Items(0).Selected = True
         Application.DoEvents()
         Return s
@@ -65,6 +70,11 @@ Public Class H5PJourTests
     Friend Shared Sub Zu()
         Global.HAUS6Test.My.MyProject.Forms.H5PEinzM.MnuEinzMEnde_Click(Nothing, Nothing)
     End Sub
+
+    ' A control of a form, also where the form keeps it Private.
+    Friend Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return DirectCast(f.Controls.Find(name, True)(0), T)
+    End Function
 
     Friend Shared Function Zeilen(lv As ListView, ParamArray spalten() As Integer) As List(Of String)
         Dim texte As New List(Of String)
@@ -88,9 +98,9 @@ Public Class H5PJourTests
                 j.ButtonJourAnzNeu.PerformClick()
                 Dim texte = Zeilen(j.ListViewAnzeige, 1, 4, 6, 8, 10, 14)
                 Assert.Equal("Anzahl der Zahlungen = 8", j.LblJourAnzahl.Text)
-                ' balance = all amounts: -119 - 238 + 500 + 1000 + 300 + 600 - 20 - 40, input tax 19 + 38
-                Assert.Contains("|Kontostand EUR|1.983,00|0,00|57,00|", texte)
-                Assert.Contains("15.02.2024|Miete2|1.000,00|0,00|0,00|MIETER2", texte)
+                ' balance = all amounts: -119 - 238 + 500 + 1000 + 300 + 600 - 20 - 40, VAT 95, input tax 19 + 38
+                Assert.Contains("|Kontostand EUR|1.983,00|95,00|57,00|", texte)
+                Assert.Contains("15.02.2024|Miete2|1.000,00|95,00|0,00|MIETER2", texte)
                 Assert.Equal("Vorsteuer EUR", j.ListViewUSt.Items(3).Text)
                 Assert.Equal("57,00", j.ListViewUSt.Items(3).SubItems(2).Text.Trim())
 
