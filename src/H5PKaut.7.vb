@@ -138,6 +138,8 @@ Partial Friend Class H5PKaut
                     SubZal6Open()
                     SubZal6GetH()
                     FileClose(DNr6Zal)
+                    ' A payment deleted since the house was chosen is no longer a ZAL62 record.
+                    If HZalSKZ <> "ZAL62" Then Continue For
                     Summe += FunKautZeile(Mieter, WohName, 0, HZalDat, HZalText1, HZalVKtoNr, HZalKaut, HZalBk, Saldo - Summe - HZalKaut)
                 Next
                 Exit For

@@ -782,7 +782,7 @@ Fehler_ExitAus:
                 HEingabeAbMoVonDate = CDate(Mid(DTPObjAuAbMoVon.Value, 4, 7))
                 HEingabeAbMoBisDate = CDate(Mid(DTPObjAuAbMoBis.Value, 4, 7))
                 If HEingabeAbMoBisDate < HEingabeAbMoVonDate Then
-                    MsgBox("Abrechnungsmonat von-bis prüfen !", MsgBoxStyle.Information, HProgBez)
+                    MsgBox("Abrechnungsmonate von-bis prüfen !", MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
             End If

@@ -90,10 +90,6 @@ Partial Friend Class H5PVorSt
 			
 			ListViewAnzeige.Columns.Add(Nothing, 0)
 			
-			ListViewAnzeige.Columns.Add(Nothing, 0)
-			
-			ListViewAnzeige.Columns.Add(Nothing, 0)
-			
 			ListViewAnzeige.Items.Clear()
 			
 			' While a sorter is set, the ListView re-sorts as items are added. It is cleared for

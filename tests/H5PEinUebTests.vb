@@ -6,12 +6,26 @@ Public Class H5PEinUebTests
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusEinUeb.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinUeb
-                Assert.True(f.Visible)
                 f.DTPDatumVon.Value = #1/1/2024#
                 f.DTPDatumBis.Value = #12/31/2024#
                 f.ButtonAnzNeu.PerformClick()
                 Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 0, 1, 2, 3, 4, 5, 6)
-                Assert.NotEmpty(texte)
+                Assert.Contains("Mieten Abr.-Jahr|1.500,00|||||||1.500,00", texte)
+                Assert.Contains("Summen|2.400,00||||417,00|||1.983,00", texte)
+                Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZeitraumVonNachBisWirdAbgewiesen()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuAusEinUeb.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinUeb
+                f.DTPDatumVon.Value = #12/31/2024#
+                f.DTPDatumBis.Value = #1/1/2024#
+                f.ButtonAnzNeu.PerformClick()
+                Assert.Contains("Buchungsdatum von-bis prüfen !", Messages)
             End Sub)
     End Sub
 End Class

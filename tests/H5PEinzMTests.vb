@@ -6,12 +6,25 @@ Public Class H5PEinzMTests
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusEinzM.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinzM
-                Assert.True(f.Visible)
                 H5PJourTests.Ctl(Of DateTimePicker)(f, "DTPEinzMDatumVon").Value = #1/1/2024#
                 H5PJourTests.Ctl(Of DateTimePicker)(f, "DTPEinzMDatumBis").Value = #12/31/2024#
                 H5PJourTests.Ctl(Of Button)(f, "ButtonAnzNeuDatum").PerformClick()
-                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 0, 1, 2, 3, 4, 5, 6, 7, 8, 9)
-                Assert.NotEmpty(texte)
+                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 3, 4, 6, 9)
+                Assert.Equal({"15.01.2024|1/ 0|MIETER1|500,00|2", "15.02.2024|2/ 0|MIETER2|1.000,00|2", "||Summe EUR|1.500,00|"}, texte)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZeitraumVonNachBisWirdAbgewiesen()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuAusEinzM.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinzM
+                H5PJourTests.Ctl(Of DateTimePicker)(f, "DTPEinzMDatumVon").Value = #12/31/2024#
+                H5PJourTests.Ctl(Of DateTimePicker)(f, "DTPEinzMDatumBis").Value = #1/1/2024#
+                H5PJourTests.Ctl(Of Button)(f, "ButtonAnzNeuDatum").PerformClick()
+                Assert.Contains("Buchungsdatum von-bis prüfen !", Messages)
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
             End Sub)
     End Sub
 End Class

@@ -47,6 +47,7 @@ Public Class H5PJourTests
                         HZalSKZ = "ZAL62" : HZalVKtoNr = 3 : HZalEhtNr1 = CShort(n) : HZalKaut = 300D * n
                     Case "Auslagen"
                         HZalSKZ = "ZAL62" : HZalVKtoNr = 4 : HZalEhtNr1 = CShort(n) : HZalAusl = -20D * n
+                        If n = 1 Then HZalText2 = "Türschild"
                 End Select
                 satz += 1
                 HZalSatzNr = satz
@@ -76,6 +77,15 @@ Public Class H5PJourTests
         Return DirectCast(f.Controls.Find(name, True)(0), T)
     End Function
 
+    ' Prints the document through the program's own print handlers into a preview and returns
+    ' the number of pages.
+    Friend Shared Function Seiten(doc As System.Drawing.Printing.PrintDocument) As Integer
+        Dim vorschau As New System.Drawing.Printing.PreviewPrintController
+        doc.PrintController = vorschau
+        doc.Print()
+        Return vorschau.GetPreviewPageInfo().Length
+    End Function
+
     Friend Shared Function Zeilen(lv As ListView, ParamArray spalten() As Integer) As List(Of String)
         Dim texte As New List(Of String)
         For Each it As ListViewItem In lv.Items
@@ -103,6 +113,9 @@ Public Class H5PJourTests
                 Assert.Contains("15.02.2024|Miete2|1.000,00|95,00|0,00|MIETER2", texte)
                 Assert.Equal("Vorsteuer EUR", j.ListViewUSt.Items(3).Text)
                 Assert.Equal("57,00", j.ListViewUSt.Items(3).SubItems(2).Text.Trim())
+                ' Text2 of an outlay follows it as a row of its own
+                Assert.Equal("Türschild", j.ListViewAnzeige.Items(texte.IndexOf("15.01.2024|Auslagen1|-20,00|0,00|0,00|MIETER1") + 1).SubItems(4).Text.Trim())
+                Assert.Equal(1, Seiten(j.PrintDocument1))
 
                 ' delete the first payment: asks, then the journal is rebuilt without it
                 j.ListViewAnzeige.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(4).Text.Trim() = "Wasser1").Selected = True

@@ -1,17 +1,40 @@
 ' Auswertung > Kautionen (H5PKaut).
 Public Class H5PKautTests
     <Fact>
-    Public Sub KautionenDesHausesUndEinerWohnung()
+    Public Sub KautionenDesHausesUndEinerWohnungMitSaldo()
         Run(Sub()
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusKaut.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PKaut
-                Assert.True(f.Visible)
-                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10)
+                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 2, 3, 6, 8, 9)
+                Assert.Equal({"15.01.2024|1/ 0 Name1|Kaution1|300,00|Z|3", "15.02.2024|2/ 0 Name2|Kaution2|600,00|Z|7",
+                              "||Summe Kautionen EUR|900,00|ZZZZZZZZZZZZZZZZZZZZ|ZZZZZZZZZZZZZZZZZZZZ"}, texte)
+                Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
                 f.ListViewEhtNr.Items(1).Selected = True
                 Application.DoEvents()
-                texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10)
-                Assert.NotEmpty(texte)
+                Assert.True(f.RadioKautEineEht.Checked)
+                texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 5, 6, 7)
+                Assert.Equal({"Kaution Soll|900,00||900,00", "Kaution2||600,00|300,00", "Summe EUR|900,00|600,00|300,00"}, texte)
+                Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument2))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KautionLoeschenFragtUndEntferntDieZahlung()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuAusKaut.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PKaut
+                f.MnuKautLoe.PerformClick()
+                Assert.Contains(Messages, Function(m) m.StartsWith("keine Buchung zum Löschen markiert !"))
+                f.ListViewAnzeige.Items(0).Selected = True
+                Answers.Enqueue(MsgBoxResult.Yes)
+                f.MnuKautLoe.PerformClick()
+                Assert.Contains(" 1 Buchungen löschen ?", Messages)
+                f.RadioKautEineEht.Checked = True
+                f.RadioKautHaus.Checked = True
+                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 6)
+                Assert.Equal({"Kaution2|600,00", "Summe Kautionen EUR|600,00"}, texte)
             End Sub)
     End Sub
 End Class

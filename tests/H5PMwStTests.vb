@@ -6,12 +6,24 @@ Public Class H5PMwStTests
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusMwSt.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PMwSt
-                Assert.True(f.Visible)
                 f.DTPMwStDatumVon.Value = #1/1/2024#
                 f.DTPMwStDatumBis.Value = #12/31/2024#
                 f.ButtonMwStAnzNeu.PerformClick()
-                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 3, 4, 6, 8, 12, 14, 16, 18)
-                Assert.NotEmpty(texte)
+                Assert.Equal({"15.02.2024|Miete2|1.000,00|95,00|2/ 0", "|Summe EUR|1.000,00|95,00|"}, H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 4, 6, 8, 12))
+                Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZeitraumVonNachBisWirdAbgewiesen()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuAusMwSt.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PMwSt
+                f.DTPMwStDatumVon.Value = #12/31/2024#
+                f.DTPMwStDatumBis.Value = #1/1/2024#
+                f.ButtonMwStAnzNeu.PerformClick()
+                Assert.Contains("Buchungsdatum von-bis prüfen !", Messages)
             End Sub)
     End Sub
 End Class
