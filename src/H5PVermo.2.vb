@@ -354,7 +354,7 @@ Partial Friend Class H5PVermo
         End Try
     End Sub
 
-    Public Sub MnuVermoEnde_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub MnuVermoEnde_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuVermoEnde.Click
 
         FileSystem.FileClose()
         Me.Close()

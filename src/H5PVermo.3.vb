@@ -241,7 +241,7 @@ Partial Friend Class H5PVermo
 
     End Sub
 	
-	Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrManA.Click
 		
 		FileClose() 'alle Files schließen 
         Close()
@@ -249,7 +249,7 @@ Partial Friend Class H5PVermo
 		
 	End Sub
 	
-	Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
 		
 		FileClose() 'alle Files schließen 
         Close()
@@ -257,7 +257,7 @@ Partial Friend Class H5PVermo
 		
 	End Sub
 	
-	Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
 		
 		FileClose() 'alle Files schließen 
         Close()
@@ -265,7 +265,7 @@ Partial Friend Class H5PVermo
 		
 	End Sub
 	
-	Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
 		
 		FileClose() 'alle Files schließen 
         Close()
@@ -273,7 +273,7 @@ Partial Friend Class H5PVermo
 		
 	End Sub
 	
-	Private Sub Druckerschrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Druckerschrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Druckerschrift.Click
 		
 		' HComDia1 is set before Show, so H5PComDia1 already has this value when it opens.
 		HComDia1 = "DS"
@@ -313,7 +313,7 @@ Partial Friend Class H5PVermo
 	''' Resets all page, line and section state to its start values, so a print run never continues
 	''' from where the last one stopped.
 	''' </summary>
-	Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+	Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 		
 120:
         Try

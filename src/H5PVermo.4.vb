@@ -1,7 +1,7 @@
 Partial Friend Class H5PVermo
     Inherits System.Windows.Forms.Form
 
-    Private Sub SeiteEinrichten_Click(sender As Object, e As EventArgs)
+    Private Sub SeiteEinrichten_Click(sender As Object, e As EventArgs) Handles SeiteEinrichten.Click
         SubSys6Open()
         SubSys6GetH()
         PageSetupDialog1.Document = PrintDocument1
@@ -44,7 +44,7 @@ Partial Friend Class H5PVermo
     End Sub
 
 
-    Private Sub LblVermoDatumHilfe_Click(sender As Object, e As EventArgs)
+    Private Sub LblVermoDatumHilfe_Click(sender As Object, e As EventArgs) Handles LblVermoDatumHilfe.Click
         Hilfe = "Der Vermögensbericht wird immer zum Jahresende erstellt."
         ' The popup appears 100 px right of and 20 px below the end-date picker's top-left corner,
         ' in screen coordinates.
@@ -59,7 +59,7 @@ Partial Friend Class H5PVermo
         H5PSollKaut.Show()
     End Sub
 
-    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewObjNr_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewObjNr.ColumnClick
         Try
             ' Column 0 holds only the selection mark set in SelectedIndexChanged and is not
             ' sortable.
@@ -217,7 +217,7 @@ Partial Friend Class H5PVermo
     End Sub
 
 
-    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListViewObjNr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListViewObjNr.SelectedIndexChanged
         Try
 80:         If ListViewObjNr.Items.Count = 0 Then Exit Sub
             If ListViewObjNr.SelectedItems.Count = 0 Then Exit Sub
@@ -404,14 +404,14 @@ Partial Friend Class H5PVermo
         H5PEinzE.Show()
     End Sub
 
-    Private Sub DTPVermoDatumBis_TextChanged(sender As Object, e As EventArgs)
+    Private Sub DTPVermoDatumBis_TextChanged(sender As Object, e As EventArgs) Handles DTPVermoDatumBis.TextChanged
         ' A new end date invalidates the report lists, while the unit list stays.
         ListViewBanken.Items.Clear()
         ListViewRueckstaende.Items.Clear()
         ListViewGuthaben.Items.Clear()
     End Sub
 
-    Private Sub MnuAbrWPla_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAbrWPla_Click(sender As Object, e As EventArgs) Handles MnuAbrWPla.Click
         FileClose()
         Me.Close()
         H5PWPla1.Show()

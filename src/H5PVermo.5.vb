@@ -18,7 +18,7 @@ Partial Friend Class H5PVermo
     Private Sub LblVermoDatumHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblVermoDatumHilfe.MouseLeave
         LblVermoDatumHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
-    Private Sub MnuAnzStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAnzStObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzStObj.Click
         ' The property number is passed on and this window is disabled before the property window
         ' opens.
         HUebergabeObjNr = H6ObjNr

@@ -6,7 +6,7 @@ Partial Class H5PVermo
     ''' nothing at all. Any other column first expands the list to full height, even columns that
     ''' then leave without sorting.
     ''' </summary>
-    Private Sub ListViewBanken_ColumnClick(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListViewBanken_ColumnClick(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewBanken.ColumnClick
 
         Try
             Select Case e.Column
@@ -468,7 +468,7 @@ Partial Class H5PVermo
     ''' <summary>
     ''' Switches the bank list between full and short height.
     ''' </summary>
-    Private Sub ListViewBanken_Click(sender As Object, e As EventArgs)
+    Private Sub ListViewBanken_Click(sender As Object, e As EventArgs) Handles ListViewBanken.Click
 
         ' Only the exact full height collapses the list. Any other height, the short one included,
         ' expands it.

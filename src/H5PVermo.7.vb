@@ -2,14 +2,14 @@ Partial Friend Class H5PVermo
     Inherits System.Windows.Forms.Form
 
 #Region " M E N Ü - R O U T I N E N - Mandanten "
-    Private Sub MnuAusVermo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuAusVermo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
         MsgBox("Sie befinden sich bereits im Programm:" & vbCrLf & HProgBez, MsgBoxStyle.Information, HProgBez)
     End Sub
 #End Region
 
 #Region "DruckProzeduren"
 
-    Private Sub DruckHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckHaus.Click
         ' The address is prepared before the dialog, so it is ready when printing starts.
         Call SubAnschriftHauseigentuemer()
 
@@ -23,7 +23,7 @@ Partial Friend Class H5PVermo
         End If
     End Sub
 
-    Private Sub DruckvorschauHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckvorschauHaus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckvorschauHaus.Click
         On Error GoTo Fehler
 
         Call SubAnschriftHauseigentuemer()
@@ -43,7 +43,7 @@ Fehler:
     End Sub
 
     'Druckvorschau Vermo Wohnung
-    Private Sub DruckvorschauWoh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckvorschauWoh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckvorschauWoh.Click
         On Error GoTo Fehler
 
         ' An empty list returns silently. A list with no selection shows a message instead.
@@ -89,7 +89,7 @@ Fehler:
         FileClose() : End
     End Sub
 
-    Private Sub DruckWoh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DruckWoh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DruckWoh.Click
         On Error GoTo Fehler
 
         If ListViewEhtNr.Items.Count = 0 Then Exit Sub
@@ -133,7 +133,7 @@ Fehler:
 #End Region
 
 #Region "ListViewEhtNr-Routines"
-    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.SelectedIndexChanged
         On Error GoTo Fehler
         If ListViewEhtNr.Items.Count = 0 Then Exit Sub
         ' With no selection the existing markers stay unchanged.
@@ -155,28 +155,28 @@ Fehler:
         FileClose() : End
     End Sub
 
-    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Enter
         ' The focus and mouse-over colours come from labels on Haus6Start. Leaving restores the
         ' other colour.
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.Leave
         ListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseEnter
         ListViewEhtNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListViewEhtNr_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewEhtNr.MouseLeave
         ListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 #End Region
 
     '--------------------------------------------------------------
 
-    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MnuBuchAltDatLoe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
         ' All open files are closed before this form closes and the deletion form opens.
         FileClose()
         Close()

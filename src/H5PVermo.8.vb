@@ -88,7 +88,8 @@ Partial Friend Class H5PVermo
     ''' </summary>
     Private Sub SubListViewAnzeigeAufbauStart()
         Try
-10:         If ListViewEhtNr.Items.Count = 0 Then Exit Sub
+10:         SubListViewBankenFuellen()
+            If ListViewEhtNr.Items.Count = 0 Then Exit Sub
             HEingabeAbMoVonDate = CDate(Mid(DateAdd(DateInterval.Month, 1, DTPVermoDatumVon.Value), 4, 7))
             HEingabeAbMoBisDate = CDate(Mid(DTPVermoDatumBis.Value, 4, 7))
             HEhtSuSaldoR14Rueckstaende = 0 : HEhtSuSaldoNKRueckstaende = 0 : HEhtSuSaldoR14Guthaben = 0 : HEhtSuSaldoNKGuthaben = 0
