@@ -2,7 +2,7 @@ Partial Friend Class H5PVermo
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The house's bank accounts 1 - 6 (those with a name or IBAN) with their balance on
+    ''' The house's bank accounts 1 - 6 (those with a name or IBAN, as FunAlphaFeldPruefen sees it) with their balance on
     ''' DTPVermoDatumBis: opening balance plus the payments ZAL61/ZAL62 booked to the bank up to
     ''' that day, summed as in H5PALLG2.SubBkAkt16Teil1. Columns 4 - 6, 8 and 9 hold the sort keys
     ''' that ListViewBanken_ColumnClick uses.
@@ -31,7 +31,8 @@ Partial Friend Class H5PVermo
             Next
 30:         For BkNr As Short = 1 To 6
                 HBK = BkNr : SubBkAkt16Teil4()
-                If HGewBkBez = vbNullString And HGewBkIBAN = vbNullString Then Continue For
+                HZwAlphaFeld = HGewBkBez & HGewBkIBAN
+                If Not CBool(FunAlphaFeldPruefen(HZwAlphaFeld)) Then Continue For
                 LVItemBanken = ListViewBanken.Items.Add(vbNullString)
                 HFunAnz1 = BkNr : LVItemBanken.SubItems.Add(FunAnz3N(HFunAnz1))
                 LVItemBanken.SubItems.Add(HGewBkBez) : LVItemBanken.SubItems.Add(HGewBkIBAN)
