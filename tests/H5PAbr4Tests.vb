@@ -3,37 +3,35 @@
 Public Class H5PAbr4Tests
 
     ' Writes one house with two flats, one account and two bookings through the program's own
-    ' record routines, then reopens the start window so it lists the house.
+    ' record routines, then reopens the start window so it lists the house. A payment (ZAL61)
+    ' needs a bank (HZalBk 1 to 6): SubZal6GetH blanks a record that fails SubZalPruefenAllg.
     Friend Shared Function StartMitHaus(em As String) As Haus6Start
         Start()
-        ' Files opened by the program are closed by the program's own FileClose (file numbers
-        ' belong to the assembly that opened them).
         H6ObjNr = 1
-        HObjEM = em
         H5PALLG2.SubObj6Form()
         HObjEM = em
         HObjStr = "Gartenweg 1"
         HObjlNKAbr = "31.12.2023"
         HObjEhtAnz = 2
-        H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6PutH()
+        H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6PutH() : FileClose(DNr6Obj)
         H5PALLG2.SubVKto6Leersaetze()
         HVKtoSatzNr = 1
         H5PALLG2.SubVKto6Open() : H5PALLG2.SubVKto6GetH()
         HVKtoSKZ = "KTO61" : HVKtoKurz = "Wasser" : HVKtoVer = 1 : HVKtoE1M2 = 2
-        H5PALLG2.SubVKto6PutH()
+        H5PALLG2.SubVKto6PutH() : FileClose(DNr6VKto)
         H5PALLG2.SubEht6Open() : H5PALLG2.SubZal6Open()
         For n = 1 To 2
             H5PALLG2.SubEht6Form()
-            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtAlphaCode = "Mieter" & n : HEhtEhtAnz = 1
+            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtAlphaCode = "Mieter" & n : HEhtEhtAnz = 1 : HEhtVBeg = "01.01.2023"
             HEhtSatzNr = n
             H5PALLG2.SubEht6PutH()
             H5PALLG2.SubZal6Form()
-            HZalSKZ = "ZAL61" : HZalVKtoNr = 1 : HZalAus = -300D * n
+            HZalSKZ = "ZAL61" : HZalVKtoNr = 1 : HZalBk = 1 : HZalAus = -300D * n
             HZalDat = "15.0" & n & ".2024" : HZalAbMo = "0" & n & ".2024"
             HZalSatzNr = n
             H5PALLG2.SubZal6PutH()
         Next
-        Global.HAUS6Test.My.MyProject.Forms.H5PWPla1.MnuWPla1Ende_Click(Nothing, Nothing)
+        FileClose()
         Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
@@ -59,8 +57,13 @@ Public Class H5PAbr4Tests
                     texte.Add(it.Text)
                 Next
                 Assert.Contains("Summe", texte)
-                Assert.Contains(texte, Function(t) t = "Guthaben" Or t = "Nachzahlung")
+                Assert.Contains("Nachzahlung", texte)
                 Assert.True(IsNumeric(a4.ListViewEhtNr.Items(1).SubItems(H5PAbr4.KopfEhtNr.EhtLNKEinnahme).Text))
+                ' both bookings of the account (300 + 600), split by flats: half on flat 2
+                Dim wasser = a4.ListViewNKAbr.Items(0)
+                Assert.Equal("Wasser", Trim(wasser.Text))
+                Assert.Equal("-900,00", Trim(wasser.SubItems(1).Text))
+                Assert.Equal("-450,00", Trim(wasser.SubItems(6).Text))
             End Sub)
     End Sub
 
