@@ -223,7 +223,7 @@ Partial Class H5PWPla5
             ' shows a warning, but the bank is still taken over below.
             HZwAlphaFeld = Strings.Left(CboWPla5Banken.Items.Item(CboWPla5Banken.SelectedIndex), 10)
 
-            If Not FunAlphaFeldPruefen(HZwAlphaFeld) Then MsgBox("IBAN fehlt in der gewählten Bank, siehe Stammdaten / Häuser / Banken ! ", MsgBoxStyle.Critical, HProgBez)
+            If Not CBool(FunAlphaFeldPruefen(HZwAlphaFeld)) Then MsgBox("IBAN fehlt in der gewählten Bank, siehe Stammdaten / Häuser / Banken ! ", MsgBoxStyle.Critical, HProgBez)
 
             ' HBK is 1-based: the first entry in the list is bank 1.
             HBK = CboWPla5Banken.SelectedIndex + 1
