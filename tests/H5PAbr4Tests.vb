@@ -1,11 +1,11 @@
 ' Annual statement (Abrechnung > Abrechnung erstellen): H5PAbr1 picks house and period, H5PAbr4
-' (tenants, M) builds the statement per flat.
+' (tenants, M) builds the statement per flat; owners (E) pass H5PAbr2 first.
 Public Class H5PAbr4Tests
 
     ' Writes one house with two flats, one account and two bookings through the program's own
     ' record routines, then reopens the start window so it lists the house. A payment (ZAL61)
     ' needs a bank (HZalBk 1 to 6): SubZal6GetH blanks a record that fails SubZalPruefenAllg.
-    Friend Shared Function StartMitHaus(em As String) As Haus6Start
+    Friend Shared Function StartMitHaus(em As String, Optional meAnteile As Decimal = 1000) As Haus6Start
         Start()
         H6ObjNr = 1
         H5PALLG2.SubObj6Form()
@@ -13,6 +13,7 @@ Public Class H5PAbr4Tests
         HObjStr = "Gartenweg 1"
         HObjlNKAbr = "31.12.2023"
         HObjEhtAnz = 2
+        HObjGA1 = meAnteile
         H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6PutH() : FileClose(DNr6Obj)
         H5PALLG2.SubVKto6Leersaetze()
         HVKtoSatzNr = 1
@@ -22,7 +23,7 @@ Public Class H5PAbr4Tests
         H5PALLG2.SubEht6Open() : H5PALLG2.SubZal6Open()
         For n = 1 To 2
             H5PALLG2.SubEht6Form()
-            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtAlphaCode = "Mieter" & n : HEhtEhtAnz = 1 : HEhtVBeg = "01.01.2023"
+            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtAlphaCode = "Mieter" & n : HEhtEhtAnz = 1 : HEhtVBeg = "01.01.2023" : HEhtGA1 = 500
             HEhtSatzNr = n
             H5PALLG2.SubEht6PutH()
             H5PALLG2.SubZal6Form()
@@ -64,6 +65,47 @@ Public Class H5PAbr4Tests
                 Assert.Equal("Wasser", Trim(wasser.Text))
                 Assert.Equal("-900,00", Trim(wasser.SubItems(1).Text))
                 Assert.Equal("-450,00", Trim(wasser.SubItems(6).Text))
+                ' print preview of the marked flat's statement
+                Dim doc = a4.PrintDocumentNKAbr
+                doc.PrintController = New Drawing.Printing.PreviewPrintController()
+                doc.Print()
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("Fehler in der Routine"))
+                Assert.True(SZ >= 1)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbrechnungEigentuemerUeberH5PAbr2()
+        Run(Sub()
+                Dim s = StartMitHaus("E")
+                s.MnuAbrAbr.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PAbr1.ButtonAbr1Vor.PerformClick()
+                Dim a2 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr2
+                Assert.True(a2.Visible)
+                a2.ButtonAbr2Vor.PerformClick()
+                Assert.False(a2.Visible)
+                Dim a4 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr4
+                Assert.True(a4.Visible)
+                a4.ListViewEhtNr.Items(0).Selected = True
+                Application.DoEvents()
+                Dim texte = a4.ListViewNKAbr.Items.Cast(Of ListViewItem).Select(Function(it) it.Text).ToList()
+                Assert.Contains("Zwischensumme", texte)
+                Assert.Contains("abzgl. Ihre Einzahlungen für Nebenkosten", texte)
+                Assert.Equal("-450,00", Trim(a4.ListViewNKAbr.Items(0).SubItems(6).Text))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbrechnungEigentuemerOhneMEAnteileImHausWirdAbgewiesen()
+        Run(Sub()
+                Dim s = StartMitHaus("E", 0)
+                s.MnuAbrAbr.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PAbr1.ButtonAbr1Vor.PerformClick()
+                Dim a2 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr2
+                a2.ButtonAbr2Vor.PerformClick()
+                Assert.Contains("Aufteilung nach ME-Anteile," & vbCrLf & "jedoch fehlt die Angabe im Haus !", Messages)
+                Assert.True(a2.Visible)
+                Assert.False(Global.HAUS6Test.My.MyProject.Forms.H5PAbr4.Visible)
             End Sub)
     End Sub
 
