@@ -1,3 +1,5 @@
+Imports System.Drawing.Printing
+
 Public Class H5PVKto1Tests
     Private Shared Function KontenBildschirm() As H5PVKto1
         Dim s = Start()
@@ -62,6 +64,34 @@ Public Class H5PVKto1Tests
                 f.CboVKto1Ver.SelectedIndex = 0
                 f.ButtonVKto1Sp.PerformClick()
                 Assert.Contains("HAUS6-Konto-Nr. 5 ist bereits gespeichert !", Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewPrintsTheAccountList()
+        Run(Sub()
+                Dim f = KontenBildschirm()
+                f.ButtonKeinKontoMuster.PerformClick()
+                Dim vorschau As New PreviewPrintController()
+                f.PrintDocument1.PrintController = vorschau
+                f.PrintDocument1.Print()
+                Dim seiten = vorschau.GetPreviewPageInfo()
+                Assert.Equal(1, seiten.Length)
+                Assert.Equal(1, SZ)
+                Assert.Equal(0, HDruZ2)
+                Dim bild = CType(seiten(0).Image, Bitmap)
+                ' the page carries ink: the list was drawn, not an empty sheet
+                Assert.Contains(Enumerable.Range(0, bild.Width * bild.Height \ 9), Function(i) bild.GetPixel(i * 3 Mod bild.Width, i * 3 \ bild.Width * 3).R < 128 AndAlso bild.GetPixel(i * 3 Mod bild.Width, i * 3 \ bild.Width * 3).A > 128)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintWithoutAccountsSaysSo()
+        Run(Sub()
+                Dim f = KontenBildschirm()
+                f.PrintDocument1.PrintController = New PreviewPrintController()
+                f.PrintDocument1.Print()
+                Assert.Contains("kein Konto zum Druck vorhanden !", Messages)
             End Sub)
     End Sub
 End Class
