@@ -30,6 +30,9 @@ Partial Friend Class H5PSolla
             ButtonAnzeigeNeu.Text = "Anzeige neu"
 
             HListViewObjNrHoeheVoll = HH300
+            ' The small list shows the header and one row in the fields' font (Mono cannot scroll
+            ' a row into a list too low to hold it).
+            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
             HListViewObjNrHoeheKlein = ListViewObjNr.Height
             HListViewObjNrMaxAnz = 1
             ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
