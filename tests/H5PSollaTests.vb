@@ -5,20 +5,31 @@ Public Class H5PSollaTests
     ' H5PEht1 save them), then reopens the start window so it lists the house, and selects it.
     Friend Shared Function StartMitMietshaus() As Haus6Start
         Start()
-        NewHouse(1, "M", "Teststr. 1", 100D, 2D)
+        Haus(1, "M", 2)
+        Return StartNeu()
+    End Function
+
+    ' House nr with flats let (M) or owned (E) since 2021, a rent of 400 + 100 per flat number and
+    ' 120 service charges, settled up to 31.12.2020 (each house has its own flat and charge files).
+    Friend Shared Sub Haus(nr As Short, em As String, anzahl As Integer)
+        NewHouse(nr, em, "Teststr. " & nr, 100D, anzahl)
         H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6GetH()
         HObjlNKAbr = "31.12.2020" : HObjlSoll = ""
         H5PALLG2.SubObj6PutH()
         H5PALLG2.SubVKto6Leersaetze()
         CloseFiles()
-        For n = 1 To 2
+        For n = 1 To anzahl
             H5PALLG2.SubEht6Form()
-            HEhtSKZ = "EHT61" : HEhtEM = "M" : HEhtNr1 = CShort(n) : HEhtName1 = "Mieter" & n : HEhtAlphaCode = "MIE" & n
+            HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtName1 = "Name" & n : HEhtAlphaCode = "ALP" & n
             HEhtEhtAnz = 1 : HEhtVBeg = "01.01.2021" : HEhtMMiete1Von = "01.01.2021"
-            HEhtMKMiete1 = 400D + 100D * n : HEhtMLNK = 120D : HEhtSatzNr = n
+            HEhtMKMiete1 = 400D + 100D * n : HEhtMLNK = 120D : HEhtELNK = 120D : HEhtSatzNr = n
             H5PALLG2.SubEht6Open() : H5PALLG2.SubEht6PutH()
             CloseFiles()
         Next
+    End Sub
+
+    ' Reopens the start window so it lists the houses written, and selects the first.
+    Friend Shared Function StartNeu() As Haus6Start
         Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()

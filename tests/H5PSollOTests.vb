@@ -1,0 +1,28 @@
+' Automatische Sollstellung für alle Häuser (Buchungen > H5PSollO) from the start window.
+Public Class H5PSollOTests
+
+    <Fact>
+    Public Sub SollstellungAllerHaeuserBuchtJedeWohnung()
+        Run(Sub()
+                Start()
+                H5PSollaTests.Haus(1, "M", 2)
+                H5PSollaTests.Haus(2, "E", 1)
+                Dim s = H5PSollaTests.StartNeu()
+                s.MnuBuchSollO.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PSollO
+                Application.DoEvents()
+                f.TxtSollOTextM.Text = "Miete"
+                f.TxtSollOTextE.Text = "Hausgeld"
+                f.ButtonSollOStart.PerformClick()
+                Assert.Equal("3 Sollstellungen für alle Häuser gebucht ! ", f.LblSollOFertig.Text)
+                H6ObjNr = 1
+                H5PSollaTests.LiesBuchung(2)
+                Assert.Equal("Miete", HZalText1.Trim())
+                Assert.Equal(600D, HZalMKMiete)
+                H6ObjNr = 2
+                H5PSollaTests.LiesBuchung(1)
+                Assert.Equal("Hausgeld", HZalText1.Trim())
+                Assert.Equal(120D, HZalENK)
+            End Sub)
+    End Sub
+End Class
