@@ -29,6 +29,9 @@ Partial Friend Class H5PSollKaut
             ListViewAnzeige.Columns.Add("Datum", HW90, HorizontalAlignment.Left)
             ListViewAnzeige.Columns.Add("Kaution EUR", HW111, HorizontalAlignment.Right)
             HListViewObjNrHoeheVoll = HH300
+            ' The small list shows the header and one row in the fields' font (Mono cannot scroll
+            ' a row into a list too low to hold it).
+            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
             HListViewObjNrHoeheKlein = ListViewObjNr.Height
             HListViewObjNrMaxAnz = 1
             HListViewEhtNrHoeheVoll = HH300

@@ -25,6 +25,9 @@ Partial Friend Class H5PSollm
             DTPSollmAbMo.Value = CDate(Mid(DTPSollmDatum.Value, 4, 7))
             LblSollmSpEnde.Visible = False
             HListViewObjNrHoeheVoll = HH300
+            ' The small list shows the header and one row in the fields' font (Mono cannot scroll
+            ' a row into a list too low to hold it).
+            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
             HListViewObjNrHoeheKlein = ListViewObjNr.Height
             HListViewObjNrMaxAnz = 1
             HListViewEhtNrHoeheVoll = HH300
