@@ -40,6 +40,12 @@ Partial Friend Class H5PAnw
             ZKeyPress = 0
             HAnwErfAend = Space(1)
 
+            ' The designer leaves the list one line high; it gets room for four managers and the
+            ' fields below move down by as much.
+            For Each HControl As Control In Me.Controls
+                If HControl.Top > ListViewAnwNr.Top Then HControl.Top = HControl.Top + HH75
+            Next
+            ListViewAnwNr.Height = ListViewAnwNr.Height + HH75
 30:         ' Mirror of FormClosing: the rows keep Haus6Start's order, so the indices match.
             ListViewAnwNr.Columns.Clear()
             ListViewAnwNr.Items.Clear()
