@@ -20,17 +20,22 @@ Friend Module AnwTestDaten
         Return s
     End Function
 
+    ' VB keeps FileOpen's numbers per assembly, so the files the program's routines opened are
+    ' closed in the program's assembly.
+    Public Sub ProgrammDateienSchliessen()
+        GetType(Microsoft.VisualBasic.FileSystem).GetMethod("CloseAllFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, {GetType(Reflection.Assembly)}, Nothing).Invoke(Nothing, {GetType(Haus6Start).Assembly})
+    End Sub
+
     Private Sub Haus(nr As Short, em As String, str As String, termi As String, bem As String)
         H6ObjNr = nr
         SubObj6Form()
         HObjEM = em : HObjStr = str : HObjPLZ = "12345" : HObjOrt = "Musterstadt"
         HObjlNKAbr = "31.12.2025" : HObjTermi01 = termi : HObjBem01 = bem
         HObjGA1Kurz = "MEA" : HObjGA2Kurz = "Wfl"
-        SubObj6Open() : SubObj6PutH() : FileClose(DNr6Obj)
-        SubVKto6Open()
+        SubObj6Open() : SubObj6PutH() : ProgrammDateienSchliessen()
         ' The house list takes a house only with its account file of 99 records of 500 bytes.
-        FilePut(DNr6VKto, New String(" "c, 498), 99)
-        FileClose(DNr6VKto)
+        HVKtoSatzNr = 99
+        SubVKto6Open() : SubVKto6PutH() : ProgrammDateienSchliessen()
     End Sub
 
     Private Sub Wohnung(obj As Short, nr As Short, em As String, name As String, vEnd As String, termi As String, bem As String)
@@ -41,7 +46,7 @@ Friend Module AnwTestDaten
         HEhtAlphaCode = "A" & nr : HEhtLage = "EG" : HEhtVEnd = vEnd : HEhtTermi1 = termi : HEhtBem1 = bem
         HEhtGA1 = 100 * nr : HEhtGA2 = 50
         HEhtSatzNr = nr
-        SubEht6Open() : SubEht6PutH() : FileClose(DNr6Eht)
+        SubEht6Open() : SubEht6PutH() : ProgrammDateienSchliessen()
     End Sub
 End Module
 
@@ -61,7 +66,7 @@ Public Class H5PAnwTests
                 f.ButtonAnwSp.PerformClick()
                 Assert.Equal("Hausverwaltung gespeichert !", f.LblAnwSpEnde.Text)
                 H6AnwNr = 7
-                SubAnw6Open() : SubAnw6GetH() : FileClose()
+                SubAnw6Open() : SubAnw6GetH() : ProgrammDateienSchliessen()
                 Assert.Equal("Sieben Verwaltung", Trim(HAnwName1))
                 f.MnuAnwEnde.PerformClick()
                 Assert.Equal(2, s.ListViewAnwNr.Items.Count)
