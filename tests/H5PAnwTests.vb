@@ -16,6 +16,8 @@ Friend Module AnwTestDaten
         Messages.Clear()
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
+        ' Without a window manager the window is never activated; Activated sets today's date.
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
         Application.DoEvents()
         Return s
     End Function
