@@ -1,0 +1,52 @@
+Imports System.Linq
+
+Public Class H5PAnzStTests
+    Private Shared Function Oeffnen(haus As Integer) As H5PAnzSt
+        Dim s = StartMitHaeusern()
+        s.ListViewObjNr.Items(haus).Selected = True
+        s.MnuStAnz.PerformClick()
+        Return Global.HAUS6Test.My.MyProject.Forms.H5PAnzSt
+    End Function
+
+    <Fact>
+    Public Sub OwnersShortAreListedAndPrinted()
+        Run(Sub()
+                Dim f = Oeffnen(0)
+                f.RadioAnzStEigentuemerKurz.Checked = True
+                Dim namen = f.ListViewAnzeige.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text).ToList()
+                ' Current owners only, each with name 1, name 2 and a blank line.
+                Assert.Equal(6, namen.Count)
+                Assert.Contains("Anna Alt", namen)
+                Assert.DoesNotContain("Carl Fort", namen)
+                Assert.Equal(1, H5PTermigOTests.Vorschau(f.PrintDocument1))
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AttendanceListTakesChosenShareAndIsRefreshed()
+        Run(Sub()
+                Dim f = Oeffnen(0)
+                f.RadioAnzStAnwesenheitLang.Checked = True
+                Assert.True(f.ButtonAnzStEigentuemerAnzNeu.Visible)
+                Assert.Equal("MEA", f.ListViewAnzeige.Columns(6).Text.TrimEnd(HPfeilSortAuf, HPfeilSortAb, " "c))
+                f.RadioAnzStEigentuemerGA2.Checked = True
+                f.TxtAnzStAnwesenheitOrtDatum.Text = "Musterstadt, 01.03.2099"
+                f.ButtonAnzStEigentuemerAnzNeu.PerformClick()
+                Assert.Equal("Wfl", f.ListViewAnzeige.Columns(6).Text.TrimEnd(HPfeilSortAuf, HPfeilSortAb, " "c))
+                Assert.True(H5PTermigOTests.Vorschau(f.PrintDocument1) >= 1)
+                f.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OwnerReportsRefuseRentedHouse()
+        Run(Sub()
+                Dim f = Oeffnen(1)
+                f.RadioAnzStEigentuemerKurz.Checked = True
+                Assert.Contains(Messages, Function(m) m.EndsWith("gilt nur für Eigentumswohnungen!"))
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
+                f.Close()
+            End Sub)
+    End Sub
+End Class
