@@ -257,7 +257,7 @@ Partial Friend Class H5PAnzSt
             e.Graphics.DrawString("Seite " & SZ, HDruFont, Brushes.Black, XPosDatumSeite, YPos)
             If TxtAnzStAnwesenheitOrtDatum.Visible Then
                 YPos = YPos + HDruZeilenhoehe
-                e.Graphics.DrawString(LblAnzStAnwesenheitOrtDatum.Text & " " & TxtAnzStAnwesenheitOrtDatum.Text, HDruFont, Brushes.Black, XPos1, YPos)
+                e.Graphics.DrawString(TxtAnzStAnwesenheitOrtDatum.Text, HDruFont, Brushes.Black, XPos1, YPos)
             End If
 510:        XPos = HSysDruRandLinks
             YPos = YPos + 2 * HDruZeilenhoehe
