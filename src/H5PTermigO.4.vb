@@ -73,7 +73,7 @@ Partial Friend Class H5PTermigO
                 ' characters, as dd.MM.yyyy does.
                 H5PKonst.HTextUeb1 = RadioTermigO.Text & Microsoft.VisualBasic.Left(DTPTermigOBis.Value, 10)
             Else
-                H5PKonst.HTextUeb1 = RadioTermiaO.Text & Microsoft.VisualBasic.Left(DTPTermigOBis.Value, 10)
+                H5PKonst.HTextUeb1 = RadioTermiaO.Text & Microsoft.VisualBasic.Left(DTPTermiaOBis.Value, 10)
             End If
             PrintDocument1.DefaultPageSettings.Landscape = False                                       'Auf Hochformat umschalten
             H5PKonst.HDruckenLandscape = False                                                         'Falls H5PFeJournal schon einmal aufgerufen wurde = Landscape=True dann auf Hochformat umschalten

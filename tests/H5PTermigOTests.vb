@@ -27,6 +27,13 @@ Public Class H5PTermigOTests
                 Assert.Equal(2, f.ListViewAnzeige.Items.Count)
                 Assert.Equal("A1", f.ListViewAnzeige.Items(1).SubItems(4).Text)
                 Assert.Equal(1, Vorschau(f.PrintDocument1))
+                ' All houses: the printed title names the date of that option.
+                f.DTPTermiaOBis.Value = New Date(2099, 6, 30)
+                f.RadioTermiaO.Checked = True
+                f.ButtonAnzNeuaO.PerformClick()
+                Assert.Equal(2, f.ListViewAnzeige.Items.Count)
+                Vorschau(f.PrintDocument1)
+                Assert.EndsWith("30.06.2099", HTextUeb1)
                 f.Close()
             End Sub)
     End Sub
