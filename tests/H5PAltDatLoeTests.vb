@@ -7,7 +7,7 @@ Public Class H5PAltDatLoeTests
         NeueBuchung(1, "ZAL63", "01.01.2024", -500D, "Soll Jan")
         NeueBuchung(1, "ZAL63", "01.06.2024", -500D, "Soll Jun")
         NeuesHaus(2, "Bahnhofstr. 7", "Krause")
-        Dim s = NeuStart()
+        Dim s = Reopen()
         s.MnuBuchAltDatLoe.PerformClick()
         Application.DoEvents()
         Return Global.HAUS6Test.My.MyProject.Forms.H5PAltDatLoe

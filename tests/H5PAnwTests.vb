@@ -12,21 +12,9 @@ Friend Module AnwTestDaten
         Wohnung(1, 3, "E", "Carl Fort", "31.12.2020", "", "")
         Haus(2, "M", "Mietweg 2", "", "")
         Wohnung(2, 1, "M", "Dora Dach", "", "", "")
-        Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
         Messages.Clear()
-        Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
-        s.Show()
-        ' Without a window manager the window is never activated; Activated sets today's date.
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
-        Application.DoEvents()
-        Return s
+        Return Reopen()
     End Function
-
-    ' VB keeps FileOpen's numbers per assembly, so the files the program's routines opened are
-    ' closed in the program's assembly.
-    Public Sub ProgrammDateienSchliessen()
-        GetType(Microsoft.VisualBasic.FileSystem).GetMethod("CloseAllFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, {GetType(Reflection.Assembly)}, Nothing).Invoke(Nothing, {GetType(Haus6Start).Assembly})
-    End Sub
 
     Private Sub Haus(nr As Short, em As String, str As String, termi As String, bem As String)
         H6ObjNr = nr
@@ -34,10 +22,10 @@ Friend Module AnwTestDaten
         HObjEM = em : HObjStr = str : HObjPLZ = "12345" : HObjOrt = "Musterstadt"
         HObjlNKAbr = "31.12.2025" : HObjTermi01 = termi : HObjBem01 = bem
         HObjGA1Kurz = "MEA" : HObjGA2Kurz = "Wfl"
-        SubObj6Open() : SubObj6PutH() : ProgrammDateienSchliessen()
+        SubObj6Open() : SubObj6PutH() : CloseFiles()
         ' The house list takes a house only with its account file of 99 records of 500 bytes.
         HVKtoSatzNr = 99
-        SubVKto6Open() : SubVKto6PutH() : ProgrammDateienSchliessen()
+        SubVKto6Open() : SubVKto6PutH() : CloseFiles()
     End Sub
 
     Private Sub Wohnung(obj As Short, nr As Short, em As String, name As String, vEnd As String, termi As String, bem As String)
@@ -48,7 +36,7 @@ Friend Module AnwTestDaten
         HEhtAlphaCode = "A" & nr : HEhtLage = "EG" : HEhtVEnd = vEnd : HEhtTermi1 = termi : HEhtBem1 = bem
         HEhtGA1 = 100 * nr : HEhtGA2 = 50
         HEhtSatzNr = nr
-        SubEht6Open() : SubEht6PutH() : ProgrammDateienSchliessen()
+        SubEht6Open() : SubEht6PutH() : CloseFiles()
     End Sub
 End Module
 
@@ -68,7 +56,7 @@ Public Class H5PAnwTests
                 f.ButtonAnwSp.PerformClick()
                 Assert.Equal("Hausverwaltung gespeichert !", f.LblAnwSpEnde.Text)
                 H6AnwNr = 7
-                SubAnw6Open() : SubAnw6GetH() : ProgrammDateienSchliessen()
+                SubAnw6Open() : SubAnw6GetH() : CloseFiles()
                 Assert.Equal("Sieben Verwaltung", Trim(HAnwName1))
                 f.MnuAnwEnde.PerformClick()
                 Assert.Equal(2, s.ListViewAnwNr.Items.Count)

@@ -6,7 +6,7 @@ Public Class H5PBuLoeTests
         NeueBuchung(1, "ZAL62", "12.01.2024", 500D, "Miete Jan")
         NeueBuchung(1, "ZAL63", "01.01.2024", -500D, "Soll Jan")
         NeuesHaus(2, "Bahnhofstr. 7", "Krause")
-        Dim s = NeuStart()
+        Dim s = Reopen()
         s.MnuBuchBuLoe.PerformClick()
         Application.DoEvents()
         Return Global.HAUS6Test.My.MyProject.Forms.H5PBuLoe

@@ -16,14 +16,14 @@ Public Class H5PJourTests
         HObjEhtAnz = 2
         HObjBkBez1 = "Sparkasse" : HObjBkIBAN1 = "DE02120300000000202051" : HObjBevBank1JN = True
         H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6PutH()
-        H5PALLG2.SubVKto6Leersaetze() : Zu()
+        H5PALLG2.SubVKto6Leersaetze() : CloseFiles()
         Dim konten = {"Wasser", "Miete", "Kaution", "Auslagen"}
         Dim ver = {1S, 32S, 33S, 30S}
         For k = 1 To 4
             HVKtoSatzNr = k
             H5PALLG2.SubVKto6Open() : H5PALLG2.SubVKto6GetH()
             HVKtoSKZ = "KTO61" : HVKtoKurz = konten(k - 1) : HVKtoVer = ver(k - 1) : HVKtoE1M2 = 2
-            H5PALLG2.SubVKto6PutH() : Zu()
+            H5PALLG2.SubVKto6PutH() : CloseFiles()
         Next
         H5PALLG2.SubEht6Open() : H5PALLG2.SubZal6Open()
         Dim satz = 0
@@ -54,23 +54,11 @@ Public Class H5PJourTests
                 H5PALLG2.SubZal6PutH()
             Next
         Next
-        Zu()
-        Global.HAUS6Test.My.MyProject.Forms.Haus6Start.Dispose()
-        Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
-        s.Show()
-        ' No window manager runs on the test display, so the start window's Activated (which sets
-        ' today's date) is raised here as Windows would raise it.
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
-        Application.DoEvents()
+        Dim s = Reopen()
         s.ListViewObjNr.Items(0).Selected = True
         Application.DoEvents()
         Return s
     End Function
-
-    ' Closes the files the program opened (file numbers belong to the program's assembly).
-    Friend Shared Sub Zu()
-        Global.HAUS6Test.My.MyProject.Forms.H5PEinzM.MnuEinzMEnde_Click(Nothing, Nothing)
-    End Sub
 
     ' A control of a form, also where the form keeps it Private.
     Friend Shared Function Ctl(Of T As Control)(f As Form, name As String) As T

@@ -10,7 +10,7 @@ Public Class H5PZahlTests
         Start()
         NeuesHaus(1, "Lindenstr. 1", "Meier", "Schulz")
         NeuesHaus(2, "Bahnhofstr. 7", "Krause")
-        Dim s = NeuStart()
+        Dim s = Reopen()
         s.MnuBuchZahl.PerformClick()
         Application.DoEvents()
         Return Global.HAUS6Test.My.MyProject.Forms.H5PZahl

@@ -17,13 +17,18 @@ Friend Module Program
         Dim folder = Path.Combine(Path.GetTempPath(), "haus6test", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Environment.SetEnvironmentVariable("ProgramData", folder)
+        Messages.Clear()
+        Answers.Clear()
+        OnDialog = Nothing
+        Return Reopen()
+    End Function
+
+    ' Opens the start window again on the same data folder, so that it lists what was written.
+    Public Function Reopen() As Haus6Start
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             f.Dispose()
         Next
         CloseFiles()
-        Messages.Clear()
-        Answers.Clear()
-        OnDialog = Nothing
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
         ' A window manager activates the window when it opens; a bare Xvfb has none.

@@ -7,21 +7,21 @@ Friend Module ZahlDaten
         HObjStr = strasse : HObjEM = "M" : HObjlNKAbr = "31.12.2020"
         HObjBkIBAN1 = "DE02120300000000202051" : HObjBevBank1JN = True
         HObjBkIBAN2 = "DE02500105170137075030"
-        SubObj6Open() : SubObj6PutH() : Schliessen()
+        SubObj6Open() : SubObj6PutH() : CloseFiles()
         For k As Short = 1 To 99
             HVKtoSatzNr = k
             SubVKto6Form()
             If k = 1 Then HVKtoSKZ = "KTO61" : HVKtoKurz = "Hausmeister" : HVKtoVer = 1 : HVKtoMwStProz = 19
             If k = 2 Then HVKtoSKZ = "KTO61" : HVKtoKurz = "Miete" : HVKtoVer = 32
-            SubVKto6Open() : SubVKto6PutH() : Schliessen()
+            SubVKto6Open() : SubVKto6PutH() : CloseFiles()
         Next
         For w As Short = 1 To CShort(mieter.Length)
             HEhtSatzNr = w
             SubEht6Form()
             HEhtSKZ = "EHT61" : HEhtNr1 = w : HEhtNr2 = 0 : HEhtEM = "M" : HEhtName1 = mieter(w - 1) : HEhtAlphaCode = mieter(w - 1)
-            SubEht6Open() : SubEht6PutH() : Schliessen()
+            SubEht6Open() : SubEht6PutH() : CloseFiles()
         Next
-        SubZal6Open() : Schliessen()
+        SubZal6Open() : CloseFiles()
     End Sub
 
     ' Appends a booking record (payment "ZAL61"/"ZAL62" or charge "ZAL63") to house nr.
@@ -33,30 +33,9 @@ Friend Module ZahlDaten
         HZalSKZ = skz : HZalDat = datum : HZalAbMo = Mid(datum, 4, 7) : HZalBk = bank : HZalText1 = text
         If skz = "ZAL61" Then HZalVKtoNr = 1 : HZalAus = betrag Else HZalVKtoNr = 2 : HZalEhtNr1 = 1 : HZalMKMiete = betrag
         If skz = "ZAL63" Then HZalVKtoNr = 0 : HZalBk = 0
-        SubZal6PutH() : Schliessen()
+        SubZal6PutH() : CloseFiles()
     End Sub
 
-    ' The VB run time keeps file numbers per assembly, so FileClose called here would not reach
-    ' the files the program's routines opened; this closes those.
-    Public Sub Schliessen()
-        GetType(FileSystem).GetMethod("CloseAllFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static,
-            Nothing, {GetType(Reflection.Assembly)}, Nothing).Invoke(Nothing, {GetType(H5PKonst).Assembly})
-    End Sub
-
-    ' Opens the start window again on the same data folder, so that it lists the houses written.
-    Public Function NeuStart() As Haus6Start
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            f.Dispose()
-        Next
-        Schliessen()
-        Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
-        s.Show()
-        ' Without a window manager the window is never activated; its Activated handler sets the
-        ' day's date that the booking screens use.
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
-        Application.DoEvents()
-        Return s
-    End Function
 
     ' Record numbers of the ZAL file of house nr that still hold a booking of the given kind.
     Public Function Buchungen(nr As Short, skz As String) As List(Of Decimal)
@@ -64,10 +43,10 @@ Friend Module ZahlDaten
         H6ObjNr = nr
         SubZal6Open()
         Dim n = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
-        Schliessen()
+        CloseFiles()
         For i = 1 To n
             HZalSatzNr = i
-            SubZal6Open() : SubZal6GetH() : Schliessen()
+            SubZal6Open() : SubZal6GetH() : CloseFiles()
             If HZalSKZ = skz Then l.Add(HZalAus + HZalMKMiete)
         Next
         Return l
