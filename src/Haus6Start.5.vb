@@ -35,6 +35,8 @@ Partial Friend Class Haus6Start
             ' so it ends as 0 or 1.
             H5PKonst.Z1 = 0
             If Type.GetType("Mono.Runtime") IsNot Nothing Then H5PKonst.Z1 = 1
+            ' Mono raises no Activated when the window first shows, as Windows does; Shown stands in for it.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then AddHandler Shown, Sub() OnActivated(EventArgs.Empty)
 
             ' This is a prefix test on OSFullName. "Microsoft Windows 8" also matches 8.1. Windows
             ' 10 and 11 need 20 characters so that the two digits are compared.
