@@ -12,6 +12,8 @@ Friend Module AnwTestDaten
         Wohnung(1, 3, "E", "Carl Fort", "31.12.2020", "", "")
         Haus(2, "M", "Mietweg 2", "", "")
         Wohnung(2, 1, "M", "Dora Dach", "", "", "")
+        Wohnung(2, 2, "M", "Emil Ende", "31.12.2020", "", "")
+        Wohnung(2, 3, "M", "Leer", "", "", "", True)
         Messages.Clear()
         Return Reopen()
     End Function
@@ -28,12 +30,12 @@ Friend Module AnwTestDaten
         SubVKto6Open() : SubVKto6PutH() : CloseFiles()
     End Sub
 
-    Private Sub Wohnung(obj As Short, nr As Short, em As String, name As String, vEnd As String, termi As String, bem As String)
+    Private Sub Wohnung(obj As Short, nr As Short, em As String, name As String, vEnd As String, termi As String, bem As String, Optional leer As Boolean = False)
         H6ObjNr = obj
         SubEht6Form()
         HEhtSKZ = "EHT61" : HEhtNr1 = nr : HEhtNr2 = 0 : HEhtEM = em
         HEhtName1 = name : HEhtName2 = "z. Hd. " & name : HEhtStr = "Hausweg " & nr : HEhtPLZ = "54321" : HEhtOrt = "Wohnort"
-        HEhtAlphaCode = "A" & nr : HEhtLage = "EG" : HEhtVEnd = vEnd : HEhtTermi1 = termi : HEhtBem1 = bem
+        HEhtAlphaCode = "A" & nr : HEhtLage = "EG" : HEhtVBeg = "01.01.2020" : HEhtVEnd = vEnd : HEhtLeerJN = leer : HEhtTermi1 = termi : HEhtBem1 = bem
         HEhtGA1 = 100 * nr : HEhtGA2 = 50
         HEhtSatzNr = nr
         SubEht6Open() : SubEht6PutH() : CloseFiles()
@@ -58,6 +60,14 @@ Public Class H5PAnwTests
                 H6AnwNr = 7
                 SubAnw6Open() : SubAnw6GetH() : CloseFiles()
                 Assert.Equal("Sieben Verwaltung", Trim(HAnwName1))
+                ' Changed: the first manager is picked in the list, its town changed and saved.
+                f.ListViewAnwNr.Items.Cast(Of ListViewItem).First(Function(i) Trim(i.SubItems(1).Text) = "1").Selected = True
+                Assert.Equal("1", Trim(f.TxtAnwNr.Text))
+                f.TxtAnwOrt.Text = "Neustadt"
+                f.ButtonAnwSp.PerformClick()
+                H6AnwNr = 1
+                SubAnw6Open() : SubAnw6GetH() : CloseFiles()
+                Assert.Equal("Neustadt", Trim(HAnwOrt))
                 f.MnuAnwEnde.PerformClick()
                 Assert.Equal(2, s.ListViewAnwNr.Items.Count)
                 Assert.Contains(s.ListViewAnwNr.Items.Cast(Of ListViewItem), Function(i) i.SubItems(2).Text.StartsWith("Sieben Verwaltung"))

@@ -49,4 +49,26 @@ Public Class H5PAnzStTests
                 f.Close()
             End Sub)
     End Sub
+
+    ' Tenant lists of a rented house (current tenants only, or all with the ended ones), its
+    ' vacant flats, and the list of all houses.
+    <Fact>
+    Public Sub TenantVacancyAndAllHouseReports()
+        Run(Sub()
+                Dim f = Oeffnen(1)
+                Dim spalte = Function(n As Integer) f.ListViewAnzeige.Items.Cast(Of ListViewItem).Select(Function(i) Trim(i.SubItems(n).Text)).ToList()
+                f.RadioAnzStMieterAkt.Checked = True
+                Assert.Contains("Dora Dach", spalte(3))
+                Assert.DoesNotContain("Emil Ende", spalte(3))
+                f.RadioAnzStMieterAlle.Checked = True
+                Assert.Contains("Emil Ende", spalte(3))
+                f.RadioAnzStLeerstand.Checked = True
+                Assert.Equal(1, f.ListViewAnzeige.Items.Count)
+                Assert.Equal("Mietweg 2", spalte(1)(0))
+                f.RadioAnzStAlleObj.Checked = True
+                Assert.Equal({"Gartenweg 1", "Mietweg 2"}, spalte(2))
+                Assert.Equal(1, H5PTermigOTests.Vorschau(f.PrintDocument1))
+                f.Close()
+            End Sub)
+    End Sub
 End Class

@@ -49,6 +49,14 @@ Public Class H5PWordgOTests
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PWordgO
                 f.ButtonUebergabeMarkierteEht.PerformClick()
                 Assert.Contains("keine Wohnungen zur Übergabe markiert !", Messages)
+                ' With one flat (2, Bernd Berg) marked, only that flat is written.
+                f.ListViewAnzeige.Items(1).Selected = True
+                Dim datei = Path.Combine(Haus6DatenLw.TrimEnd("\"c), "markiert.doc")
+                SpeichernUnter(f, datei)
+                f.ButtonUebergabeMarkierteEht.PerformClick()
+                Dim zeilen = File.ReadAllLines(datei)
+                Assert.Equal(2, zeilen.Length)
+                Assert.Contains("Bernd Berg", zeilen(1))
                 f.Close()
             End Sub)
     End Sub
