@@ -83,7 +83,8 @@ Partial Friend Class H5PSaldogO
 30:         For Each LVItemEhtNr In ListViewEhtNr.Items
                 HEhtSatzNr = CInt(LVItemEhtNr.SubItems(ListViewEhtNr.Columns.Count - 1).Text)
                 SubEht6Open() : SubEht6GetH() : FileClose(DNr6Eht)
-40:             If RadioSaldogONurVortraegeVon.Checked Then SubListViewAnzeigeAufbauNurVortraege() Else SubListViewAnzeigeSaldenRechnen(RadioSaldogONurMonat.Checked)
+40:             If RadioSaldogONurVortraegeVon.Checked Then SubListViewAnzeigeAufbauNurVortraege() : Continue For
+                SubListViewAnzeigeSaldenRechnen(RadioSaldogONurMonat.Checked)
                 HEhtSaldo1 = HEhtSu2 - HEhtSu1 : HEhtSaldo2 = HEhtSu4 - HEhtSu3
                 If RadioSaldogONurMinEht.Checked And HEhtSaldo1 + HEhtSaldo2 >= 0 Then Continue For
                 HEhtSuSaldo1 += HEhtSaldo1 : HEhtSuSaldo2 += HEhtSaldo2
