@@ -9,6 +9,26 @@ Partial Friend Class H5PSaldoaO
             Me.SetBounds(0, 0, Haus6Start.Width, Haus6Start.Height)
             Me.KeyPreview = True
             SubBsFelderAkt()
+            ' The designer holds only the item names: captions, title and month format come from
+            ' the start window, as in H5PSaldogO.
+            MnuSt.Text = Haus6Start.MnuSt.Text : MnuStObj.Text = Haus6Start.MnuStObj.Text : MnuStVKto.Text = Haus6Start.MnuStVKto.Text : MnuStEht.Text = Haus6Start.MnuStEht.Text
+            MnuStAnw.Text = Haus6Start.MnuStAnw.Text : MnuStAnz.Text = Haus6Start.MnuStAnz.Text : MnuStTermigO.Text = Haus6Start.MnuStTermigO.Text : MnuStWordgO.Text = Haus6Start.MnuStWordgO.Text
+            MnuBuch.Text = Haus6Start.MnuBuch.Text : MnuBuchSolla.Text = Haus6Start.MnuBuchSolla.Text : MnuBuchSollO.Text = Haus6Start.MnuBuchSollO.Text : MnuBuchSollm.Text = Haus6Start.MnuBuchSollm.Text
+            MnuBuchSollKaut.Text = Haus6Start.MnuBuchSollKaut.Text : MnuBuchZahl.Text = Haus6Start.MnuBuchZahl.Text : MnuBuchLoe.Text = Haus6Start.MnuBuchBuLoe.Text : MnuBuchAltDatLoe.Text = Haus6Start.MnuBuchAltDatLoe.Text
+            MnuAus.Text = Haus6Start.MnuAus.Text : MnuAusJour.Text = Haus6Start.MnuAusJour.Text : MnuAusEinzM.Text = Haus6Start.MnuAusEinzM.Text : MnuAusEinzE.Text = Haus6Start.MnuAusEinzE.Text
+            MnuAusAusl.Text = Haus6Start.MnuAusAusl.Text : MnuAusKaut.Text = Haus6Start.MnuAusKaut.Text : MnuAusObjAu.Text = Haus6Start.MnuAusObjAu.Text : MnuAusEinUeb.Text = Haus6Start.MnuAusEinUeb.Text
+            MnuAusVorSt.Text = Haus6Start.MnuAusVorSt.Text : MnuAusMWSt.Text = Haus6Start.MnuAusMwSt.Text : MnuAusKonto.Text = Haus6Start.MnuAusKonto.Text : MnuAusSaldogO.Text = Haus6Start.MnuAusSaldogO.Text
+            MnuAusSaldoaO.Text = Haus6Start.MnuAusSaldoaO.Text : MnuAusMahn.Text = Haus6Start.MnuAusMahn.Text : MnuAusVermo.Text = Haus6Start.MnuAusVermo.Text
+            MnuAbr.Text = Haus6Start.MnuAbr.Text : MnuAbrManA.Text = Haus6Start.MnuAbrManA.Text : MnuAbrAbr.Text = Haus6Start.MnuAbrAbr.Text : MnuAbrWPla.Text = Haus6Start.MnuAbrWPla.Text
+            MnuSich.Text = Haus6Start.MnuSich.Text : MnuSichSich1.Text = Haus6Start.MnuSichSich1.Text : MnuSichSich2.Text = Haus6Start.MnuSichSich2.Text
+            HProgBez = "HAUS6.17.1 Test  " & Haus6Start.MnuAusSaldoaO.Text
+            SubMeTextProgBezAnw() : Me.Text = HMeTextProgBezAnw
+            MenuStrip1.Width = Haus6Start.MenuStrip1.Width : MenuStrip2.Width = Haus6Start.MenuStrip2.Width : LblSaldoaOUeb1.Width = MenuStrip1.Width
+            LblSaldoaOUeb1.Text = Haus6Start.MnuAusSaldoaO.Text
+            DTPSaldoaOAlleBis.CustomFormat = "MM.yyyy" : DTPSaldoaONurVortraegeBis.CustomFormat = "MM.yyyy" : DTPSaldoaONurMonat.CustomFormat = "MM.yyyy"
+            ' The balance list fills the window below the options.
+            ListViewAnzeige.Width = ClientSize.Width - 2 * ListViewAnzeige.Left : ListViewAnzeige.Height = ClientSize.Height - ListViewAnzeige.Top - HH30
+            LblListViewAnzeigeHilfe.Left = ListViewAnzeige.Left + ListViewAnzeige.Width - HW45 : LblListViewAnzeigeHilfe.Top = ListViewAnzeige.Top : LblListViewAnzeigeHilfe.BringToFront()
             ListViewEhtNr.Visible = False
             DTPSaldoaOAlleBis.Value = Today
             DTPSaldoaONurVortraegeBis.Value = DTPSaldoaOAlleBis.Value
