@@ -89,7 +89,7 @@ Partial Friend Class H5PSaldoaO
                 SubObj6Open() : SubObj6GetH() : FileClose(DNr6Obj)
                 SubVKtoTLaden()
                 If Not HTVKtoGeladen Then Continue For
-                HEingabeAbMoVonDate = DateAdd(DateInterval.Month, 1, CDate(HObjlNKAbr))
+                HEingabeAbMoVonDate = DateAdd(DateInterval.Day, 1, CDate(HObjlNKAbr))
                 HEingabeAbMoBisDate = CDate(Mid(If(RadioSaldoaONurVortraegeBis.Checked, DTPSaldoaONurVortraegeBis.Value, DTPSaldoaOAlleBis.Value), 4, 7))
                 HEingabeAbMoDate = CDate(Mid(DTPSaldoaONurMonat.Value, 4, 7))
 30:             ReDim TWohZalSatzNr(500, 1002)
