@@ -149,8 +149,9 @@ Partial Friend Class H5PManA
             ' house and fills the account list.
             For Z1 = 0 To Haus6Start.ListViewObjNr.Items.Count - 1
                 If Haus6Start.ListViewObjNr.Items(Z1).Selected = True Then
-                    ListViewObjNr.Items(Z1).Selected = True
+                    ' Before the selection: its handlers count with the shared Z1.
                     ListViewObjNr.Items(Z1).EnsureVisible()
+                    ListViewObjNr.Items(Z1).Selected = True
                     Exit For
                 End If
             Next
