@@ -149,4 +149,25 @@ Public Class H5PEht1Tests
                 Assert.Equal(FunNumDru72(-30D), f.LblEht1Tab1EVSummeBetr.Text)
             End Sub)
     End Sub
+
+    ' Closing the form compares the flats' shares with the house's sums and names each that differs.
+    <Fact>
+    Public Sub ClosingComparesFlatSumsWithHouseSums()
+        Run(Sub()
+                Dim f = OpenFlats("E")
+                For Each w In {"1", "2"}
+                    f.MnuEht1Erf.PerformClick()
+                    f.TxtEht1Tab0EhtNr1.Text = w
+                    f.TxtEht1Tab0EhtNr2.Text = "0"
+                    f.TxtEht1Tab0Name1.Text = "Eigner " & w
+                    f.TxtEht1Tab0AlphaCode.Text = "EIGNER" & w
+                    f.DTPEht1Tab0VBeg.Checked = True
+                    f.TxtEht1Tab2QM.Text = If(w = "1", "80", "70")
+                    f.ButtonEht1Sp.PerformClick()
+                Next
+                f.MnuEht1Ende.PerformClick()
+                Application.DoEvents()
+                Assert.Contains(Messages, Function(m) m.StartsWith("Summe der Eigentümer-QM-Fläche = 150") AndAlso m.Contains("aber Haus-Summe = 0"))
+            End Sub)
+    End Sub
 End Class
