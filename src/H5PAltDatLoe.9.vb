@@ -597,6 +597,7 @@ Partial Friend Class H5PAltDatLoe
                     HZalKaut = HZalKaut * -1
                     SubAltDatLoeKautionen()
                 End If
+                If HZalSKZ = "ZAL61" Or HZalSKZ = "ZAL62" Then SubAltDatLoeBkAnf()
                 SubZAL61626364Loeschen()
                 HZalGeloescht = HZalGeloescht + 1
             Next
@@ -610,6 +611,25 @@ Partial Friend Class H5PAltDatLoe
             FileClose()
             End
         End Try
+    End Sub
+
+    ' A deleted payment goes into the opening balance of its bank, so the current bank balances,
+    ' formed from the opening balance and the payments, stay as the heading says.
+    Private Sub SubAltDatLoeBkAnf()
+        Hilf1 = HZalAus + HZalENK + HZalERueck1 + HZalERueck2 + HZalERueck3 + HZalERueck4 +
+            HZalEHz + HZalMKMiete + HZalMGSMiete + HZalMNK + HZalMHz + HZalAusl + HZalKaut
+        SubObj6Open()
+        SubObj6GetH()
+        Select Case HZalBk
+            Case 1 : HObjBkAnf1 = HObjBkAnf1 + Hilf1
+            Case 2 : HObjBkAnf2 = HObjBkAnf2 + Hilf1
+            Case 3 : HObjBkAnf3 = HObjBkAnf3 + Hilf1
+            Case 4 : HObjBkAnf4 = HObjBkAnf4 + Hilf1
+            Case 5 : HObjBkAnf5 = HObjBkAnf5 + Hilf1
+            Case 6 : HObjBkAnf6 = HObjBkAnf6 + Hilf1
+        End Select
+        SubObj6PutH()
+        FileClose(DNr6Obj)
     End Sub
 
     Private Sub ButtonAlteZahlLoe_Click(sender As Object, e As EventArgs) Handles ButtonAlteZahlLoe.Click, ButtonAlteSollLoe.Click

@@ -31,6 +31,8 @@ Public Class H5PAltDatLoeTests
                 Assert.Contains("1 Zahlungen gelöscht!", Messages)
                 Assert.Equal({-80D}, Buchungen(1, "ZAL61"))
                 Assert.Equal(0, a.ListViewAnzeige.Items.Count)
+                SubObj6Open() : SubObj6GetH() : CloseFiles()       ' bank balance unchanged: the
+                Assert.Equal(-119D, HObjBkAnf1)                    ' opening balance took the payment
             End Sub)
     End Sub
 
