@@ -35,6 +35,18 @@ Public Class H5PBuLoeTests
     End Sub
 
     <Fact>
+    Public Sub EineBankZeigtNurDieZahlungenDerMarkiertenBank()
+        Run(Sub()
+                Dim b = Oeffnen()
+                NeueBuchung(1, "ZAL62", "20.01.2024", 80D, "Miete Postbank", 2)
+                b.ListViewBanken.Items(1).Selected = True
+                b.RadioEineBank.Checked = True
+                Assert.Equal(1, b.ListViewAnzeige.Items.Count)
+                Assert.StartsWith("Miete Postbank", b.ListViewAnzeige.Items(0).SubItems(8).Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SollstellungenWerdenGetrenntGezeigtUndNurMarkierteGeloescht()
         Run(Sub()
                 Dim b = Oeffnen()

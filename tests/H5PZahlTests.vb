@@ -42,6 +42,8 @@ Public Class H5PZahlTests
                 Dim z = Oeffnen()
                 Ausgabe(z, "-50,00")
                 z.ButtonZahlSp.PerformClick()
+                z.MnuZahlLoe.PerformClick()
+                Assert.Contains("keine Zahlung zum Löschen markiert !", Messages)
                 z.ListViewZahlAlt.Items(0).Selected = True
                 Answers.Enqueue(MsgBoxResult.Yes)
                 z.MnuZahlLoe.PerformClick()
@@ -67,6 +69,23 @@ Public Class H5PZahlTests
                 Assert.Contains(Messages, Function(m) m.EndsWith(" = Null ?"))
                 Assert.Empty(Buchungen(1, "ZAL61"))
                 Assert.False(z.LblZahlSpEnde.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DatumNachHeuteFragtNachUndAbgerechneterMonatWirdAbgewiesen()
+        Run(Sub()
+                Dim z = Oeffnen()
+                Ausgabe(z, "-50")
+                z.DTPZahlDatum.Value = Today.AddDays(1)
+                Answers.Enqueue(MsgBoxResult.No)
+                z.ButtonZahlSp.PerformClick()
+                Assert.Contains("Warnung ! Buchungsdatum richtig ?", Messages)
+                z.DTPZahlDatum.Value = CDate("15.06.2020")
+                z.DTPZahlAbMo.Value = CDate("15.06.2020")      ' house 1 is settled up to 31.12.2020
+                z.ButtonZahlSp.PerformClick()
+                Assert.Contains(Messages, Function(m) m.Contains("bereits abgerechnet per 31.12.2020"))
+                Assert.Empty(Buchungen(1, "ZAL61"))
             End Sub)
     End Sub
 
