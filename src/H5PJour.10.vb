@@ -68,10 +68,35 @@ Partial Friend Class H5PJour
             Me.LblJourUeb1.BackColor = Haus6Start.LblFarbeGruenH6Logo.BackColor
             Me.LblJourUeb1.ForeColor = Haus6Start.LblFarbeGelbH6Logo.BackColor
 
+            '** Aufbau wie H5PEinUeb: Menüs, Überschrift, Haus/Bank/Wohnung, von-bis, Journal, USt-Summen
+            MenuStrip1.SetBounds(Haus6Start.MenuStrip1.Left, Haus6Start.MenuStrip1.Top, Haus6Start.MenuStrip1.Width, Haus6Start.MenuStrip1.Height)
+            MenuStrip2.SetBounds(Haus6Start.MenuStrip2.Left, Haus6Start.MenuStrip2.Top, Haus6Start.MenuStrip2.Width, Haus6Start.MenuStrip2.Height)
+            LblJourUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH6, MenuStrip2.Width, HH24)
+
             '** Objektnummer-Liste:
 200:        HListViewObjNrHoeheVoll = CShort(HH300)
-            HListViewObjNrHoeheKlein = CShort(ListViewObjNr.Height)
+            HListViewObjNrHoeheKlein = CShort(HH120)
             HListViewObjNrMaxAnz = 4 'Nur 4 Zeilen sichtbar.
+            ListViewObjNr.SetBounds(0, LblJourUeb1.Top + LblJourUeb1.Height + HH6, LblJourUeb1.Width / 3, HListViewObjNrHoeheKlein)
+            ListViewBanken.SetBounds(ListViewObjNr.Left + ListViewObjNr.Width + HW3, ListViewObjNr.Top, HW250 + HW24, ListViewObjNr.Height)
+            ListViewEhtNr.SetBounds(ListViewBanken.Left + ListViewBanken.Width + HW3, ListViewObjNr.Top,
+                                    LblJourUeb1.Width - ListViewBanken.Left - ListViewBanken.Width - HW3, ListViewObjNr.Height)
+            LblJourDatumVon.SetBounds(0, ListViewObjNr.Top + ListViewObjNr.Height + HH6, ListViewObjNr.Width, HH30)
+            DTPJourVon.SetBounds(ListViewBanken.Left, LblJourDatumVon.Top, HW105 + HW24, HH30)
+            LblJourVonHilfe.SetBounds(DTPJourVon.Left + DTPJourVon.Width, LblJourDatumVon.Top, HW18, HH30)
+            LblJourBis.SetBounds(LblJourVonHilfe.Left + LblJourVonHilfe.Width + HW3, LblJourDatumVon.Top, HW45, HH30)
+            DTPJourBis.SetBounds(LblJourBis.Left + LblJourBis.Width + HW3, LblJourDatumVon.Top, DTPJourVon.Width, HH30)
+            ButtonJourAnzNeu.SetBounds(DTPJourBis.Left + DTPJourBis.Width + HW3, LblJourDatumVon.Top, HW105, HH30)
+            LblJourBisHilfe.SetBounds(ButtonJourAnzNeu.Left + ButtonJourAnzNeu.Width, LblJourDatumVon.Top, HW18, HH30)
+            ListViewAnzeige.SetBounds(0, LblJourDatumVon.Top + LblJourDatumVon.Height + HH6, LblJourUeb1.Width, HH300 + HH30)
+            LblListViewAnzeigeHilfe.SetBounds(ListViewAnzeige.Width - HW33, ListViewAnzeige.Top, HW18, HH21)
+            LblJourAnzahl.SetBounds(0, ListViewAnzeige.Top + ListViewAnzeige.Height + HH3, ListViewObjNr.Width, HH24)
+            LblJourVorVonDatum.SetBounds(ListViewBanken.Left, LblJourAnzahl.Top, (LblJourUeb1.Width - ListViewBanken.Left) / 2, HH24)
+            LblJourNachBisDatum.SetBounds(LblJourVorVonDatum.Left + LblJourVorVonDatum.Width, LblJourAnzahl.Top, LblJourVorVonDatum.Width, HH24)
+            ListViewUSt.SetBounds(0, LblJourAnzahl.Top + LblJourAnzahl.Height + HH3, LblJourUeb1.Width, HH75 + HH45)
+            LblListViewUStHilfe.SetBounds(ListViewUSt.Width - HW33, ListViewUSt.Top, HW18, HH21)
+            LblListViewAnzeigeHilfe.BringToFront()
+            LblListViewUStHilfe.BringToFront()
             DTPJourVon.CustomFormat = "dd.MM.yyyy"
             DTPJourBis.CustomFormat = "dd.MM.yyyy"
 
