@@ -68,13 +68,25 @@ Partial Class H5PAusl
             Me.LblAuslUeb1.BackColor = Haus6Start.LblFarbeGruenH6Logo.BackColor
             Me.LblAuslUeb1.ForeColor = Haus6Start.LblFarbeGelbH6Logo.BackColor
 
+            '** Aufbau wie H5PEinzM: Menüs, Überschrift, Haus/Wohnung, Auswahlrahmen, Anzeige
+            MenuStrip1.SetBounds(Haus6Start.MenuStrip1.Left, Haus6Start.MenuStrip1.Top, Haus6Start.MenuStrip1.Width, Haus6Start.MenuStrip1.Height)
+            MenuStrip2.SetBounds(Haus6Start.MenuStrip2.Left, Haus6Start.MenuStrip2.Top, Haus6Start.MenuStrip2.Width, Haus6Start.MenuStrip2.Height)
+            LblAuslUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH6, MenuStrip2.Width, HH24)
+            LblAuslUeb1.Text = Haus6Start.MnuAusAusl.Text
+
             '** Objektnummer-Liste:
 200:        HListViewObjNrHoeheVoll = CShort(HH300)
-            HListViewObjNrHoeheKlein = CShort(ListViewObjNr.Height)
+            HListViewObjNrHoeheKlein = CShort(HH120)
             HListViewObjNrMaxAnz = 4 'Nur 4 Zeilen sichtbar.
             HListViewEhtNrHoeheVoll = CShort(HH300)
-            HListViewEhtNrHoeheKlein = CShort(ListViewEhtNr.Height)
+            HListViewEhtNrHoeheKlein = CShort(HH120)
             HListViewEhtNrMaxAnz = 4
+            ListViewObjNr.SetBounds(0, LblAuslUeb1.Top + LblAuslUeb1.Height + HH6, HW330 + HW6, HListViewObjNrHoeheKlein)
+            ListViewEhtNr.SetBounds(ListViewObjNr.Width + HW3, ListViewObjNr.Top, LblAuslUeb1.Width - ListViewObjNr.Width - HW3, HListViewEhtNrHoeheKlein)
+            GroupAuslAlleEine.SetBounds(0, ListViewObjNr.Top + ListViewObjNr.Height + HH6, LblAuslUeb1.Width, GroupAuslAlleEine.Height)
+            GroupAuslDatumAbMo.SetBounds(0, GroupAuslAlleEine.Top + GroupAuslAlleEine.Height + HH6, LblAuslUeb1.Width, GroupAuslDatumAbMo.Height)
+            ListViewAnzeige.SetBounds(0, GroupAuslDatumAbMo.Top + GroupAuslDatumAbMo.Height + HH6, LblAuslUeb1.Width,
+                                      Me.ClientSize.Height - GroupAuslDatumAbMo.Top - GroupAuslDatumAbMo.Height - HH12)
             DTPAuslDatumVon.CustomFormat = "dd.MM.yyyy"
             DTPAuslDatumBis.CustomFormat = "dd.MM.yyyy"
             DTPAuslAbMoVon.CustomFormat = "MM.yyyy"

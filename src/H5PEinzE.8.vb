@@ -112,7 +112,7 @@ Partial Friend Class H5PEinzE
             LblEinzEUeb1.Width = MenuStrip2.Width
             LblEinzEUeb1.BackColor = Haus6Start.LblFarbeGruenH6Logo.BackColor
             LblEinzEUeb1.ForeColor = Haus6Start.LblFarbeGelbH6Logo.BackColor
-            LblEinzEUeb1.Text = "Einzahlungen der Mieter"
+            LblEinzEUeb1.Text = "Einzahlungen der Woh.-Eigentümer"
 
 
 410:
