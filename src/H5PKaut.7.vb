@@ -167,7 +167,8 @@ Partial Friend Class H5PKaut
             Next
             HNumD = Summe
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
-            For Z4 = 7 To ListViewAnzeige.Columns.Count - 1
+            LVItemAnzeige.SubItems.Add(vbNullString) 'IBAN: die Sortierschlüssel stehen in den verdeckten Spalten
+            For Z4 = 8 To ListViewAnzeige.Columns.Count - 1
                 LVItemAnzeige.SubItems.Add(HZwSortEndeString)
             Next
             HSortSpalte = 0

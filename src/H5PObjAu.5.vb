@@ -473,8 +473,8 @@ Fehler_ExitAus:
             If RadioObjAuAbMo.Checked Then HTextUeb1 += Mid(DTPObjAuAbMoVon.Value, 4, 7) + " - " + Mid(DTPObjAuAbMoBis.Value, 4, 7)
 
             'Hochformat
-            PrintDocument1.DefaultPageSettings.Landscape = True
-            HDruckenLandscape = True
+            PrintDocument1.DefaultPageSettings.Landscape = False
+            HDruckenLandscape = False
             SubDruVorbereitung()
 
             e.Graphics.PageUnit = GraphicsUnit.Millimeter

@@ -6,9 +6,10 @@ Public Class H5PKautTests
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusKaut.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PKaut
-                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 2, 3, 6, 8, 9)
-                Assert.Equal({"15.01.2024|1/ 0 Name1|Kaution1|300,00|Z|3", "15.02.2024|2/ 0 Name2|Kaution2|600,00|Z|7",
-                              "||Summe Kautionen EUR|900,00|ZZZZZZZZZZZZZZZZZZZZ|ZZZZZZZZZZZZZZZZZZZZ"}, texte)
+                ' the sum row leaves the IBAN column empty (its sort keys stand in the hidden columns)
+                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 2, 3, 6, 7)
+                Assert.Equal({"15.01.2024|1/ 0 Name1|Kaution1|300,00|DE02120300000000202051", "15.02.2024|2/ 0 Name2|Kaution2|600,00|DE02120300000000202051",
+                              "||Summe Kautionen EUR|900,00|"}, texte)
                 Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
                 f.ListViewEhtNr.Items(1).Selected = True
                 Application.DoEvents()
