@@ -6,6 +6,8 @@ Public Class H5PAuslTests
                 Dim s = H5PJourTests.StartMitHaus("M")
                 s.MnuAusAusl.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAusl
+                Assert.Equal("Auslagen", f.LblAuslUeb1.Text)
+                Assert.Equal(s.MenuStrip2.Width, f.ListViewAnzeige.Width)
                 f.DTPAuslDatumVon.Value = #1/1/2024#
                 f.DTPAuslDatumBis.Value = #12/31/2024#
                 f.ButtonAuslDatumAnzNeu.PerformClick()

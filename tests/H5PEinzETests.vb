@@ -6,6 +6,7 @@ Public Class H5PEinzETests
                 Dim s = H5PJourTests.StartMitHaus("E")
                 s.MnuAusEinzE.PerformClick()
                 Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinzE
+                Assert.Equal("Einzahlungen der Woh.-Eigentümer", f.LblEinzEUeb1.Text)
                 f.DTPEinzEDatumVon.Value = #1/1/2024#
                 f.DTPEinzEDatumBis.Value = #12/31/2024#
                 f.ButtonAnzNeuDatum.PerformClick()

@@ -91,6 +91,9 @@ Public Class H5PJourTests
                 Dim j = Global.HAUS6Test.My.MyProject.Forms.H5PJour
                 Assert.True(j.Visible)
                 Assert.Equal(1, j.ListViewBanken.SelectedItems.Count)
+                ' laid out on the start window's width, the VAT sums inside the window
+                Assert.Equal(s.MenuStrip2.Width, j.ListViewAnzeige.Width)
+                Assert.True(j.ListViewUSt.Bottom <= j.ClientSize.Height)
                 j.DTPJourVon.Value = #1/1/2024#
                 j.DTPJourBis.Value = #12/31/2024#
                 j.ButtonJourAnzNeu.PerformClick()

@@ -20,6 +20,7 @@ Public Class H5PObjAuTests
                 Assert.Equal({"Wasser|15.01.2024|Wasser1|-119,00|19,00|1", "Wasser|15.02.2024|Wasser2|-238,00|38,00|5", "Wasser||Summe EUR|-357,00|57,00|"},
                              H5PJourTests.Zeilen(f.ListViewAnzeige, 2, 3, 5, 6, 7, 13))
                 Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
+                Assert.False(f.PrintDocument1.DefaultPageSettings.Landscape)
             End Sub)
     End Sub
 
