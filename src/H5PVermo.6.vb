@@ -163,7 +163,7 @@ Partial Class H5PVermo
     ''' Sorts the credit list. Columns 1, 3, 4, 5 and 6 sort; columns 0, 2 and any beyond 6 leave
     ''' without changing anything. Unlike the bank list, this handler never changes the height.
     ''' </summary>
-    Private Sub ListViewGuthaben_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewGuthaben_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewGuthaben.ColumnClick
         Try
 6:          H5PKonst.HColTextGes = ListViewGuthaben.Columns(e.Column).Text
 
@@ -318,7 +318,7 @@ Partial Class H5PVermo
     ''' Uses the same columns and the same code pairs as ListViewGuthaben_ColumnClick. A change to
     ''' one mapping most likely belongs in both.
     ''' </summary>
-    Private Sub ListViewRueckstaende_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub ListViewRueckstaende_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewRueckstaende.ColumnClick
 
         Try
 6:          H5PKonst.HColTextGes = ListViewRueckstaende.Columns(e.Column).Text

@@ -97,10 +97,12 @@ Partial Friend Class H5PVermo
                 MListView.ListViewItemSorter = Nothing : MListView.Items.Clear() : MListView.Columns.Clear()
                 MListView.Columns.Add(vbNullString, 0)
                 MListView.Columns.Add("Woh.", HW75, HorizontalAlignment.Right)
+                MListView.Columns.Add(vbNullString, 0)
                 MListView.Columns.Add("Name", HW176, HorizontalAlignment.Left)
                 MListView.Columns.Add("Rücklagen EUR ", HW111, HorizontalAlignment.Right)
                 MListView.Columns.Add(HTextBkOderNk7St & " EUR ", HW111, HorizontalAlignment.Right)
-                MListView.Columns.Add(vbNullString, 0)
+                MListView.Columns.Add("Saldo EUR ", HW111, HorizontalAlignment.Right)
+                For Z1 = 7 To 15 : MListView.Columns.Add(vbNullString, 0) : Next
             Next
 20:         For Each LVItemEhtNr In ListViewEhtNr.Items
                 HEhtSatzNr = CInt(LVItemEhtNr.SubItems(ListViewEhtNr.Columns.Count - 1).Text)
@@ -131,10 +133,8 @@ Partial Friend Class H5PVermo
                     SubListViewVermoZeile(ListViewGuthaben, LVItemEhtNr.SubItems(1).Text, Trim$(HEhtName1) & Space(1) & Trim$(HEhtName2), MSaldo1, MSaldo2, HEhtSatzNr.ToString)
                 End If
             Next
-40:         SubListViewVermoZeile(ListViewRueckstaende, HZwSortEndeString, "Summe", HEhtSuSaldoR14Rueckstaende, HEhtSuSaldoNKRueckstaende, vbNullString)
-            LVItemAnzeige.BackColor = Color.WhiteSmoke : LVItemAnzeige.SubItems(1).Text = vbNullString
-            SubListViewVermoZeile(ListViewGuthaben, HZwSortEndeString, "Summe", HEhtSuSaldoR14Guthaben, HEhtSuSaldoNKGuthaben, vbNullString)
-            LVItemAnzeige.BackColor = Color.WhiteSmoke : LVItemAnzeige.SubItems(1).Text = vbNullString
+40:         SubListViewVermoZeile(ListViewRueckstaende, vbNullString, "Summe", HEhtSuSaldoR14Rueckstaende, HEhtSuSaldoNKRueckstaende, vbNullString)
+            SubListViewVermoZeile(ListViewGuthaben, vbNullString, "Summe", HEhtSuSaldoR14Guthaben, HEhtSuSaldoNKGuthaben, vbNullString)
             HSortSpalte = 0
             ListViewRueckstaende.ListViewItemSorter = New CompareByColumnA() : ListViewGuthaben.ListViewItemSorter = New CompareByColumnA()
             Cursor = Cursors.Default
@@ -144,10 +144,30 @@ Partial Friend Class H5PVermo
         End Try
     End Sub
 
+    ''' <summary>
+    ''' One row of 16 cells as ListViewRueckstaende_ColumnClick and ListViewGuthaben_ColumnClick
+    ''' read them: 0 flat key, 1 flat, 2 name key, 3 name, 4 reserves, 5 running costs, 6 balance,
+    ''' 7 to 9 ascending amount keys, 10 descending flat key, 11 descending name key, 12 to 14
+    ''' descending amount keys, 15 record number. The total row (no record number) holds
+    ''' HZwSortEndeString in every key, so it stays last in either order.
+    ''' </summary>
     Private Sub SubListViewVermoZeile(ByVal MListView As ListView, ByVal EhtNr As String, ByVal Name As String, ByVal Saldo1 As Decimal, ByVal Saldo2 As Decimal, ByVal SatzNr As String)
-        LVItemAnzeige = MListView.Items.Add(EhtNr.PadLeft(20))
-        LVItemAnzeige.SubItems.Add(EhtNr) : LVItemAnzeige.SubItems.Add(Name)
-        LVItemAnzeige.SubItems.Add(FunNumDru72(Saldo1)) : LVItemAnzeige.SubItems.Add(FunNumDru72(Saldo2)) : LVItemAnzeige.SubItems.Add(SatzNr)
+        Dim MSumme As Boolean = (SatzNr = vbNullString)
+        LVItemAnzeige = MListView.Items.Add(If(MSumme, HZwSortEndeString, EhtNr.PadLeft(20)))
+        LVItemAnzeige.SubItems.Add(EhtNr) : LVItemAnzeige.SubItems.Add(If(MSumme, HZwSortEndeString, Name)) : LVItemAnzeige.SubItems.Add(Name)
+        LVItemAnzeige.SubItems.Add(FunNumDru72(Saldo1)) : LVItemAnzeige.SubItems.Add(FunNumDru72(Saldo2)) : LVItemAnzeige.SubItems.Add(FunNumDru72(Saldo1 + Saldo2))
+        For Each MBetrag As Decimal In {Saldo1, Saldo2, Saldo1 + Saldo2}
+            SubSortBetrAuf(MBetrag) : LVItemAnzeige.SubItems.Add(If(MSumme, HZwSortEndeString, HSortBetrAusgabeStr))
+        Next
+        HFunAnz1 = 1000 - HEhtNr1 : HFunAnz2 = 100 - HEhtNr2
+        LVItemAnzeige.SubItems.Add(If(MSumme, HZwSortEndeString, FunAnzEhtNr12(HFunAnz1, HFunAnz2)))
+        HSortAlphaFeldAbVorgabe = Name : SubSortAlphaFeldAb()
+        LVItemAnzeige.SubItems.Add(If(MSumme, HZwSortEndeString, HSortAlphaFeldAbAusgabe))
+        For Each MBetrag As Decimal In {Saldo1, Saldo2, Saldo1 + Saldo2}
+            SubSortBetrAb(MBetrag) : LVItemAnzeige.SubItems.Add(If(MSumme, HZwSortEndeString, HSortBetrAusgabeStr))
+        Next
+        LVItemAnzeige.SubItems.Add(SatzNr)
+        If MSumme Then LVItemAnzeige.BackColor = Color.WhiteSmoke
     End Sub
 
 End Class

@@ -84,8 +84,8 @@ Partial Friend Class H5PVermo
             ' A section prints its heading and rows until the page is full; its counter keeps the
             ' next row for the following page.
             If HDruBankenJN Then HDruBankenJN = FunDruListe(e, ListViewBanken, LblVermoBanken.Text, {1, 2, 3, 7}, HDruZ2, HFontStandard)
-110:        If Not HDruBankenJN And HDruRueckstaendeJN Then HDruRueckstaendeJN = FunDruListe(e, ListViewRueckstaende, LblVermoRueckstaende.Text, {1, 2, 3, 4}, HDruZZRueckstaende, HFontStandard)
-            If Not HDruRueckstaendeJN And HDruGuthabenJN Then HDruGuthabenJN = FunDruListe(e, ListViewGuthaben, LblVermoGuthaben.Text, {1, 2, 3, 4}, HDruZZGuthaben, HFontStandard)
+110:        If Not HDruBankenJN And HDruRueckstaendeJN Then HDruRueckstaendeJN = FunDruListe(e, ListViewRueckstaende, LblVermoRueckstaende.Text, {1, 3, 4, 5, 6}, HDruZZRueckstaende, HFontStandard)
+            If Not HDruRueckstaendeJN And HDruGuthabenJN Then HDruGuthabenJN = FunDruListe(e, ListViewGuthaben, LblVermoGuthaben.Text, {1, 3, 4, 5, 6}, HDruZZGuthaben, HFontStandard)
             e.HasMorePages = HDruBankenJN Or HDruRueckstaendeJN Or HDruGuthabenJN
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".PrintDocument1.PrintPage !" & vbNewLine & "Fehlerzeile = " & CStr(Err.Erl)

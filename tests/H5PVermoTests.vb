@@ -43,4 +43,22 @@ Public Class H5PVermoTests
                 f.Close()
             End Sub)
     End Sub
+
+    ' The credit list of two owners sorts by balance on a click on its header, the other way round
+    ' on the next click; the total row stays last.
+    <Fact>
+    Public Sub GuthabenSortiertNachSaldo()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("E")
+                s.MnuAusVermo.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PVermo
+                f.DTPVermoDatumBis.Value = #12/31/2024#
+                f.ButtonVermoAnzNeu.PerformClick()
+                Assert.Equal({"1/ 0|Name1|0,00|480,00|480,00", "2/ 0|Name2|0,00|960,00|960,00", "|Summe|0,00|1.440,00|1.440,00"}, H5PJourTests.Zeilen(f.ListViewGuthaben, 1, 3, 4, 5, 6))
+                For Each erwartet In {"Name1|Name2|Summe", "Name2|Name1|Summe"}
+                    GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListViewGuthaben, {New ColumnClickEventArgs(6)})
+                    Assert.Equal(erwartet, String.Join("|", H5PJourTests.Zeilen(f.ListViewGuthaben, 3)))
+                Next
+            End Sub)
+    End Sub
 End Class
