@@ -98,10 +98,10 @@ Partial Friend Class H5PVermo
                 MListView.Columns.Add(vbNullString, 0)
                 MListView.Columns.Add("Woh.", HW75, HorizontalAlignment.Right)
                 MListView.Columns.Add(vbNullString, 0)
-                MListView.Columns.Add("Name", HW176, HorizontalAlignment.Left)
-                MListView.Columns.Add("Rücklagen EUR ", HW111, HorizontalAlignment.Right)
-                MListView.Columns.Add(HTextBkOderNk7St & " EUR ", HW111, HorizontalAlignment.Right)
-                MListView.Columns.Add("Saldo EUR ", HW111, HorizontalAlignment.Right)
+                MListView.Columns.Add("Name", HW126, HorizontalAlignment.Left)
+                MListView.Columns.Add("Rücklagen EUR ", HW90, HorizontalAlignment.Right)
+                MListView.Columns.Add(HTextBkOderNk7St & " EUR ", HW90, HorizontalAlignment.Right)
+                MListView.Columns.Add("Saldo EUR ", HW90, HorizontalAlignment.Right)
                 For Z1 = 7 To 15 : MListView.Columns.Add(vbNullString, 0) : Next
             Next
 20:         For Each LVItemEhtNr In ListViewEhtNr.Items
