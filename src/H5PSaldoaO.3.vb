@@ -93,7 +93,7 @@ Partial Class H5PSaldoaO
         ListViewAnzeige.Items.Clear()
     End Sub
 
-    Private Sub LblListViewAnzeigeHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblListViewAnzeigeHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblListViewAnzeigeHilfe.Click
         ' <LblListViewAnzeigeHilfe = Aufruf in Fmr : H5PSaldoaO>
         H5PKonst.Hilfe = "Für die Anzeige ist keine weitere Sortierung vorgesehen."
         ' The popup is placed 700 pixels into the list view, converted to screen coordinates.

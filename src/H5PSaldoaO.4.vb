@@ -24,11 +24,11 @@ Partial Class H5PSaldoaO
         End Try
     End Sub
 
-    Private Sub ListViewAnzeige_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.Enter
         ListViewAnzeige.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub ListViewAnzeige_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListViewAnzeige_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewAnzeige.Leave
         ListViewAnzeige.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
     ''' <summary>

@@ -386,7 +386,7 @@ Partial Friend Class H5PSaldogO
 	End Sub	' Sub ListViewAnzeige_MouseLeave
 
 	'*****************************************************************************************
-	Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MnuAusVermo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusVermo.Click
 
 		' All files are closed before this form closes, so the next form starts with none of them
 		' open.
@@ -422,7 +422,7 @@ Partial Friend Class H5PSaldogO
 	End Sub
 
 	'*****************************************************************************************
-	Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub MnuBuchAltDatLoe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchAltDatLoe.Click
 
 		' All files are closed before this form closes, as in the menu above.
 		FileClose()	' Alle Dateien schliessen
