@@ -104,7 +104,7 @@ Partial Friend Class H5PWPla1
             'Dateien schließen, Formular beenden, Planbeträge je Konto anzeigen
             FileClose()
             Me.Close()
-            H5PWPla3.Show()
+            H5PWPla2.Show()
 
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name &

@@ -1,20 +1,46 @@
 ' Business plan (Abrechnung > Wirtschaftsplan): H5PWPla1 picks house and period and goes forward
-' to H5PWPla3, then H5PWPla5 (tenants, M) or H5PWPla4 and H5PWPla5 (owners, E).
+' to H5PWPla2 (planned expenses per account), H5PWPla3, then H5PWPla5 (tenants, M) or H5PWPla4 and H5PWPla5 (owners, E).
 Public Class H5PWPla1Tests
 
     <Fact>
-    Public Sub WirtschaftsplanVorZeigtPlanbetraegeJeKonto()
+    Public Sub WirtschaftsplanPlanbetraegeJeKonto()
         Run(Sub()
                 Dim s = H5PAbr4Tests.StartMitHaus("M")
                 s.MnuAbrWPla.PerformClick()
                 Dim w1 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla1
                 Assert.Equal(1, w1.ListViewObjNr.SelectedItems.Count)
                 Assert.Equal("01.2024", Mid(w1.DTPWPla1Von.Value, 4, 7))
+                w1.DTPWPla1AltVon.Value = w1.DTPWPla1Von.Value
+                w1.DTPWPla1AltBis.Value = w1.DTPWPla1Bis.Value
                 w1.ButtonWPla1Vor.PerformClick()
                 Assert.False(w1.Visible)
-                Dim w3 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla3
-                Assert.True(w3.Visible)
-                Assert.Equal("Wirtschaftsplan für das Haus Nr. 1 Gartenweg 1  für die Monate 01.2024 bis 12.2024", w3.LblWPla3Oben1.Text)
+                Dim w2 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla2
+                Assert.True(w2.Visible)
+                Assert.Equal("Wirtschaftsplan für das Haus Nr. 1 Gartenweg 1  für die Monate 01.2024 bis 12.2024", w2.LblWPla2Oben1.Text)
+                ' the account's expenses of the comparison months (-300 and -600)
+                Dim zeile = w2.ListViewVKtoNr.Items(0)
+                Assert.Equal("900,00", Trim(zeile.SubItems(2).Text))
+                zeile.Selected = True
+                w2.TxtWPla2Neu.Text = "viel"
+                w2.ButtonWPla2Sp.PerformClick()
+                Assert.Contains("Ausgaben neu EUR prüfen !", Messages)
+                w2.TxtWPla2Neu.Text = "1200"
+                w2.ButtonWPla2Sp.PerformClick()
+                Assert.Equal("1.200,00", Trim(zeile.SubItems(3).Text))
+                HVKtoSatzNr = 1
+                H5PALLG2.SubVKto6Open() : H5PALLG2.SubVKto6GetH() : FileClose()
+                Assert.Equal(1200D, HVKtoWPla)
+                Assert.Equal(-900D, HVKtoAlt)
+                w2.ButtonWPla2Vor.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PWPla3.ButtonWPla3Vor.PerformClick()
+                Dim w5 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla5
+                w5.ListViewEhtNr.Items(0).Selected = True
+                Application.DoEvents()
+                Dim wasser = w5.ListViewWPla.Items.Cast(Of ListViewItem).First(Function(it) Trim(it.Text) = "Wasser")
+                Dim betraege = wasser.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(t) Trim(t.Text)).ToList()
+                Assert.Contains("900,00", betraege)
+                Assert.Contains("1.200,00", betraege)
+                Assert.Contains("600,00", betraege)
             End Sub)
     End Sub
 
@@ -24,6 +50,7 @@ Public Class H5PWPla1Tests
                 Dim s = H5PAbr4Tests.StartMitHaus("M")
                 s.MnuAbrWPla.PerformClick()
                 Global.HAUS6Test.My.MyProject.Forms.H5PWPla1.ButtonWPla1Vor.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PWPla2.ButtonWPla2Vor.PerformClick()
                 Global.HAUS6Test.My.MyProject.Forms.H5PWPla3.ButtonWPla3Vor.PerformClick()
                 Dim w5 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla5
                 Assert.True(w5.Visible)
@@ -44,6 +71,7 @@ Public Class H5PWPla1Tests
                 Dim s = H5PAbr4Tests.StartMitHaus("E")
                 s.MnuAbrWPla.PerformClick()
                 Global.HAUS6Test.My.MyProject.Forms.H5PWPla1.ButtonWPla1Vor.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PWPla2.ButtonWPla2Vor.PerformClick()
                 Global.HAUS6Test.My.MyProject.Forms.H5PWPla3.ButtonWPla3Vor.PerformClick()
                 Dim w4 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla4
                 Assert.True(w4.Visible)

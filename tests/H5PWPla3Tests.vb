@@ -18,6 +18,7 @@ Public Class H5PWPla3Tests
         Application.DoEvents()
         s.MnuAbrWPla.PerformClick()
         Global.HAUS6Test.My.MyProject.Forms.H5PWPla1.ButtonWPla1Vor.PerformClick()
+        Global.HAUS6Test.My.MyProject.Forms.H5PWPla2.ButtonWPla2Vor.PerformClick()
         Dim w3 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla3
         w3.ListViewVKtoNr.Items(0).Selected = True
         Application.DoEvents()
