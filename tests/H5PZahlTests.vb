@@ -108,4 +108,13 @@ Public Class H5PZahlTests
                 Assert.Equal({500D}, Buchungen(1, "ZAL62"))
             End Sub)
     End Sub
+    <Fact>
+    Public Sub MenueKontoauszugOeffnetKontoauszuege()
+        Run(Sub()
+                Dim z = Oeffnen()
+                z.MnuAusKonto.PerformClick()
+                Assert.False(z.Visible)
+                Assert.True(Global.HAUS6Test.My.MyProject.Forms.H5PKonto.Visible)
+            End Sub)
+    End Sub
 End Class
