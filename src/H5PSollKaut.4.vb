@@ -15,6 +15,45 @@ Partial Friend Class H5PSollKaut
             SubMeTextProgBezAnw()
             Me.Text = HMeTextProgBezAnw
             Me.Icon = Haus6Start.Icon
+            ' Menu texts as the start window shows them, as every other form copies them.
+            MnuSt.Text = Haus6Start.MnuSt.Text
+            MnuStObj.Text = Haus6Start.MnuStObj.Text
+            MnuStVKto.Text = Haus6Start.MnuStVKto.Text
+            MnuStEht.Text = Haus6Start.MnuStEht.Text
+            MnuStAnw.Text = Haus6Start.MnuStAnw.Text
+            MnuStAnz.Text = Haus6Start.MnuStAnz.Text
+            MnuStWordgO.Text = Haus6Start.MnuStWordgO.Text
+            MnuStTermigO.Text = Haus6Start.MnuStTermigO.Text
+            MnuBuch.Text = Haus6Start.MnuBuch.Text
+            MnuBuchSolla.Text = Haus6Start.MnuBuchSolla.Text
+            MnuBuchSollO.Text = Haus6Start.MnuBuchSollO.Text
+            MnuBuchSollm.Text = Haus6Start.MnuBuchSollm.Text
+            MnuBuchSollKaut.Text = Haus6Start.MnuBuchSollKaut.Text
+            MnuBuchZahl.Text = Haus6Start.MnuBuchZahl.Text
+            MnuBuchLoe.Text = Haus6Start.MnuBuchBuLoe.Text
+            MnuBuchAltDatLoe.Text = Haus6Start.MnuBuchAltDatLoe.Text
+            MnuAus.Text = Haus6Start.MnuAus.Text
+            MnuAusJour.Text = Haus6Start.MnuAusJour.Text
+            MnuAusEinzM.Text = Haus6Start.MnuAusEinzM.Text
+            MnuAusEinzE.Text = Haus6Start.MnuAusEinzE.Text
+            MnuAusAusl.Text = Haus6Start.MnuAusAusl.Text
+            MnuAusKaut.Text = Haus6Start.MnuAusKaut.Text
+            MnuAusObjAu.Text = Haus6Start.MnuAusObjAu.Text
+            MnuAusEinUeb.Text = Haus6Start.MnuAusEinUeb.Text
+            MnuAusVorSt.Text = Haus6Start.MnuAusVorSt.Text
+            MnuAusMWSt.Text = Haus6Start.MnuAusMWSt.Text
+            MnuAusKonto.Text = Haus6Start.MnuAusKonto.Text
+            MnuAusSaldogO.Text = Haus6Start.MnuAusSaldogO.Text
+            MnuAusSaldoaO.Text = Haus6Start.MnuAusSaldoaO.Text
+            MnuAusMahn.Text = Haus6Start.MnuAusMahn.Text
+            MnuAusVermo.Text = Haus6Start.MnuAusVermo.Text
+            MnuAbr.Text = Haus6Start.MnuAbr.Text
+            MnuAbrManA.Text = Haus6Start.MnuAbrManA.Text
+            MnuAbrAbr.Text = Haus6Start.MnuAbrAbr.Text
+            MnuAbrWPla.Text = Haus6Start.MnuAbrWPla.Text
+            MnuSich.Text = Haus6Start.MnuSich.Text
+            MnuSichSich1.Text = Haus6Start.MnuSichSich1.Text
+            MnuSichSich2.Text = Haus6Start.MnuSichSich2.Text
             LblSollKautUeb1.Text = Haus6Start.MnuBuchSollKaut.Text
 
 20:         DTPSollKautDatum.Format = DateTimePickerFormat.Custom
@@ -29,14 +68,15 @@ Partial Friend Class H5PSollKaut
             ListViewAnzeige.Columns.Add("Datum", HW90, HorizontalAlignment.Left)
             ListViewAnzeige.Columns.Add("Kaution EUR", HW111, HorizontalAlignment.Right)
             HListViewObjNrHoeheVoll = HH300
-            ' The small list shows the header and one row in the fields' font (Mono cannot scroll
-            ' a row into a list too low to hold it).
+            ' The small lists show the header and one row in the fields' font (Mono cannot scroll
+            ' a row into a list too low to hold it); a click opens them when they hold more.
             ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
             HListViewObjNrHoeheKlein = ListViewObjNr.Height
             HListViewObjNrMaxAnz = 1
             HListViewEhtNrHoeheVoll = HH300
+            ListViewEhtNr.Height = Math.Max(ListViewEhtNr.Height, 2 * ListViewEhtNr.Font.Height + HH12)
             HListViewEhtNrHoeheKlein = ListViewEhtNr.Height
-            HListViewEhtNrMaxAnz = 4
+            HListViewEhtNrMaxAnz = 1
             ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
 
             ' The house list is a copy of the start window's; selecting its house there loads the
