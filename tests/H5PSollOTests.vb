@@ -25,4 +25,22 @@ Public Class H5PSollOTests
                 Assert.Equal(120D, HZalENK)
             End Sub)
     End Sub
+
+    ' Only flats let on the posting date are charged: before the move-in nothing is posted.
+    <Fact>
+    Public Sub VorEinzugWirdNichtsGebucht()
+        Run(Sub()
+                Dim s = H5PSollaTests.StartMitMietshaus()
+                s.MnuBuchSollO.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PSollO
+                Application.DoEvents()
+                f.DTPSollODatum.Value = New Date(2020, 12, 15)
+                f.ButtonSollOAnzNeuEhtNr.PerformClick()
+                f.ButtonSollOStart.PerformClick()
+                Assert.Equal("0 Sollstellungen für alle Häuser gebucht ! ", f.LblSollOFertig.Text)
+                Assert.Equal(3, f.ListViewAnzeigeEhtNr.Items.Count)
+                H6ObjNr = 1
+                Assert.False(IO.File.Exists(Haus6DatenLw & HDatei36 & "ZAL") AndAlso New IO.FileInfo(Haus6DatenLw & HDatei36 & "ZAL").Length > 0)
+            End Sub)
+    End Sub
 End Class

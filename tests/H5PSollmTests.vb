@@ -1,0 +1,50 @@
+' Manuelle Sollstellung (Buchungen > H5PSollm): a single charge for the marked flat.
+Public Class H5PSollmTests
+
+    Private Shared Function Oeffne() As H5PSollm
+        Dim s = H5PSollaTests.StartMitMietshaus()
+        s.MnuBuchSollm.PerformClick()
+        Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PSollm
+        Application.DoEvents()
+        f.ListViewEhtNr.Items(1).Selected = True
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub EinzelneSollstellungWirdGebuchtUndAngezeigt()
+        Run(Sub()
+                Dim f = Oeffne()
+                f.TxtSollmText1.Text = "Erhoehung"
+                f.TxtSollmMKMiete.Text = "50"
+                f.TxtSollmMNK.Text = "20"
+                f.ButtonSollmSp.PerformClick()
+                Assert.Equal("Sollstellung gespeichert !", f.LblSollmSpEnde.Text)
+                Assert.Equal("70,00", f.ListViewAnzeige.Items(0).SubItems(8).Text.Trim())
+                H6ObjNr = 1
+                H5PSollaTests.LiesBuchung(1)
+                Assert.Equal("ZAL63", HZalSKZ)
+                Assert.Equal(2S, HZalEhtNr1)
+                Assert.Equal("Erhoehung", HZalText1.Trim())
+                Assert.Equal(50D, HZalMKMiete)
+                Assert.Equal(20D, HZalMNK)
+                Assert.Equal(Format(f.DTPSollmAbMo.Value, "MM.yyyy"), HZalAbMo)
+            End Sub)
+    End Sub
+
+    ' A settled month and an amount that is not a number are refused, and nothing is posted.
+    <Fact>
+    Public Sub AbgerechneterMonatUndFalscherBetragWerdenAbgewiesen()
+        Run(Sub()
+                Dim f = Oeffne()
+                f.TxtSollmMKMiete.Text = "abc"
+                f.ButtonSollmSp.PerformClick()
+                Assert.Contains(f.LblSollmMKMiete.Text & " fehlt !", Messages)
+                f.TxtSollmMKMiete.Text = "50"
+                f.DTPSollmAbMo.Value = New Date(2020, 12, 1)
+                f.ButtonSollmSp.PerformClick()
+                Assert.Contains(Messages, Function(m) m.Contains("bereits abgerechnet zum 31.12.2020"))
+                Assert.False(IO.File.Exists(Haus6DatenLw & HDatei36 & "ZAL") AndAlso New IO.FileInfo(Haus6DatenLw & HDatei36 & "ZAL").Length > 0)
+            End Sub)
+    End Sub
+End Class
