@@ -82,7 +82,11 @@ Partial Friend Class H5PSollm
                 ListViewObjNr.Columns.Add(Haus6Start.ListViewObjNr.Columns(Z1).Text, Haus6Start.ListViewObjNr.Columns(Z1).Width, Haus6Start.ListViewObjNr.Columns(Z1).TextAlign)
             Next
             For Z1 = 0 To Haus6Start.ListViewObjNr.Items.Count - 1
-                ListViewObjNr.Items.Add(CType(Haus6Start.ListViewObjNr.Items(Z1).Clone(), ListViewItem))
+                LVItemObjNr = CType(Haus6Start.ListViewObjNr.Items(Z1).Clone(), ListViewItem)
+                ' Added unselected: a selected row would load its house at once, and that reuses
+                ' the shared counter Z1 and ended this loop after the first house.
+                LVItemObjNr.Selected = False
+                ListViewObjNr.Items.Add(LVItemObjNr)
             Next
             For Z1 = 0 To Haus6Start.ListViewObjNr.Items.Count - 1
                 If Haus6Start.ListViewObjNr.Items(Z1).Selected Then ListViewObjNr.Items(Z1).Selected = True : Exit For

@@ -47,4 +47,21 @@ Public Class H5PSollmTests
                 Assert.False(IO.File.Exists(Haus6DatenLw & HDatei36 & "ZAL") AndAlso New IO.FileInfo(Haus6DatenLw & HDatei36 & "ZAL").Length > 0)
             End Sub)
     End Sub
+
+    ' The house list is a copy of the start window's and is copied back on closing (here on the
+    ' way to H5PSollKaut): every house stays listed.
+    <Fact>
+    Public Sub AlleHaeuserBleibenGelistet()
+        Run(Sub()
+                Start()
+                H5PSollaTests.Haus(1, "M", 2)
+                H5PSollaTests.Haus(2, "E", 1)
+                H5PSollaTests.StartNeu().MnuBuchSollm.PerformClick()
+                Application.DoEvents()
+                Global.HAUS6Test.My.MyProject.Forms.H5PSollm.MnuBuchSollKaut.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(2, Global.HAUS6Test.My.MyProject.Forms.H5PSollKaut.ListViewObjNr.Items.Count)
+                Assert.Equal(2, Global.HAUS6Test.My.MyProject.Forms.Haus6Start.ListViewObjNr.Items.Count)
+            End Sub)
+    End Sub
 End Class
