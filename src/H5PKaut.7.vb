@@ -52,10 +52,14 @@ Partial Friend Class H5PKaut
     ''' <summary>
     ''' Adds one row: the archived deposits (KZ "1") of the flat loaded in the H-fields, or, with
     ''' Slot 0, the deposit payment just read. Returns the amount paid.
+    ' The tenant's deposit charges (ZAL64) summed while his list is built.
+    Private HKautSollSumme As Decimal
+
     ''' </summary>
     Private Function FunKautZeile(ByVal Mieter As Boolean, ByVal WohName As String, ByVal Slot As Short,
                                   ByVal Dat As String, ByVal Text As String, ByVal Kto As Short,
-                                  ByVal Betr As Decimal, ByVal Bank As Short, ByVal Saldo As Decimal) As Decimal
+                                  ByVal Betr As Decimal, ByVal Bank As Short, ByVal Saldo As Decimal,
+                                  Optional ByVal Soll As Decimal = 0D) As Decimal
         Dim Felder As New List(Of String)
         HBK = Bank
         HGewBkIBAN = vbNullString
@@ -67,9 +71,10 @@ Partial Friend Class H5PKaut
         Felder.Add(Text)
         HFunAnz1 = Kto
         Felder.Add(If(Kto = 0, vbNullString, FunAnz3N(HFunAnz1)))
-        Felder.Add(vbNullString)
+        HNumD = Soll
+        Felder.Add(If(Soll = 0D, vbNullString, FunNumDru72(HNumD)))
         HNumD = Betr
-        Felder.Add(FunNumDru72(HNumD))
+        Felder.Add(If(Soll = 0D, FunNumDru72(HNumD), vbNullString))
         If Mieter Then
             HNumD = Saldo
             Felder.Add(FunNumDru72(HNumD))
@@ -138,9 +143,15 @@ Partial Friend Class H5PKaut
                     SubZal6Open()
                     SubZal6GetH()
                     FileClose(DNr6Zal)
-                    ' A payment deleted since the house was chosen is no longer a ZAL62 record.
+                    ' A payment deleted since the house was chosen is no longer a ZAL62 record; a
+                    ' deposit charge (ZAL64, H5PSollKaut) is a debit of the tenant's own list.
+                    If HZalSKZ = "ZAL64" And Mieter Then
+                        HKautSollSumme += HZalKaut
+                        FunKautZeile(Mieter, WohName, 0, HZalDat, HZalText1, 0, 0D, HZalBk, Saldo + HKautSollSumme - Summe, HZalKaut)
+                        Continue For
+                    End If
                     If HZalSKZ <> "ZAL62" Then Continue For
-                    Summe += FunKautZeile(Mieter, WohName, 0, HZalDat, HZalText1, HZalVKtoNr, HZalKaut, HZalBk, Saldo - Summe - HZalKaut)
+                    Summe += FunKautZeile(Mieter, WohName, 0, HZalDat, HZalText1, HZalVKtoNr, HZalKaut, HZalBk, Saldo + HKautSollSumme - Summe - HZalKaut)
                 Next
                 Exit For
             End If
@@ -210,17 +221,18 @@ Partial Friend Class H5PKaut
             For Z4 = 8 To ListViewAnzeige.Columns.Count - 1
                 LVItemAnzeige.SubItems.Add(vbNullString)
             Next
-30:         Summe = FunKautWohnung(True, HEhtKautAkt)
+30:         HKautSollSumme = 0D
+            Summe = FunKautWohnung(True, HEhtKautAkt)
             LVItemAnzeige = ListViewAnzeige.Items.Add(vbNullString)
             LVItemAnzeige.BackColor = Color.WhiteSmoke
             For Each HText1 In New String() {vbNullString, vbNullString, "Summe EUR", vbNullString}
                 LVItemAnzeige.SubItems.Add(HText1)
             Next
-            HNumD = HEhtKautAkt
+            HNumD = HEhtKautAkt + HKautSollSumme
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             HNumD = Summe
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
-            HNumD = HEhtKautAkt - Summe
+            HNumD = HEhtKautAkt + HKautSollSumme - Summe
             LVItemAnzeige.SubItems.Add(FunNumDru72(HNumD))
             For Z4 = 8 To ListViewAnzeige.Columns.Count - 1
                 LVItemAnzeige.SubItems.Add(vbNullString)

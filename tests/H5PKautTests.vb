@@ -38,4 +38,23 @@ Public Class H5PKautTests
                 Assert.Equal({"Kaution2|600,00", "Summe Kautionen EUR|600,00"}, texte)
             End Sub)
     End Sub
+    <Fact>
+    Public Sub KautionsSollstellungStehtImSollDesMieters()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuBuchSollKaut.PerformClick()
+                Dim k = Global.HAUS6Test.My.MyProject.Forms.H5PSollKaut
+                k.ListViewEhtNr.Items(1).Selected = True
+                Application.DoEvents()
+                k.TxtSollKautBetr.Text = "200"
+                k.TxtSollKautText1.Text = "Kaution Rest"
+                k.ButtonSollKautSp.PerformClick()
+                k.MnuAusKaut.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PKaut
+                f.ListViewEhtNr.Items(1).Selected = True
+                Application.DoEvents()
+                Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 5, 6, 7)
+                Assert.Equal({"Kaution Soll|900,00||900,00", "Kaution2||600,00|300,00", "Kaution Rest|200,00||500,00", "Summe EUR|1.100,00|600,00|500,00"}, texte)
+            End Sub)
+    End Sub
 End Class
