@@ -29,6 +29,7 @@ Partial Friend Class H5PJour
             Me.MnuBuchSollKaut.Text = Haus6Start.MnuBuchSollKaut.Text
             Me.MnuBuchZahl.Text = Haus6Start.MnuBuchZahl.Text
             Me.MnuBuchLoe.Text = Haus6Start.MnuBuchBuLoe.Text
+            Me.MnuBuchAltDatLoe.Text = Haus6Start.MnuBuchAltDatLoe.Text
             Me.MnuAus.Text = Haus6Start.MnuAus.Text
             Me.MnuAusJour.Text = Haus6Start.MnuAusJour.Text
             Me.MnuAusEinzM.Text = Haus6Start.MnuAusEinzM.Text

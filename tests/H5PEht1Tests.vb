@@ -19,12 +19,12 @@ Public Class H5PEht1Tests
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
         Application.DoEvents()
-        ' Set by the start window's Activated, which a display without a window manager never raises.
-        HTagesDatumTTMMJJJJ = Format(Today, "dd.MM.yyyy")
         s.ListViewObjNr.Items(0).Selected = True
         s.MnuStEht.PerformClick()
         Application.DoEvents()
-        Return Global.HAUS6Test.My.MyProject.Forms.H5PEht1
+        Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEht1
+        Assert.Equal(s.MnuBuchZahl.Text, f.MnuBuchZahl.Text)
+        Return f
     End Function
 
     Private Shared Sub EnterFlat(f As H5PEht1, nr1 As String, name As String, alpha As String)

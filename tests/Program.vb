@@ -31,8 +31,6 @@ Friend Module Program
         CloseFiles()
         Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
         s.Show()
-        ' A window manager activates the window when it opens; a bare Xvfb has none.
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
         Application.DoEvents()
         Return s
     End Function
