@@ -68,16 +68,37 @@ Partial Friend Class H5PSollKaut
             ListViewAnzeige.Columns.Add("Datum", HW90, HorizontalAlignment.Left)
             ListViewAnzeige.Columns.Add("Kaution EUR", HW111, HorizontalAlignment.Right)
             HListViewObjNrHoeheVoll = HH300
-            ' The small lists show the header and one row in the fields' font (Mono cannot scroll
-            ' a row into a list too low to hold it); a click opens them when they hold more.
-            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
-            HListViewObjNrHoeheKlein = ListViewObjNr.Height
-            HListViewObjNrMaxAnz = 1
+            HListViewObjNrHoeheKlein = HH120
+            HListViewObjNrMaxAnz = 4 'Nur 4 Zeilen sichtbar.
             HListViewEhtNrHoeheVoll = HH300
-            ListViewEhtNr.Height = Math.Max(ListViewEhtNr.Height, 2 * ListViewEhtNr.Font.Height + HH12)
-            HListViewEhtNrHoeheKlein = ListViewEhtNr.Height
-            HListViewEhtNrMaxAnz = 1
-            ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
+            HListViewEhtNrHoeheKlein = HH120
+            HListViewEhtNrMaxAnz = 4
+            HListViewBuTexteHoeheVoll = HH300
+            HListViewBuTexteHoeheKlein = HH30 - HH3
+
+            '** Aufbau wie H5PSollO: Menüs, Überschrift, Haus/Wohnung, Datum, Texte, Betrag, Knöpfe, Anzeige
+            MenuStrip1.SetBounds(Haus6Start.MenuStrip1.Left, Haus6Start.MenuStrip1.Top, Haus6Start.MenuStrip1.Width, Haus6Start.MenuStrip1.Height)
+            MenuStrip2.SetBounds(Haus6Start.MenuStrip2.Left, Haus6Start.MenuStrip2.Top, Haus6Start.MenuStrip2.Width, Haus6Start.MenuStrip2.Height)
+            LblSollKautUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH6, MenuStrip2.Width, HH24)
+            ListViewObjNr.SetBounds(0, LblSollKautUeb1.Top + LblSollKautUeb1.Height + HH6, HW330 + HW6, HListViewObjNrHoeheKlein)
+            ListViewEhtNr.SetBounds(ListViewObjNr.Width + HW3, ListViewObjNr.Top, LblSollKautUeb1.Width - ListViewObjNr.Width - HW3, HListViewEhtNrHoeheKlein)
+            LblListViewEhtNrHilfe.SetBounds(ListViewEhtNr.Left + ListViewEhtNr.Width - HW33, ListViewEhtNr.Top, HW18, HH21)
+            LblListViewEhtNrHilfe.BringToFront()
+            LblSollKautDatum.SetBounds(0, ListViewObjNr.Top + ListViewObjNr.Height + HH6, HW300, HH24)
+            DTPSollKautDatum.SetBounds(HW300, LblSollKautDatum.Top, HW126, HH24)
+            LblSollKautDatumHilfe.SetBounds(DTPSollKautDatum.Left + DTPSollKautDatum.Width, LblSollKautDatum.Top, HW18, HH24)
+            Dim Lbl As Label() = {LblSollKautText1, LblSollKautText2, LblSollKautText3, LblSollKautBetr}
+            Dim Feld As TextBox() = {TxtSollKautText1, TxtSollKautText2, TxtSollKautText3, TxtSollKautBetr}
+            For Z As Integer = 0 To Lbl.Length - 1
+                Lbl(Z).SetBounds(0, LblSollKautDatum.Top + LblSollKautDatum.Height + HH6 + Z * HH30, HW300, HH30)
+                Feld(Z).SetBounds(HW300, Lbl(Z).Top, HW126 + HW18, HH30)
+            Next
+            ListViewBuTexte.SetBounds(LblSollKautDatumHilfe.Left + HW24, TxtSollKautText1.Top, HW330, HListViewBuTexteHoeheKlein)
+            ButtonSollKautAbbruch.SetBounds(0, LblSollKautBetr.Top + LblSollKautBetr.Height + HH6, HW300 - HW6, HH30)
+            ButtonSollKautSp.SetBounds(HW300, ButtonSollKautAbbruch.Top, HW126 + HW18, HH30)
+            LblSollKautSpEnde.SetBounds(ListViewBuTexte.Left, ButtonSollKautAbbruch.Top, HW330, HH30)
+            ListViewAnzeige.SetBounds(0, ButtonSollKautAbbruch.Top + ButtonSollKautAbbruch.Height + HH6, LblSollKautUeb1.Width,
+                                      Me.ClientSize.Height - ButtonSollKautAbbruch.Top - ButtonSollKautAbbruch.Height - HH12)
 
             ' The house list is a copy of the start window's; selecting its house there loads the
             ' flats, the texts and the overview through ListViewObjNr_SelectedIndexChanged.

@@ -64,16 +64,40 @@ Partial Friend Class H5PSollm
             DTPSollmAbMo.Value = CDate(Mid(DTPSollmDatum.Value, 4, 7))
             LblSollmSpEnde.Visible = False
             HListViewObjNrHoeheVoll = HH300
-            ' The small lists show the header and one row in the fields' font (Mono cannot scroll
-            ' a row into a list too low to hold it); a click opens them when they hold more.
-            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
-            HListViewObjNrHoeheKlein = ListViewObjNr.Height
-            HListViewObjNrMaxAnz = 1
+            HListViewObjNrHoeheKlein = HH120
+            HListViewObjNrMaxAnz = 4 'Nur 4 Zeilen sichtbar.
             HListViewEhtNrHoeheVoll = HH300
-            ListViewEhtNr.Height = Math.Max(ListViewEhtNr.Height, 2 * ListViewEhtNr.Font.Height + HH12)
-            HListViewEhtNrHoeheKlein = ListViewEhtNr.Height
-            HListViewEhtNrMaxAnz = 1
-            ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
+            HListViewEhtNrHoeheKlein = HH120
+            HListViewEhtNrMaxAnz = 4
+
+            '** Aufbau wie H5PSollO: Menüs, Überschrift, Haus/Wohnung, Datum, Texte, Beträge (die M-Felder auf
+            '** den Zeilen der letzten E-Felder, nur eine Art ist sichtbar), Summe, Knöpfe, Anzeige
+            MenuStrip1.SetBounds(Haus6Start.MenuStrip1.Left, Haus6Start.MenuStrip1.Top, Haus6Start.MenuStrip1.Width, Haus6Start.MenuStrip1.Height)
+            MenuStrip2.SetBounds(Haus6Start.MenuStrip2.Left, Haus6Start.MenuStrip2.Top, Haus6Start.MenuStrip2.Width, Haus6Start.MenuStrip2.Height)
+            LblSollmUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH6, MenuStrip2.Width, HH24)
+            ListViewObjNr.SetBounds(0, LblSollmUeb1.Top + LblSollmUeb1.Height + HH6, HW330 + HW6, HListViewObjNrHoeheKlein)
+            ListViewEhtNr.SetBounds(ListViewObjNr.Width + HW3, ListViewObjNr.Top, LblSollmUeb1.Width - ListViewObjNr.Width - HW3, HListViewEhtNrHoeheKlein)
+            LblSollmDatum.SetBounds(0, ListViewObjNr.Top + ListViewObjNr.Height + HH6, HW300, HH24)
+            DTPSollmDatum.SetBounds(HW300, LblSollmDatum.Top, HW126, HH24)
+            LblSollmDatumHilfe.SetBounds(DTPSollmDatum.Left + DTPSollmDatum.Width, LblSollmDatum.Top, HW18, HH24)
+            LblSollmAbMo.SetBounds(0, LblSollmDatum.Top + HH24, HW300, HH24)
+            DTPSollmAbMo.SetBounds(HW300, LblSollmAbMo.Top, HW126, HH24)
+            LblSollmAbMoHilfe.SetBounds(LblSollmDatumHilfe.Left, LblSollmAbMo.Top, HW18, HH24)
+            Dim Zeile As Integer() = {0, 1, 2, 3, 4, 5, 6, 7, 5, 6, 7, 8}
+            Dim Lbl As Label() = {LblSollmText1, LblSollmText2, LblSollmText3, LblSollmENK, LblSollmERueck1, LblSollmERueck2,
+                                  LblSollmERueck3, LblSollmERueck4, LblSollmMKMiete, LblSollmMGSMiete, LblSollmMNK, LblSollmSummeText}
+            Dim Feld As Control() = {TxtSollmText1, TxtSollmText2, TxtSollmText3, TxtSollmENK, TxtSollmERueck1, TxtSollmERueck2,
+                                     TxtSollmERueck3, TxtSollmERueck4, TxtSollmMKMiete, TxtSollmMGSMiete, TxtSollmMNK, LblSollmSummeBetr}
+            For Z As Integer = 0 To Lbl.Length - 1
+                Lbl(Z).SetBounds(0, LblSollmAbMo.Top + LblSollmAbMo.Height + HH6 + Zeile(Z) * HH30, HW300, HH30)
+                Feld(Z).SetBounds(HW300, Lbl(Z).Top, HW126 + HW18, HH30)
+            Next
+            ListViewBuTexte.SetBounds(LblSollmDatumHilfe.Left + HW24, TxtSollmText1.Top, HW330, HListViewBuTexteHoeheKlein)
+            ButtonSollmAbbruch.SetBounds(0, LblSollmSummeText.Top + LblSollmSummeText.Height + HH6, HW300 - HW6, HH30)
+            ButtonSollmSp.SetBounds(HW300, ButtonSollmAbbruch.Top, HW126 + HW18, HH30)
+            LblSollmSpEnde.SetBounds(ListViewBuTexte.Left, ButtonSollmAbbruch.Top, HW330, HH30)
+            ListViewAnzeige.SetBounds(0, ButtonSollmAbbruch.Top + ButtonSollmAbbruch.Height + HH6, LblSollmUeb1.Width,
+                                      Me.ClientSize.Height - ButtonSollmAbbruch.Top - ButtonSollmAbbruch.Height - HH12)
 
             ' The house list is a copy of the start window's; selecting its house there loads the
             ' flats, the texts and the overview through ListViewObjNr_SelectedIndexChanged.

@@ -44,4 +44,18 @@ Public Class H5PSollKautTests
                 Assert.False(IO.File.Exists(Haus6DatenLw & HDatei36 & "ZAL") AndAlso New IO.FileInfo(Haus6DatenLw & HDatei36 & "ZAL").Length > 0)
             End Sub)
     End Sub
+
+    ' Laid out on the start window's size: menu bar with "Ende", lists of several rows, the
+    ' text list visible, labels beside their fields and the overview inside the window.
+    <Fact>
+    Public Sub FensterIstAufStartfensterAufgebaut()
+        Run(Sub()
+                Dim f = Oeffne()
+                Assert.True(f.MnuSollKautEnde.Bounds.Right <= f.MenuStrip2.Width)
+                Assert.True(f.ListViewObjNr.Height >= 4 * f.ListViewObjNr.Font.Height)
+                Assert.True(f.ListViewBuTexte.Height > 0)
+                Assert.True(f.TxtSollKautBetr.Left >= f.LblSollKautBetr.Left + f.LblSollKautBetr.Width)
+                Assert.True(f.ListViewAnzeige.Top + f.ListViewAnzeige.Height <= f.ClientSize.Height)
+            End Sub)
+    End Sub
 End Class

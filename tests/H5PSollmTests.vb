@@ -64,4 +64,19 @@ Public Class H5PSollmTests
                 Assert.Equal(2, Global.HAUS6Test.My.MyProject.Forms.Haus6Start.ListViewObjNr.Items.Count)
             End Sub)
     End Sub
+
+    ' The window is laid out on the start window's size: the whole menu bar with "Ende", lists
+    ' that show several rows, labels beside their fields and the overview inside the window.
+    <Fact>
+    Public Sub FensterIstAufStartfensterAufgebaut()
+        Run(Sub()
+                Dim f = Oeffne()
+                Assert.Equal(Global.HAUS6Test.My.MyProject.Forms.Haus6Start.MenuStrip2.Width, f.MenuStrip2.Width)
+                Assert.True(f.MnuSollmEnde.Bounds.Right <= f.MenuStrip2.Width)
+                Assert.True(f.ListViewEhtNr.Height >= 4 * f.ListViewEhtNr.Font.Height)
+                Assert.True(f.LblSollmDatum.Top >= f.ListViewObjNr.Top + f.ListViewObjNr.Height)
+                Assert.True(f.TxtSollmMKMiete.Left >= f.LblSollmMKMiete.Left + f.LblSollmMKMiete.Width)
+                Assert.True(f.ListViewAnzeige.Top + f.ListViewAnzeige.Height <= f.ClientSize.Height)
+            End Sub)
+    End Sub
 End Class
