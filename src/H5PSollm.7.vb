@@ -138,6 +138,9 @@ Partial Friend Class H5PSollm
             For Each Lbl As Label In New Label() {LblSollmENK, LblSollmERueck1, LblSollmERueck2, LblSollmERueck3, LblSollmERueck4, LblSollmMKMiete, LblSollmMGSMiete, LblSollmMNK}
                 Lbl.Visible = (HObjEM = "E") = Lbl.Name.StartsWith("LblSollmE")
             Next
+            ' The reserves are named as the house names them (the designer left the control names).
+            LblSollmERueck1.Text = Trim(HObjRueckBez1) : LblSollmERueck2.Text = Trim(HObjRueckBez2)
+            LblSollmERueck3.Text = Trim(HObjRueckBez3) : LblSollmERueck4.Text = Trim(HObjRueckBez4)
             LblSollmSummeBetr.Text = FunNumDru72(HNumD)
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SubBildschirmGrundst !" & vbCrLf & "Fehlerzeile = " & Err.Erl
