@@ -118,10 +118,32 @@ Partial Friend Class H5PManA
             LblManAUeb1.Text = Haus6Start.MnuAbrManA.Text
             LblManAUeb2.Text = "Wohnungen"
             LblManAUeb3.Text = "Aufteilung je Wohnung"
+            ' Laid out on the start window's size as in H5PWPla3 (the designer's lists are one row
+            ' high): title, house and account list, month row, sum row, flat list with the entry
+            ' fields to its right (SubManAEingabeFelderFuellen places them under LblManAUeb3).
+            MenuStrip2.Top = MenuStrip1.Top + MenuStrip1.Height
+            LblManAUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH3, MenuStrip2.Width, HH24)
+            ListViewObjNr.SetBounds(0, LblManAUeb1.Bottom + HH6, HW415, HH120)
+            ListViewVKtoNr.SetBounds(ListViewObjNr.Right + HW3, ListViewObjNr.Top, MenuStrip2.Width - ListViewObjNr.Width - HW6, HH120)
+            LblManAVon.SetBounds(0, ListViewObjNr.Bottom + HH6, HW240, HH24)
+            DTPManAVon.SetBounds(LblManAVon.Right, LblManAVon.Top, HW111, HH24)
+            LblManAVonHilfe.SetBounds(DTPManAVon.Right, LblManAVon.Top, HW18, HH24)
+            LblManABis.SetBounds(LblManAVonHilfe.Right + HW3, LblManAVon.Top, HW45, HH24)
+            DTPManABis.SetBounds(LblManABis.Right, LblManAVon.Top, HW111, HH24)
+            LblManABisHilfe.SetBounds(DTPManABis.Right, LblManAVon.Top, HW18, HH24)
+            ButtonManAAnzNeu.SetBounds(LblManABisHilfe.Right + HW6, LblManAVon.Top, HW126, HH24)
+            DTPManAVon.CustomFormat = "MM.yyyy" : DTPManABis.CustomFormat = "MM.yyyy"
+            LblManASu.SetBounds(0, LblManAVon.Bottom + HH6, HW330, HH24)
+            LblManASuHilfe.SetBounds(LblManASu.Right - HW18, LblManASu.Top, HW18, HH24)
+            LblManABereits.SetBounds(LblManASu.Right + HW3, LblManASu.Top, HW330, HH24)
+            LblManABereitsHilfe.SetBounds(LblManABereits.Right - HW18, LblManASu.Top, HW18, HH24)
+            LblManARest.SetBounds(LblManABereits.Right + HW3, LblManASu.Top, HW57 + HW111, HH24)
+            LblManAUeb2.SetBounds(0, LblManASu.Bottom + HH6, HW600, HH24)
+            ListViewEhtNr.SetBounds(0, LblManAUeb2.Bottom, HW600, HH300)
+            LblManAUeb3.SetBounds(ListViewEhtNr.Right + HW3, LblManAUeb2.Top, MenuStrip2.Width - ListViewEhtNr.Width - HW6, HH24)
             HListViewObjNrHoeheVoll = CShort(HH300)
             HListViewObjNrHoeheKlein = CShort(ListViewObjNr.Height)
             HListViewObjNrMaxAnz = 4
-            ListViewEhtNr.Height = HH300
             SubManAEingabefelderLoeschen()
 
 50:         If Haus6Start.ListViewObjNr.Items.Count = 0 Then
