@@ -78,6 +78,14 @@ Public Class H5PManATests
                 Assert.Equal(1, f.ListViewVKtoNr.Items.Count)
                 Assert.Equal(3, f.ListViewEhtNr.Items.Count)
                 Assert.Contains(FunNumDru72(-600D), f.LblManASu.Text)
+                ' The window as one reads it: title under both menu bars, account list several rows
+                ' high, month pickers filled, the sum and the flats' share columns in sight.
+                Assert.True(f.LblManAUeb1.Top >= f.MenuStrip2.Bottom)
+                Assert.True(f.ListViewVKtoNr.ClientSize.Height > 3 * f.ListViewVKtoNr.GetItemRect(0).Height)
+                Assert.Equal("01.2026", f.DTPManAVon.Text)
+                Assert.True(TextRenderer.MeasureText(f.LblManASu.Text, f.LblManASu.Font).Width < f.LblManASu.Width)
+                Assert.True(Enumerable.Range(0, 6).Sum(Function(i) f.ListViewEhtNr.Columns(i).Width) <= f.ListViewEhtNr.ClientSize.Width)
+                Assert.True(f.ListViewEhtNr.Bottom <= f.ClientSize.Height)
                 f.ListViewEhtNr.Items(1).Selected = True
                 f.TxtManAEhtAnteil.Text = "-250"
                 f.TxtManAEhtVStBetr.Text = "-10"
