@@ -167,4 +167,33 @@ Partial Module H5PALLG2
             End
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The print menu's "Seite einrichten" of the forms: the dialog shows the margins (mm) from the
+    ''' settings file; on OK they are stored back there, which SubDruVorbereitung reads.
+    ''' </summary>
+    Public Sub SubSeiteEinrichten(ByVal Dialog As PageSetupDialog, ByVal Dokument As System.Drawing.Printing.PrintDocument)
+        SubSys6Open()
+        SubSys6GetH()
+        ' Orientation stays as each print page sets it; 3.937... converts mm to hundredths of an inch.
+        Dialog.Document = Dokument
+        Dialog.AllowOrientation = False
+        Dialog.AllowMargins = True
+        Dialog.AllowPaper = True
+        Dialog.AllowPrinter = False
+        Dialog.EnableMetric = True
+        Dialog.Document.DefaultPageSettings.Margins.Left = CInt(HSysDruRandLinks * 3.937007874015748)
+        Dialog.Document.DefaultPageSettings.Margins.Right = CInt(HSysDruRandRechts * 3.937007874015748)
+        Dialog.Document.DefaultPageSettings.Margins.Bottom = CInt(HSysDruRandUnten * 3.937007874015748)
+        Dialog.Document.DefaultPageSettings.Margins.Top = CInt(HSysDruRandOben * 3.937007874015748)
+        If Dialog.ShowDialog() = DialogResult.OK Then
+            HSysDruRandLinks = CInt(Dialog.PageSettings.Margins.Left * 0.254)
+            HSysDruRandRechts = CInt(Dialog.PageSettings.Margins.Right * 0.254)
+            HSysDruRandUnten = CInt(Dialog.PageSettings.Margins.Bottom * 0.254)
+            HSysDruRandOben = CInt(Dialog.PageSettings.Margins.Top * 0.254)
+            SubSys6PutH()
+        End If
+        ' Closed after OK and after Cancel.
+        FileClose(DNr6Sys)
+    End Sub
 End Module

@@ -148,28 +148,7 @@ Partial Friend Class H5PAnzSt
 
 #Region "Drucken"
     Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
-        ' The margins are kept in millimetres in the system file; the dialog works in hundredths
-        ' of an inch (1 mm = 3.937).
-        SubSys6Open()
-        SubSys6GetH()
-        PageSetupDialog1.Document = PrintDocument1
-        PageSetupDialog1.AllowOrientation = False
-        PageSetupDialog1.AllowMargins = True
-        PageSetupDialog1.AllowPaper = True
-        PageSetupDialog1.AllowPrinter = False
-        PageSetupDialog1.EnableMetric = True
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Left = CInt(HSysDruRandLinks * 3.937007874015748)
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Right = CInt(HSysDruRandRechts * 3.937007874015748)
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Bottom = CInt(HSysDruRandUnten * 3.937007874015748)
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Top = CInt(HSysDruRandOben * 3.937007874015748)
-        If PageSetupDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            HSysDruRandLinks = CInt(PageSetupDialog1.PageSettings.Margins.Left * 0.254)
-            HSysDruRandRechts = CInt(PageSetupDialog1.PageSettings.Margins.Right * 0.254)
-            HSysDruRandUnten = CInt(PageSetupDialog1.PageSettings.Margins.Bottom * 0.254)
-            HSysDruRandOben = CInt(PageSetupDialog1.PageSettings.Margins.Top * 0.254)
-            SubSys6PutH()
-        End If
-        FileClose(DNr6Sys)
+        SubSeiteEinrichten(PageSetupDialog1, PrintDocument1)
     End Sub
 
     Private Sub Druckerschrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckerschrift.Click

@@ -393,54 +393,7 @@ Fehler_ExitAus:
     End Sub
 
     Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
-
-        ' The stored margins must be loaded before the conversion below reads them.
-        SubSys6Open()
-        SubSys6GetH()
-
-        ' Assigning the document makes the dialog work on PrintDocument1's DefaultPageSettings, so
-        ' the next print or preview uses the margins and paper chosen here.
-        PageSetupDialog1.Document = PrintDocument1
-        ' Orientation and printer cannot be changed here; only paper and margins can.
-        PageSetupDialog1.AllowOrientation = False
-        PageSetupDialog1.AllowMargins = True
-        PageSetupDialog1.AllowPaper = True
-        PageSetupDialog1.AllowPrinter = False
-
-        PageSetupDialog1.EnableMetric = True                                    'metric bewirkt: mm 
-
-        ' Margins take hundredths of an inch while the stored margins are millimetres;
-        ' 3.937007874015748 is 100 / 25.4, so 20 mm becomes CInt(78.74) = 79.
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Left = CInt(HSysDruRandLinks * 3.937007874015748)   '/ 10 : 2.54  cm --> Zoll
-
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Right = CInt(HSysDruRandRechts * 3.937007874015748)
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Bottom = CInt(HSysDruRandUnten * 3.937007874015748)
-        PageSetupDialog1.Document.DefaultPageSettings.Margins.Top = CInt(HSysDruRandOben * 3.937007874015748)
-
-        If PageSetupDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            ' * 0,254  bzw. / 3.94 (ergibt mm)  
-            PageSetupDialog1.PageSettings.Margins.Left = CInt(PageSetupDialog1.PageSettings.Margins.Left * 0.254)
-            HSysDruRandLinks = PageSetupDialog1.PageSettings.Margins.Left
-
-            PageSetupDialog1.PageSettings.Margins.Right = CInt(PageSetupDialog1.PageSettings.Margins.Right * 0.254)    ' v5 --> v6 
-            HSysDruRandRechts = PageSetupDialog1.PageSettings.Margins.Right
-
-            PageSetupDialog1.PageSettings.Margins.Bottom = CInt(PageSetupDialog1.PageSettings.Margins.Bottom * 0.254)
-            HSysDruRandUnten = PageSetupDialog1.PageSettings.Margins.Bottom
-
-            PageSetupDialog1.PageSettings.Margins.Top = CInt(PageSetupDialog1.PageSettings.Margins.Top * 0.254)
-            HSysDruRandOben = PageSetupDialog1.PageSettings.Margins.Top
-
-            ' New margins are written back only after OK; on Cancel the stored values stay as they
-            ' were.
-            SubSys6PutH()
-
-        End If
-
-        ' Reached after both OK and Cancel, so the settings file is closed either way.
-        FileClose(DNr6Sys)
-
-
+        SubSeiteEinrichten(PageSetupDialog1, PrintDocument1)
     End Sub
 
     ''' <summary>

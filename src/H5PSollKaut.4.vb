@@ -476,19 +476,7 @@ Partial Friend Class H5PSollKaut
     End Sub
 
     Private Sub SeiteEinrichten_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
-        SubSys6Open()
-        SubSys6GetH()
-        PageSetupDialog1.Document = PrintDocument1
-        PageSetupDialog1.AllowOrientation = False
-        PageSetupDialog1.EnableMetric = True
-        If PageSetupDialog1.ShowDialog() = DialogResult.OK Then
-            HSysDruRandLinks = PageSetupDialog1.PageSettings.Margins.Left * 0.254
-            HSysDruRandRechts = PageSetupDialog1.PageSettings.Margins.Right * 0.254
-            HSysDruRandUnten = PageSetupDialog1.PageSettings.Margins.Bottom * 0.254
-            HSysDruRandOben = PageSetupDialog1.PageSettings.Margins.Top * 0.254
-            SubSys6PutH()
-        End If
-        FileClose(DNr6Sys)
+        SubSeiteEinrichten(PageSetupDialog1, PrintDocument1)
     End Sub
 
     Private Sub Druckvorschau_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Druckvorschau.Click
