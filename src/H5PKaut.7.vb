@@ -738,15 +738,22 @@ NaechsteEht:
         End Try
     End Sub
 
-    Private Sub DruckenAlleKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckenAlleKaut.Click
+    ' The house's deposits print with PrintDocument1, one tenant's list with PrintDocument2.
+    Private Function FunKautDokument(ByVal sender As Object) As System.Drawing.Printing.PrintDocument
+        If sender Is DruckenEinMieter Or sender Is DruckvorschauEinMieter Then Return PrintDocument2
+        Return PrintDocument1
+    End Function
+
+    Private Sub DruckenAlleKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckenAlleKaut.Click, DruckenEinMieter.Click
 
 112:
         Try
-            If FunKautDruckAnzeige(RadioKautHaus) = False Then Exit Sub
+            Dim Dokument = FunKautDokument(sender)
+            If FunKautDruckAnzeige(If(Dokument Is PrintDocument2, RadioKautEineEht, RadioKautHaus)) = False Then Exit Sub
 
             ' Assigning the document makes the printer, page range and file output chosen in the
-            ' dialog apply to PrintDocument1.Print below.
-            PrintDialog1.Document = PrintDocument1
+            ' dialog apply to its Print below.
+            PrintDialog1.Document = Dokument
             PrintDialog1.AllowSelection = True
             PrintDialog1.AllowPrintToFile = True
             PrintDialog1.AllowSomePages = True
@@ -756,7 +763,7 @@ NaechsteEht:
                 HDruZ2 = 0
 
                 ' On Cancel nothing is printed.
-                PrintDocument1.Print()
+                Dokument.Print()
             End If
 
         Catch ex As Exception
@@ -772,14 +779,15 @@ NaechsteEht:
 
     End Sub
 
-    Private Sub DruckvorschauAlleKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckvorschauAlleKaut.Click
+    Private Sub DruckvorschauAlleKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckvorschauAlleKaut.Click, DruckvorschauEinMieter.Click
 
 33:
         Try
-            If FunKautDruckAnzeige(RadioKautHaus) = False Then Exit Sub
+            Dim Dokument = FunKautDokument(sender)
+            If FunKautDruckAnzeige(If(Dokument Is PrintDocument2, RadioKautEineEht, RadioKautHaus)) = False Then Exit Sub
 
 
-            PrintPreviewDialog1.Document = PrintDocument1
+            PrintPreviewDialog1.Document = Dokument
             ' The preview window opens at 10,10; its width and height come from HW900 and HH540.
             PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)
 
@@ -787,70 +795,7 @@ NaechsteEht:
             ' again, and BeginPrint resets the counters for that run.
             If PrintPreviewDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 HDruZ2 = 0
-                PrintDocument1.Print()
-
-            End If
-        Catch ex As Exception
-
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".Druckvorschau !" & vbCrLf _
-                              & "Fehlerzeile = " & Err.Erl
-            SubFehlermeldung()
-            FileClose()
-            End
-        End Try
-
-    End Sub
-
-    Private Sub DruckenEinMieter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckenEinMieter.Click
-
-112:
-        Try
-            If FunKautDruckAnzeige(RadioKautEineEht) = False Then Exit Sub
-
-            ' Assigning the document makes the printer, page range and file output chosen in the
-            ' dialog apply to PrintDocument2.Print below.
-            PrintDialog1.Document = PrintDocument2
-            PrintDialog1.AllowSelection = True
-            PrintDialog1.AllowPrintToFile = True
-            PrintDialog1.AllowSomePages = True
-
-            If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-
-                HDruZ2 = 0
-
-                ' On Cancel nothing is printed.
-                PrintDocument2.Print()
-            End If
-
-        Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".Drucken.Click !" & vbCrLf _
-                              & "Fehlerzeile = " & Err.Erl
-
-            SubFehlermeldung()
-
-            FileClose()
-            End
-
-        End Try
-
-    End Sub
-
-    Private Sub DruckvorschauEinMieter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckvorschauEinMieter.Click
-
-33:
-        Try
-            If FunKautDruckAnzeige(RadioKautEineEht) = False Then Exit Sub
-
-
-            PrintPreviewDialog1.Document = PrintDocument2
-            ' The preview window opens at 10,10; its width and height come from HW900 and HH540.
-            PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)
-
-            ' The preview has already run the document once; printing after it runs the document
-            ' again, and BeginPrint resets the counters for that run.
-            If PrintPreviewDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                HDruZ2 = 0
-                PrintDocument2.Print()
+                Dokument.Print()
 
             End If
         Catch ex As Exception
