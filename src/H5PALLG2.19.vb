@@ -196,4 +196,38 @@ Partial Module H5PALLG2
         ' Closed after OK and after Cancel.
         FileClose(DNr6Sys)
     End Sub
+
+    ''' <summary>
+    ''' The booking-text list's column 0 of H5PSollO, H5PSollm and H5PSollKaut (their
+    ''' SubListViewBuTexteSORT): sorts on it and turns the arrow in its header; an up arrow sorts
+    ''' on hidden column 1 instead. HMarkierteSpalte is the form's clicked column; Sortierer is the
+    ''' form's CompareByColumnA, which reads HSortSpalte.
+    ''' </summary>
+    Public Sub SubBuTexteSpalte0Sort(ByVal LV As ListView, ByVal HMarkierteSpalte As Integer, ByVal Sortierer As IComparer)
+        Try
+            If HMarkierteSpalte <> 0 Then Exit Sub
+3:          HColTextGes = LV.Columns(HMarkierteSpalte).Text
+            HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
+            HColZeichenRechts = Strings.Right(HColTextGes, 1)
+            ' HSortSpalte is set before the sorter, because assigning the sorter sorts at once.
+            Select Case HColZeichenRechts
+                Case HPfeilSortAuf
+                    HSortSpalte = 1
+                    HColTextGes = HColTextOhneSortPfeil & HPfeilSortAb
+                Case HPfeilSortAb
+                    HSortSpalte = 0
+                    HColTextGes = HColTextOhneSortPfeil & HPfeilSortAuf
+                Case Else
+                    HSortSpalte = 0
+                    HColTextGes = HColTextGes & HPfeilSortAuf
+            End Select
+            LV.ListViewItemSorter = Sortierer
+            LV.Columns(0).Text = HColTextGes
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubBuTexteSpalte0Sort !" & vbCrLf & "Fehlerzeile = " & Err.Erl
+            SubFehlermeldung()
+            FileClose()
+            End
+        End Try
+    End Sub
 End Module

@@ -7,33 +7,7 @@ Partial Friend Class H5PSollO
     ''' Sorts the booking texts on column 0 and turns the arrow in its header.
     ''' </summary>
     Private Sub SubListViewBuTexteSORT()
-        Try
-            If HMarkierteSpalte <> 0 Then Exit Sub
-3:          HColTextGes = ListViewBuTexte.Columns(HMarkierteSpalte).Text
-            HColTextOhneSortPfeil = Strings.Left(HColTextGes, Len(HColTextGes) - 1)
-            HColZeichenRechts = Strings.Right(HColTextGes, 1)
-            ' HSortSpalte is set before the sorter, because assigning the sorter sorts at once.
-            Select Case HColZeichenRechts
-                Case HPfeilSortAuf
-                    HSortSpalte = 1
-                    ListViewBuTexte.ListViewItemSorter = New CompareByColumnA
-                    HColTextGes = HColTextOhneSortPfeil & HPfeilSortAb
-                Case HPfeilSortAb
-                    HSortSpalte = 0
-                    ListViewBuTexte.ListViewItemSorter = New CompareByColumnA
-                    HColTextGes = HColTextOhneSortPfeil & HPfeilSortAuf
-                Case Else
-                    HSortSpalte = 0
-                    ListViewBuTexte.ListViewItemSorter = New CompareByColumnA
-                    HColTextGes = HColTextGes & HPfeilSortAuf
-            End Select
-            ListViewBuTexte.Columns(0).Text = HColTextGes
-        Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SubListViewBuTexteSort !" & vbCrLf & "Fehlerzeile = " & Err.Erl
-            SubFehlermeldung()
-            FileClose()
-            End
-        End Try
+        SubBuTexteSpalte0Sort(ListViewBuTexte, HMarkierteSpalte, New CompareByColumnA)
     End Sub
 
     ''' <summary>
