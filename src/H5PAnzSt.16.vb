@@ -21,6 +21,17 @@ Partial Friend Class H5PAnzSt
                     LVItemObjNr.SubItems(0).Text = "►"
                 End If
             Next
+            ' Column 3 holds E/M: a rental house shows the tenant choices, a condominium the owner
+            ' and attendance choices, which stand in the same place.
+            HText1 = ListViewObjNr.SelectedItems(0).SubItems(3).Text
+            RadioAnzStMieterBetr.Visible = (HText1 = "M")
+            RadioAnzStMieterStaMieten.Visible = (HText1 = "M")
+            RadioAnzStMieterAkt.Visible = (HText1 = "M")
+            RadioAnzStMieterAlle.Visible = (HText1 = "M")
+            RadioAnzStAnwesenheitKurz.Visible = (HText1 = "E")
+            RadioAnzStAnwesenheitLang.Visible = (HText1 = "E")
+            RadioAnzStEigentuemerKurz.Visible = (HText1 = "E")
+            RadioAnzStEigentuemerLang.Visible = (HText1 = "E")
             SubAnzStAnzeigeNeu()
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".ListViewObjNr.SelectedIndexChanged !" & vbNewLine & "Fehlerzeile = " & Err.Erl

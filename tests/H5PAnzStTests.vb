@@ -71,4 +71,26 @@ Public Class H5PAnzStTests
                 f.Close()
             End Sub)
     End Sub
+
+    ' A condominium shows the owner and attendance choices, a rental house the tenant choices,
+    ' in the same column; the choices shown lie apart, so each can be clicked.
+    <Fact>
+    Public Sub ChoicesShownFitHouseKind()
+        Run(Sub()
+                Dim f = Oeffnen(0)
+                Dim gezeigt = Function() f.GroupBox1.Controls.OfType(Of RadioButton).Where(Function(r) r.Visible).ToList()
+                Dim getrennt = Function(l As List(Of RadioButton)) l.All(Function(a) l.All(Function(b) a Is b OrElse Not a.Bounds.IntersectsWith(b.Bounds)))
+                Assert.True(getrennt(gezeigt()))
+                Assert.Contains(f.RadioAnzStEigentuemerLang, gezeigt())
+                Assert.Contains(f.RadioAnzStAnwesenheitKurz, gezeigt())
+                Assert.DoesNotContain(f.RadioAnzStMieterAlle, gezeigt())
+                f.ListViewObjNr.Items(1).Selected = True
+                Assert.True(getrennt(gezeigt()))
+                Assert.Contains(f.RadioAnzStMieterBetr, gezeigt())
+                Assert.DoesNotContain(f.RadioAnzStEigentuemerKurz, gezeigt())
+                f.RadioAnzStMieterStaMieten.Checked = True
+                Assert.StartsWith(f.RadioAnzStMieterStaMieten.Text, f.LblAnzStUeb2.Text)
+                f.Close()
+            End Sub)
+    End Sub
 End Class
