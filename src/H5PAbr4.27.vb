@@ -56,7 +56,7 @@ Partial Friend Class H5PAbr4
     Private Sub LblAbr4RechNrJNHilfe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LblGroupAbr4RechNrJNHilfe.Click
         ' Hilfe is not declared in this class and is overwritten on every click.
         Hilfe = "Sie können eine lfd. Rechnungs-Nr. vergeben."
-        System.Windows.Forms.Help.ShowPopup(Me, Hilfe, GroupAbr4RechNrJN.PointToScreen(New System.Drawing.Point(10, 40)))
+        Help.ShowPopup(Me, Hilfe, GroupAbr4RechNrJN.PointToScreen(New System.Drawing.Point(10, 40)))
     End Sub
     Private Sub LblGroupAbr4IhreEinzJNHilfe_MouseEnter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LblGroupAbr4IhreEinzJNHilfe.MouseEnter
         LblGroupAbr4IhreEinzJNHilfe.BackColor = Haus6Start.LblColorEnter.BackColor

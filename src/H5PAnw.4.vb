@@ -407,7 +407,7 @@ Partial Friend Class H5PAnw
         Hilfe = Hilfe & vbCrLf & "Bei Bildschirmarbeiten ohne Druckausgabe müssen Sie die gewählte Hausverwaltung nicht beachten."
         ' The popup is placed 100 pixels right and 20 pixels below the top left corner of the
         ' number field, in screen coordinates.
-        Call System.Windows.Forms.Help.ShowPopup(Me, Hilfe, TxtAnwNr.PointToScreen(New System.Drawing.Point(100, 20)))
+        Call Help.ShowPopup(Me, Hilfe, TxtAnwNr.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     Private Sub H5PAnw_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove

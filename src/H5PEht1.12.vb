@@ -327,23 +327,23 @@ Private Sub LblEht1Tab0EhtNr1Hilfe_Click(ByVal sender As System.Object, ByVal e 
 		SubEht1Tab0HilfeBildenEhtNr12()
 		' The point is relative to the control and is converted to screen coordinates, so the
 		' popup moves with the form.
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, ListViewEhtNr.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, ListViewEhtNr.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0EhtNr2Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0EhtNr2Hilfe.Click
 		SubEht1Tab0HilfeBildenEhtNr12()
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, ListViewEhtNr.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, ListViewEhtNr.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0EhtArtHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0EhtArtHilfe.Click
 		Hilfe = "Hier bestimmen Sie die Art der Einheit, z. B. Wohnung oder Gewerbe."
 		Hilfe = Hilfe & "Bei Gewerbemietern mit MwSt. beachten Sie auch die Abfrage im Register 'Geld'."
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, LblEht1Tab0EhtArt.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, LblEht1Tab0EhtArt.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0LeerJNHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0LeerJNHilfe.Click
 		Hilfe = "Ein Leerstand darf nicht übergangen werden und wird in der Abrechnung wie ein Mietzeitraum behandelt!"
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, LblEht1Tab0LeerJN.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, LblEht1Tab0LeerJN.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0VBegHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0VBegHilfe.Click
@@ -356,13 +356,13 @@ Private Sub LblEht1Tab0VBegHilfe_Click(ByVal sender As System.Object, ByVal e As
 			Hilfe = Hilfe & "Leerstände werden wie Mieter behandelt."
 		End If
 		Hilfe = Hilfe & vbCrLf & "Das Datum muss immer ausgefüllt sein."
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, DTPEht1Tab0VBeg.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, DTPEht1Tab0VBeg.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0AlphaCodeHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0AlphaCodeHilfe.Click
 		Hilfe = "Alpha-Code = Kurzform des Namens, max. 10 Stellen, muss immer ausgefüllt sein."
 		Hilfe = Hilfe & vbCrLf & "Der Alpha-Code ist für die alphabetische Sortierung maßgebend."
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, LblEht1Tab0AlphaCode.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, LblEht1Tab0AlphaCode.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0VEndHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0VEndHilfe.Click
@@ -382,13 +382,13 @@ Private Sub LblEht1Tab0VEndHilfe_Click(ByVal sender As System.Object, ByVal e As
 		If HObjEM = "M" Then
 			Hilfe = Hilfe & vbCrLf & "Bei Mietwohnungen dürfen Leerstände nicht übergangen werden."
 		End If
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, DTPEht1Tab0VEnd.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, DTPEht1Tab0VEnd.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab0Termi1Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab0Termi1Hilfe.Click
 		Hilfe = "Beliebiger Text, mit oder ohne Termin. "
 		Hilfe = Hilfe & vbCrLf & "Zur Terminauswertung siehe ' Stammdaten / Termine '."
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, TxtEht1Tab0Bem1.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, TxtEht1Tab0Bem1.PointToScreen(New Point(100, 20)))
 	End Sub
 	
 Private Sub LblEht1Tab1MahnJNHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblEht1Tab1MahnJNHilfe.Click
@@ -400,6 +400,6 @@ Private Sub LblEht1Tab1MahnJNHilfe_Click(ByVal sender As System.Object, ByVal e 
 			Hilfe = "Soll der Mieter gemahnt werden ? "
 		End If
 		Hilfe = Hilfe & vbCrLf & "Siehe auch Aufruf 'Auswertung der Buchungen / Mahnungen'."
-		Windows.Forms.Help.ShowPopup(Me, Hilfe, PanelEht1Tab1MahnJN.PointToScreen(New Point(100, 20)))
+		Help.ShowPopup(Me, Hilfe, PanelEht1Tab1MahnJN.PointToScreen(New Point(100, 20)))
 	End Sub
 End Class

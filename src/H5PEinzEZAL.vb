@@ -283,7 +283,7 @@ Nxt_Satz:
         H5PKonst.Hilfe = "Alle Einzahlungen der Woh.-Eigentümer für das Vorjahr und das Abrechnungsjahr."
         ' The popup is placed 100 pixels right of and 20 below the radio button's top-left corner,
         ' in screen coordinates.
-        System.Windows.Forms.Help.ShowPopup(CType(Me, System.Windows.Forms.Control), H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(CType(Me, System.Windows.Forms.Control), H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     Private Sub SubEinzLoe()

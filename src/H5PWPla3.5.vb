@@ -228,7 +228,7 @@ Partial Friend Class H5PWPla3
     'Hilfe: Su
     Private Sub LblWPla3SuHilfe_Click(sender As System.Object, e As System.EventArgs) Handles LblWPla3SuHilfe.Click
         Hilfe = "Das ist die geschätzte Ausgabe aus dem vorherigen Bildschirm."
-        Windows.Forms.Help.ShowPopup(Me, Hilfe, LblWPla3Su.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(Me, Hilfe, LblWPla3Su.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     'Hilfe: Restbetrag
@@ -236,7 +236,7 @@ Partial Friend Class H5PWPla3
         Hilfe = "Dieser Betrag wurde bereits auf die Wohnungen aufgeteilt."
         Hilfe = Hilfe & vbCrLf & "Der Restbetrag sollte auf Null stehen."
 
-        Windows.Forms.Help.ShowPopup(Me, Hilfe, LblWPla3Bereits.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(Me, Hilfe, LblWPla3Bereits.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     '-----------------------------------------------------------------------------------------------ListViewVKtoNr--------------------------------

@@ -617,7 +617,7 @@ Partial Friend Class H5PWPla3
         HILFE = HILFE & vbNewLine & "Für alte Mieter/Woh.-Eigentümer wird der Betrag auf Null gesetzt."
         ' The popup is placed 100 pixels right and 20 down from the save button's top left corner,
         ' converted to screen coordinates.
-        System.Windows.Forms.Help.ShowPopup(Me, HILFE, ButtonWPla3Sp.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(Me, HILFE, ButtonWPla3Sp.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 #End Region
 
