@@ -52,7 +52,8 @@ Friend Class H5PEhtSuAbr
             Dim HName() As String = {"Wohnungsanzahl", "Garagenanzahl", "QM-Fläche", "Nutzfläche", "Stellplätze",
                 HObjGA1Name, HObjGA2Name, HObjGA3Name, HObjGA4Name, HObjGA5Name, "Prozentsatz-1", "Prozentsatz-2",
                 HObjKBezZus1, HObjKBezZus2, HObjKBezZus3, HObjKBezZus4, HObjKBezZus5, HObjKBezZus6, HObjKBezZus7}
-            ' The percentages have no house total: their flats must add up to 100.
+            ' The percentages have no house total: their flats must add up to 100, or to 0 where
+            ' the house does not use them (as SubEhtPruefenSummen checks).
             Dim HHaus() As Decimal = {HObjEhtAnz, HObjGarAnz, HObjQM, HObjNFl, HObjStpAnz,
                 HObjGA1, HObjGA2, HObjGA3, HObjGA4, HObjGA5, 100, 100,
                 HObjZus1, HObjZus2, HObjZus3, HObjZus4, HObjZus5, HObjZus6, HObjZus7}
@@ -83,9 +84,11 @@ Friend Class H5PEhtSuAbr
             LstEhtSuAbrAnzeige.Items.Add(VB.Left("Verteilerschlüssel" & Space(24), 24) & VB.Right(Space(16) & "Haus-Summe", 16) &
                 VB.Right(Space(20) & "Summe Wohnungen", 20))
             For Z1 = 0 To 18
-                If Trim(HName(Z1)) = "" Then Continue For
+                ' A name left empty is stored as NUL characters.
+                If Trim(Replace(HName(Z1), vbNullChar, "")) = "" Then Continue For
                 LstEhtSuAbrAnzeige.Items.Add(VB.Left(Trim(HName(Z1)) & Space(24), 24) & VB.Right(Space(16) & FunNumDru72(HHaus(Z1)), 16) &
-                    VB.Right(Space(20) & FunNumDru72(HSumme(Z1)), 20) & IIf(HHaus(Z1) <> HSumme(Z1), "  <>", ""))
+                    VB.Right(Space(20) & FunNumDru72(HSumme(Z1)), 20) &
+                    IIf(HHaus(Z1) <> HSumme(Z1) And Not ((Z1 = 10 Or Z1 = 11) And HSumme(Z1) = 0), "  <>", ""))
             Next
 
         Catch ex As Exception

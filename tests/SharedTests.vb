@@ -67,4 +67,30 @@ Public Class SharedTests
                 Assert.True(s.Enabled)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DistributionKeysListOnlyNamedKeysAndPercentagesInUse()
+        Run(Sub()
+                Dim s = Start()
+                NewHouse(4, "M", "Mietweg 1", 150, 2)
+                ' names left empty in the house form, one extra key named
+                HObjGA1Name = "" : HObjGA2Name = "" : HObjGA3Name = "" : HObjGA4Name = "" : HObjGA5Name = ""
+                HObjKBezZus1 = "Aufzug" : HObjKBezZus2 = "" : HObjKBezZus3 = "" : HObjKBezZus4 = ""
+                HObjKBezZus5 = "" : HObjKBezZus6 = "" : HObjKBezZus7 = ""
+                SubObj6Open()
+                SubObj6PutH()
+                CloseFiles()
+                NewFlat(1, 1, "Eva Miete", 70, 50)
+                NewFlat(2, 2, "Fritz Miete", 80, 0)
+                SubHaus6StartListViewObjNrFuellen()
+                s.ListViewObjNr.Items(0).Selected = True
+                s.MnuAnzEhtSuAbr.PerformClick()
+                Dim lines = Forms.H5PEhtSuAbr.LstEhtSuAbrAnzeige.Items.Cast(Of String)().ToList()
+                Assert.Equal(9, lines.Count)
+                Assert.Contains(lines, Function(l) l.StartsWith("Aufzug"))
+                Assert.Contains(lines, Function(l) l.StartsWith("Prozentsatz-1") AndAlso l.Contains("50,00") AndAlso l.EndsWith("<>"))
+                Assert.Contains(lines, Function(l) l.StartsWith("Prozentsatz-2") AndAlso Not l.EndsWith("<>"))
+                Forms.H5PEhtSuAbr.Close()
+            End Sub)
+    End Sub
 End Class
