@@ -37,6 +37,9 @@ Friend Class H5PComDia1
                         SubSys6PutH()
                     End If
                 Case "ME"
+                    ' SubSys6GetH keeps menu sizes of 8 to 11 only.
+                    FontDialog1.MinSize = 8
+                    FontDialog1.MaxSize = 11
                     FontDialog1.Font = Haus6Start.LblBsFontMenus.Font
                     If FontDialog1.ShowDialog() = DialogResult.OK Then
                         HSysBsFontNameMenus = FontDialog1.Font.Name

@@ -24,6 +24,21 @@ Public Class SharedTests
     End Sub
 
     <Fact>
+    Public Sub AnsichtMenuFontOffersOnlySizesKeptAfterRestart()
+        Run(Sub()
+                Dim s = Start()
+                OnDialog = Sub(f) Forms.H5PComDia1.FontDialog1.Font = New Font("Tahoma", 14)
+                s.MnuAnsichtBsFontMenus.PerformClick()
+                Dim shown = s.LblBsFontMenus.Font.Size
+                ' read back from the system record, as the next start does
+                SubSys6Open()
+                SubSys6GetH()
+                CloseFiles()
+                Assert.Equal(shown, CSng(HSysBsFontSizeMenus))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FlatRecordReadsBackWhatWasWritten()
         Run(Sub()
                 Start()
