@@ -79,6 +79,17 @@ Partial Friend Class H5PMahn
     End Sub
 
     ''' <summary>
+    ''' Whether the booking just read belongs to the chosen option, as the Saldenliste (H5PSaldogO)
+    ''' selects it: "nur Vorträge" takes only the payments against the carry-forward (ZAL62 on an
+    ''' account of type 31), "nur Abrechnungsmonat" every booking but those, "alle" every booking.
+    ''' </summary>
+    Private Function FunZalZurAuswahl() As Boolean
+        If RadioMahnNurVortraegeVon.Checked Then Return HZalSKZ = "ZAL62" And TVKtoVer(HZalVKtoNr) = 31
+        If RadioMahnNurMonat.Checked Then Return TVKtoVer(HZalVKtoNr) <> 31
+        Return True
+    End Function
+
+    ''' <summary>
     ''' A header or total row (WhiteSmoke, which the print underlines) of 17 cells.
     ''' </summary>
     Private Sub SubListViewKontoauszugZeile(ByVal Schluessel As String, ByVal Text As String, ParamArray Spalten() As String)

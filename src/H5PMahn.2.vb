@@ -38,6 +38,8 @@ Partial Friend Class H5PMahn
                     HNumD = HEhtEVNK + HEhtEVHz
                     HEhtSu4 = HEhtSu4 + HNumD
                 End If
+                ' The month alone goes without the carry-forward, as in the Saldenliste.
+                If RadioMahnNurMonat.Checked Then HEhtSu1 = 0 : HEhtSu2 = 0 : HEhtSu3 = 0 : HEhtSu4 = 0
 
 100:
                 IndWoh1 = 1
@@ -69,6 +71,7 @@ Partial Friend Class H5PMahn
                             ElseIf HZalAbMoDate > HEingabeAbMoBisDate Then
                                 GoTo UeNaechstesWohZal
                             End If
+                            If Not FunZalZurAuswahl() Then GoTo UeNaechstesWohZal
 220:
                             HEhtERueck1234 = HZalERueck1 + HZalERueck2 + HZalERueck3 + HZalERueck4
                             '--------- Abfrage, ob es sich um eine 63er Buchung handelt (Ja, dann negativzeichen der Beträge drehen)
@@ -131,6 +134,7 @@ UeNaechstesWohZal:
                     HNumD = HEhtMVNK + HEhtMVHz
                     HEhtSu4 = HEhtSu4 + HNumD
                 End If
+                If RadioMahnNurMonat.Checked Then HEhtSu1 = 0 : HEhtSu2 = 0 : HEhtSu3 = 0 : HEhtSu4 = 0
                 '--- in Verbindung mit der Abfrage (Wohnnummer stimmt überein) darf keine exit do-Anweisung erfolgen
                 '--- da die Zahlungsbedingungen mit verschiedenen ZahlBez-Nachkommen-Nr. - Nr. in der Datei 5 abgelegt sind
                 '--- Nachkommen-Nr. von 1 bis 1000 !
@@ -155,6 +159,7 @@ UeNaechstesWohZal:
                                 ElseIf HZalAbMoDate > HEingabeAbMoBisDate Then
                                     GoTo UeNaechstesWohZalM
                                 End If
+                                If Not FunZalZurAuswahl() Then GoTo UeNaechstesWohZalM
 620:
 650:
                                 '--------- Abfrage, ob es sich um eine 63er Buchung handelt (Ja, dann negativzeichen der Beträge drehen)

@@ -124,6 +124,7 @@ Partial Class H5PMahn
                             HZalAbMoDate = HZalAbMo
                             If HZalAbMoDate < HEingabeAbMoVonDate Then GoTo Weiter
                             If HZalAbMoDate > HEingabeAbMoBisDate Then GoTo Weiter
+                            If Not FunZalZurAuswahl() Then GoTo Weiter
 220:                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                             LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                             LVItemKontoauszug.SubItems.Add(HZalDat)
@@ -298,6 +299,7 @@ Weiter:
                             HZalAbMoDate = HZalAbMo
                             If HZalAbMoDate < HEingabeAbMoVonDate Then GoTo Weiter1
                             If HZalAbMoDate > HEingabeAbMoBisDate Then GoTo Weiter1
+                            If Not FunZalZurAuswahl() Then GoTo Weiter1
 620:                        HNumI = DateDiff(DateInterval.Day, HDate1900, CDate(HZalDat))
                             LVItemKontoauszug = ListViewKontoauszug.Items.Add(FunNumDru60(HNumI))
                             LVItemKontoauszug.SubItems.Add(HZalDat)

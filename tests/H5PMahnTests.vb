@@ -37,4 +37,40 @@ Public Class H5PMahnTests
                 Assert.Contains("Abrechnungsmonate von-bis prüfen !", Messages)
             End Sub)
     End Sub
+
+    ' Flat 1 also owes a carry-forward of 80 running costs, of which it paid 30 on an account of
+    ' type 31 in March, and is charged 600 rent for March. As in the Saldenliste (H5PSaldogO),
+    ' "nur Vorträge" lists and asks the carry-forward and the payments against it alone, and
+    ' "nur Abrechnungsmonat" the bookings of the month without them; list and letter agree.
+    <Fact>
+    Public Sub NurVortraegeUndNurMonatWieSaldenliste()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                HVKtoSatzNr = 5 : SubVKto6Open() : SubVKto6GetH() : HVKtoSKZ = "KTO61" : HVKtoKurz = "Abrechnung Vorj" : HVKtoVer = 31 : SubVKto6PutH() : CloseFiles()
+                HEhtSatzNr = 1 : SubEht6Open() : SubEht6GetH() : HEhtMVNK = -80D : SubEht6PutH() : CloseFiles()
+                NeueBuchung(1, "ZAL63", "15.03.2024", 600D, "Miete März")
+                NeueBuchung(1, "ZAL62", "20.03.2024", 30D, "Abrechnung Vorj")
+                SubZal6Open() : SubZal6GetH() : HZalVKtoNr = 5 : HZalMKMiete = 0D : HZalMNK = 30D : SubZal6PutH() : CloseFiles()
+                s.MnuAusMahn.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PMahn
+                f.TxtMahnMahnUeb.Text = "1. Mahnung"
+                OnDialog = Sub(d) d.Hide()
+                Dim brief = Function()
+                                f.ListViewAnzeige.Items(0).Selected = True
+                                f.PrintDocument1.PrintController = New Drawing.Printing.PreviewPrintController
+                                f.Drucken1.PerformClick()
+                                Return H5PJourTests.Zeilen(f.ListViewKontoauszug, 3, 4, 5, 6, 7, 8, 9).Last()
+                            End Function
+                Assert.Equal({"1/ 0|-100,00|-70,00|-170,00", "|-100,00|-70,00|-170,00"}, H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 4, 5, 6))
+                f.DTPMahnNurVortraegeVon.Value = #1/1/2024#
+                f.DTPMahnNurVortraegeBis.Value = #12/31/2024#
+                f.RadioMahnNurVortraegeVon.Checked = True
+                Assert.Equal({"1/ 0|0,00|-50,00|-50,00", "|0,00|-50,00|-50,00"}, H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 4, 5, 6))
+                Assert.Equal("Saldo zu Ihren Lasten EUR||||||||50,00", brief())
+                f.DTPMahnNurMonat.Value = #3/1/2024#
+                f.RadioMahnNurMonat.Checked = True
+                Assert.Equal({"1/ 0|-600,00|0,00|-600,00", "|-600,00|0,00|-600,00"}, H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 4, 5, 6))
+                Assert.Equal("Saldo zu Ihren Lasten EUR||||||||600,00", brief())
+            End Sub)
+    End Sub
 End Class
