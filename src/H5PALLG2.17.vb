@@ -484,6 +484,7 @@ Partial Module H5PALLG2
             HEhtManAWPla97 = H6DEhtSatz.EhtManAWPla97
             HEhtManAWPla98 = H6DEhtSatz.EhtManAWPla98
             HEhtManAWPla99 = H6DEhtSatz.EhtManAWPla99
+            HEhtELRueck1 = H6DEhtSatz.EhtStringELRueck1
             HEhtELRueck2 = H6DEhtSatz.EhtStringELRueck2
             HEhtELRueck3 = H6DEhtSatz.EhtStringELRueck3
             HEhtELRueck4 = H6DEhtSatz.EhtStringELRueck4

@@ -23,6 +23,7 @@ Public Class H5PSollOTests
                 H5PSollaTests.LiesBuchung(1)
                 Assert.Equal("Hausgeld", HZalText1.Trim())
                 Assert.Equal(120D, HZalENK)
+                Assert.Equal(50D, HZalERueck1)
             End Sub)
     End Sub
 

@@ -9,8 +9,9 @@ Public Class H5PSollaTests
         Return StartNeu()
     End Function
 
-    ' House nr with flats let (M) or owned (E) since 2021, a rent of 400 + 100 per flat number and
-    ' 120 service charges, settled up to 31.12.2020 (each house has its own flat and charge files).
+    ' House nr with flats let (M) or owned (E) since 2021, a rent of 400 + 100 per flat number,
+    ' 120 service charges and a reserve (Rücklage 1) of 40 + 10 per flat number, settled up to
+    ' 31.12.2020 (each house has its own flat and charge files).
     Friend Shared Sub Haus(nr As Short, em As String, anzahl As Integer)
         NewHouse(nr, em, "Teststr. " & nr, 100D, anzahl)
         H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6GetH()
@@ -22,10 +23,11 @@ Public Class H5PSollaTests
             H5PALLG2.SubEht6Form()
             HEhtSKZ = "EHT61" : HEhtEM = em : HEhtNr1 = CShort(n) : HEhtName1 = "Name" & n : HEhtAlphaCode = "ALP" & n
             HEhtEhtAnz = 1 : HEhtVBeg = "01.01.2021" : HEhtMMiete1Von = "01.01.2021"
-            HEhtMKMiete1 = 400D + 100D * n : HEhtMLNK = 120D : HEhtELNK = 120D : HEhtSatzNr = n
+            HEhtMKMiete1 = 400D + 100D * n : HEhtMLNK = 120D : HEhtELNK = 120D : HEhtELRueck1 = 40D + 10D * n : HEhtSatzNr = n
             H5PALLG2.SubEht6Open() : H5PALLG2.SubEht6PutH()
             CloseFiles()
         Next
+        H5PALLG2.SubEht6Form()      ' the flat fields empty, as on a fresh start of the program
     End Sub
 
     ' Reopens the start window so it lists the houses written, and selects the first.
@@ -67,6 +69,26 @@ Public Class H5PSollaTests
                 Assert.Equal(Format(f.DTPSollaAbMo.Value, "MM.yyyy"), HZalAbMo)
                 H5PALLG2.SubObj6Open() : H5PALLG2.SubObj6GetH() : CloseFiles()
                 Assert.Equal(Format(f.DTPSollaDatum.Value, "dd.MM.yyyy"), HObjlSoll)
+            End Sub)
+    End Sub
+
+    ' Owners are charged their service charges and their reserve as stored with each flat.
+    <Fact>
+    Public Sub SollstellungBuchtEigentuemernNKUndRuecklage()
+        Run(Sub()
+                Start()
+                Haus(1, "E", 2)
+                StartNeu().MnuBuchSolla.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PSolla
+                Application.DoEvents()
+                f.ButtonAnzeigeNeu.PerformClick()
+                f.ButtonSollaStart.PerformClick()
+                Assert.Equal("2 Sollstellungen für Haus Nr. 1 gebucht !", f.LblSollaFertig.Text)
+                For n = 1 To 2
+                    LiesBuchung(n)
+                    Assert.Equal(120D, HZalENK)
+                    Assert.Equal(40D + 10D * n, HZalERueck1)
+                Next
             End Sub)
     End Sub
 
