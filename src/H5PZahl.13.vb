@@ -338,6 +338,10 @@ Partial Friend Class H5PZahl
         SubZahlBetrFeldVerlassen(TxtZahlENK)
         SubZahlESumme()
     End Sub
+    Private Sub TxtZahlERueck_Leave(sender As Object, e As EventArgs) Handles TxtZahlERueck1.Leave, TxtZahlERueck2.Leave, TxtZahlERueck3.Leave, TxtZahlERueck4.Leave
+        SubZahlBetrFeldVerlassen(sender)
+        SubZahlESumme()
+    End Sub
     Private Sub TxtZahlMKMiete_Leave(sender As Object, e As EventArgs) Handles TxtZahlMKMiete.Leave
         SubZahlBetrFeldVerlassen(TxtZahlMKMiete)
         SubZahlMSummeUndMwSt()

@@ -108,6 +108,34 @@ Public Class H5PZahlTests
                 Assert.Equal({500D}, Buchungen(1, "ZAL62"))
             End Sub)
     End Sub
+    ' An owner's payment (account 2, Verarbeitung 32) is split into service charges and reserve,
+    ' pre-filled from the flat; a reserve typed in forms the sum the payment is checked against.
+    <Fact>
+    Public Sub EigentuemerzahlungWirdNachNKUndRuecklageAufgeteilt()
+        Run(Sub()
+                Start()
+                NeuesHaus(1, "Lindenstr. 1", "Meier")
+                HEhtSatzNr = 1 : SubEht6Open() : SubEht6GetH()
+                HEhtEM = "E" : HEhtELNK = 220D : HEhtELRueck1 = 50D
+                SubEht6PutH() : CloseFiles()
+                SubEht6Form()
+                Reopen().MnuBuchZahl.PerformClick()
+                Application.DoEvents()
+                Dim z = Global.HAUS6Test.My.MyProject.Forms.H5PZahl
+                z.ListViewVKtoNr.Items(1).Selected = True
+                Assert.Equal("50,00", Trim(z.TxtZahlERueck1.Text))
+                Assert.Equal("270,00", Trim(z.LblZahlESummeBetr.Text))
+                z.TxtZahlBetr.Text = "250"
+                z.TxtZahlERueck1.Text = "30"
+                z.TxtZahlERueck1.Focus() : z.TxtZahlText1.Focus()
+                z.ButtonZahlSp.PerformClick()
+                Assert.Equal("Zahlung gespeichert !", z.LblZahlSpEnde.Text)
+                H5PSollaTests.LiesBuchung(1)
+                Assert.Equal(220D, HZalENK)
+                Assert.Equal(30D, HZalERueck1)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub MenueKontoauszugOeffnetKontoauszuege()
         Run(Sub()
