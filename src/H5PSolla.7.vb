@@ -70,12 +70,36 @@ Partial Friend Class H5PSolla
             ButtonAnzeigeNeu.Text = "Anzeige neu"
 
             HListViewObjNrHoeheVoll = HH300
-            ' The small list shows the header and one row in the fields' font (Mono cannot scroll
-            ' a row into a list too low to hold it).
-            ListViewObjNr.Height = Math.Max(ListViewObjNr.Height, 2 * ListViewObjNr.Font.Height + HH12)
-            HListViewObjNrHoeheKlein = ListViewObjNr.Height
-            HListViewObjNrMaxAnz = 1
-            ListViewBuTexte.Height = HListViewBuTexteHoeheKlein
+            HListViewObjNrHoeheKlein = HH120
+            HListViewObjNrMaxAnz = 4 'Nur 4 Zeilen sichtbar.
+
+            '** Aufbau wie H5PSollO: Menüs, Überschrift, Häuser, Datum, Monat, Texte, Start, Anzeige
+            MenuStrip1.SetBounds(Haus6Start.MenuStrip1.Left, Haus6Start.MenuStrip1.Top, Haus6Start.MenuStrip1.Width, Haus6Start.MenuStrip1.Height)
+            MenuStrip2.SetBounds(Haus6Start.MenuStrip2.Left, Haus6Start.MenuStrip2.Top, Haus6Start.MenuStrip2.Width, Haus6Start.MenuStrip2.Height)
+            LblSollaUeb1.SetBounds(0, MenuStrip2.Top + MenuStrip2.Height + HH6, MenuStrip2.Width, HH24)
+            ListViewObjNr.SetBounds(0, LblSollaUeb1.Top + LblSollaUeb1.Height + HH6, LblSollaUeb1.Width - HW24, HListViewObjNrHoeheKlein)
+            LblListViewObjNrHilfe.SetBounds(ListViewObjNr.Width + HW3, ListViewObjNr.Top, HW18, HH21)
+            LblSollaDatum.SetBounds(0, ListViewObjNr.Top + ListViewObjNr.Height + HH6, HW300, HH24)
+            DTPSollaDatum.SetBounds(HW300, LblSollaDatum.Top, HW126, HH24)
+            LblSollaDatumHilfe.SetBounds(DTPSollaDatum.Left + DTPSollaDatum.Width, LblSollaDatum.Top, HW18, HH24)
+            ButtonAnzeigeNeu.SetBounds(LblSollaDatumHilfe.Left + HW24, LblSollaDatum.Top, HW126, HH30)
+            LblSollaAbMo.SetBounds(0, LblSollaDatum.Top + HH24, HW300, HH24)
+            DTPSollaAbMo.SetBounds(HW300, LblSollaAbMo.Top, HW126, HH24)
+            LblSollaAbMoHilfe.SetBounds(LblSollaDatumHilfe.Left, LblSollaAbMo.Top, HW18, HH24)
+            Dim Lbl As Label() = {LblSollaText1, LblSollaText2, LblSollaText3}
+            Dim Feld As TextBox() = {TxtSollaText1, TxtSollaText2, TxtSollaText3}
+            For Z As Integer = 0 To Lbl.Length - 1
+                Lbl(Z).SetBounds(0, LblSollaAbMo.Top + LblSollaAbMo.Height + HH6 + Z * HH30, HW300, HH30)
+                Feld(Z).SetBounds(HW300, Lbl(Z).Top, HW126 + HW18, HH30)
+            Next
+            ListViewBuTexte.SetBounds(ButtonAnzeigeNeu.Left, TxtSollaText1.Top, HW330, HListViewBuTexteHoeheKlein)
+            ButtonSollaStart.SetBounds(0, LblSollaText3.Top + LblSollaText3.Height + HH6, HW300 + HW126 + HW18, HH30)
+            LblSollaFertig.SetBounds(ListViewBuTexte.Left, ButtonSollaStart.Top, HW330, HH30)
+            LblListViewAnzeigeEhtNr.SetBounds(0, ButtonSollaStart.Top + ButtonSollaStart.Height + HH3, LblSollaUeb1.Width, HH24)
+            LblListViewAnzeigeEhtNrHilfe.SetBounds(LblListViewAnzeigeEhtNr.Width - HW18, LblListViewAnzeigeEhtNr.Top, HW18, HH24)
+            LblListViewAnzeigeEhtNrHilfe.BringToFront()
+            ListViewAnzeigeEhtNr.SetBounds(0, LblListViewAnzeigeEhtNr.Top + HH24 + HH3, LblSollaUeb1.Width,
+                                           Me.ClientSize.Height - LblListViewAnzeigeEhtNr.Top - HH24 - HH12)
 
             ' Selecting the start window's house in the copied list loads its flats and texts.
 30:         SubListViewObjNrFuellen()
