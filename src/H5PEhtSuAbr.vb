@@ -35,8 +35,9 @@ Friend Class H5PEhtSuAbr
             Me.BackColor = Haus6Start.BackColor
             Me.Icon = Haus6Start.Icon
             Me.Size = New Size(Haus6Start.Width * 3 \ 4, Haus6Start.Height * 3 \ 4)
+            HProgBez = "HAUS6.17.1 Test  " & Haus6Start.MnuAnzEhtSuAbr.Text
             SubMeTextProgBezAnw()
-            Me.Text = "H5PEhtSuAbr  Verteilerschlüssel anzeigen " & HMeTextProgBezAnw
+            Me.Text = HMeTextProgBezAnw
 
 20:
             If HUebergabeObjNr < 1 Or HUebergabeObjNr > 999 Then
