@@ -108,6 +108,7 @@ Public Class H5PZahlTests
                 Assert.Equal({500D}, Buchungen(1, "ZAL62"))
             End Sub)
     End Sub
+
     ' An owner's payment (account 2, Verarbeitung 32) is split into service charges and reserve,
     ' pre-filled from the flat; a reserve typed in forms the sum the payment is checked against.
     <Fact>
