@@ -1,6 +1,6 @@
 Partial Module H5PALLG2
     ''' <summary>
-    ''' One portrait page of a list view for the evaluation forms' PrintPage (H5PKaut, H5PObjAu,
+    ''' One portrait page of a list view for the evaluation forms' PrintPage (H5PEinzM, H5PKaut, H5PObjAu,
     ''' H5PEinzE): manager's address, the heading HTextUeb1 with date and page number SZ, the house,
     ''' the column headings, then the rows from HDruZ2 on. A row that does not fit ends the page
     ''' with HasMorePages = WeitereSeiten and HDruZ2 pointing at it.
