@@ -254,7 +254,11 @@ Partial Friend Class H5PAbr1
 
             ' Reads the first selected row, which is the one copied from the start screen's
             ' selection. The index is kept in H5PKonst for use outside this form.
-            H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            Else
+                H5PKonst.HListViewObjNrIndex = -1
+            End If
             If H5PKonst.HListViewObjNrIndex >= 0 Then
                 ListViewObjNr.Items.Item(H5PKonst.HListViewObjNrIndex).EnsureVisible()
             End If

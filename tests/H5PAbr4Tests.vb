@@ -121,4 +121,18 @@ Public Class H5PAbr4Tests
                 Assert.False(Global.HAUS6Test.My.MyProject.Forms.H5PAbr4.Visible)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the period form still opens, nothing marked.
+    <Fact>
+    Public Sub AbrechnungOhneMarkiertesHausOeffnet()
+        Run(Sub()
+                Dim s = StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                Application.DoEvents()
+                s.MnuAbrAbr.PerformClick()
+                Dim a1 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr1
+                Assert.True(a1.Visible)
+                Assert.Equal(0, a1.ListViewObjNr.SelectedItems.Count)
+            End Sub)
+    End Sub
 End Class
