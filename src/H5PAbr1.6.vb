@@ -215,7 +215,6 @@ Partial Friend Class H5PAbr1
 
     Private Sub MnuAnsichtBsFontMenus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAnsichtBsFontMenus.Click
         Try
-            Haus6Start.SubBsSchriftMenus()
 40:
             Try
                 Haus6Start.SubBsSchriftMenus()
@@ -327,8 +326,10 @@ Partial Friend Class H5PAbr1
             '== ListView einblenden und Pfeil.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-                If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                    If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                End If
                 ' BringToFront keeps the list above neighbouring controls it overlaps.
                 ListViewObjNr.BringToFront()
             Else
