@@ -31,7 +31,7 @@ Partial Friend Class H5PAbr2
         ' rewrites what the user typed.
         TxtAbr2R1Betr.Text = FunNumDru72(HNumD)
 
-        HAbr2RueckSu1 = 0
+        HAbr2RueckSu1 = HNumD
 
     End Sub
 
