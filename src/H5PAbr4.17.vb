@@ -15,8 +15,10 @@ Partial Friend Class H5PAbr4
             HDruFeldWeite = 0
             HDruLVWeite = 0
 
-            Dim Schriftart1 As New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
-            Dim Schriftart2 As New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Using Schriftart1 As New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style), _
+                  Schriftart2 As New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style), _
+                  Stift03 As New Pen(Color.Black, 0.3F), Stift04 As New Pen(Color.Black, 0.4F), Stift05 As New Pen(Color.Black, 0.5F), _
+                  SFFar As New StringFormat With {.Alignment = StringAlignment.Far}, SFNear As New StringFormat With {.Alignment = StringAlignment.Near}
 
             'Anwalt 
 
@@ -49,7 +51,7 @@ Partial Friend Class H5PAbr4
             e.Graphics.DrawString(HTagesDatumTTMMJJJJ, Schriftart2, Brushes.Black, XPos, YPos)
             HDruStriWeite = e.Graphics.MeasureString(LblListViewZus.Text, Schriftart1, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4F), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(Stift04, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
             XPos = XPosDatumSeite
             ' SZ counts pages across PrintPage calls, so every page adds one.
@@ -63,7 +65,7 @@ Partial Friend Class H5PAbr4
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
             XPos = HSysDruRandLinks
@@ -80,7 +82,7 @@ Partial Friend Class H5PAbr4
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
             ' drucken Zusatz-Liste
@@ -101,11 +103,11 @@ Partial Friend Class H5PAbr4
                 HDruFeldWeite = (ListViewZus.Columns(Z1).Width * 100) / HDruLVWeite * (HDruBlattWeiteGes / 100)
 
                 If ListViewZus.Columns(Z1).TextAlign = HorizontalAlignment.Right Then
-                    SF = New StringFormat With {.Alignment = StringAlignment.Far}
+                    SF = SFFar
                     XPos1 = XPos + HDruFeldWeite
                     e.Graphics.DrawString(HText1, Schriftart2, Brushes.Black, XPos1, YPos, SF)
                 Else
-                    SF = New StringFormat With {.Alignment = StringAlignment.Near}
+                    SF = SFNear
                     e.Graphics.DrawString(HText1, Schriftart2, Brushes.Black, XPos, YPos, SF)
                 End If
                 XPos = XPos + HDruFeldWeite
@@ -116,7 +118,7 @@ Partial Friend Class H5PAbr4
             ' The rule goes under the heading row. YPos then returns to the heading row because
             ' each data row first adds a line height.
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos - HDruZeilenhoehe
             YPos = YPos + 0.5
 
@@ -143,7 +145,7 @@ Partial Friend Class H5PAbr4
                 ' get a thin rule above them.
                 If LVItemZus.BackColor = Color.WhiteSmoke Or LVItemZus.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
 
@@ -157,12 +159,12 @@ Partial Friend Class H5PAbr4
 
 350:
                     If ListViewZus.Columns(Z1).TextAlign = HorizontalAlignment.Right Then
-                        SF = New StringFormat With {.Alignment = StringAlignment.Far}
+                        SF = SFFar
                         XPos1 = XPos + HDruFeldWeite
                         e.Graphics.DrawString(HText1, Schriftart2, Brushes.Black, XPos1, YPos, SF)
 352:
                     Else
-                        SF = New StringFormat With {.Alignment = StringAlignment.Near}
+                        SF = SFNear
                         e.Graphics.DrawString(HText1, Schriftart2, Brushes.Black, XPos, YPos, SF)
                     End If
                     XPos = XPos + HDruFeldWeite
@@ -175,13 +177,15 @@ Partial Friend Class H5PAbr4
                 If LVItemZus.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
                     YPos = YPos + HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.5F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(Stift05, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos - HDruZeilenhoehe
                     YPos = YPos + 0.5
                 End If
 
 358:
             Next
+
+            End Using
 
         Catch ex As Exception
             ' Err.Erl reports the last numeric line label passed, such as 150 or 330. Those labels
@@ -206,9 +210,9 @@ Partial Friend Class H5PAbr4
         PrintDialog1.AllowSelection = True              ' Selection wählen
         PrintDialog1.AllowPrintToFile = False
         PrintDialog1.AllowSomePages = True
+        PrintDialog1.Document = PrintDocumentZus
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             ' The chosen printer name is copied to the document before printing.
-            PrintDialog1.Document = PrintDocumentZus
             HDruckerName = PrintDialog1.PrinterSettings.PrinterName
             PrintDocumentZus.PrinterSettings.PrinterName = HDruckerName
 
@@ -299,7 +303,12 @@ Partial Friend Class H5PAbr4
                 ' A decimal entry passes IsNumeric, and CLng rounds it to even, so 12.5 becomes
                 ' 12.
                 If IsNumeric(TxtAbr4RechNr.Text) Then
-                    HRechNr = CLng(TxtAbr4RechNr.Text)
+                    Try
+                        HRechNr = CLng(TxtAbr4RechNr.Text)
+                    Catch exOv As OverflowException
+                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
+                        Exit Sub
+                    End Try
                 Else
                     MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
                     Exit Sub
