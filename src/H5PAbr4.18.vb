@@ -570,6 +570,7 @@ Partial Friend Class H5PAbr4
                             MsgBox("Konto Nr. " & CInt(HZalVKtoNr) & " fehlt !" & ControlChars.CrLf _
                                    & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & ControlChars.CrLf _
                                    & "keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
+                            Cursor = System.Windows.Forms.Cursors.Default
                             Exit Sub
                         End If
                         HVKtoVer = TVKtoVer(HZalVKtoNr)
@@ -577,6 +578,7 @@ Partial Friend Class H5PAbr4
                             MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & CInt(HZalVKtoNr) & ControlChars.CrLf _
                                    & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & ControlChars.CrLf _
                                    & "keine weitere Verarbeitung möglich !", MsgBoxStyle.Exclamation, HProgBez)
+                            Cursor = System.Windows.Forms.Cursors.Default
                             Exit Sub
                         End If
                         Select Case HVKtoVer
