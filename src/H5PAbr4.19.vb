@@ -305,8 +305,13 @@ Partial Class H5PAbr4
                 If IsNumeric(TxtAbr4RechNr.Text) Then
                     ' IsNumeric also accepts decimals, and CLng rounds them to the nearest even
                     ' number, so "7.5" gives 8. A number outside the Long range passes IsNumeric,
-                    ' and CLng then throws.
-                    HRechNr = CLng(TxtAbr4RechNr.Text)
+                    ' and CLng then throws, which is reported as a wrong number.
+                    Try
+                        HRechNr = CLng(TxtAbr4RechNr.Text)
+                    Catch exOv As OverflowException
+                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
+                        Return
+                    End Try
                 Else
                     MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
                     Return
@@ -346,7 +351,12 @@ Partial Class H5PAbr4
         Try
             If RadioAbr4RechNrJ.Checked Then
                 If IsNumeric(TxtAbr4RechNr.Text) Then
-                    HRechNr = CLng(TxtAbr4RechNr.Text)
+                    Try
+                        HRechNr = CLng(TxtAbr4RechNr.Text)
+                    Catch exOv As OverflowException
+                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
+                        Return
+                    End Try
                     ' One is taken off here because the loop adds one before each print. Entering
                     ' 100 with three units gives the numbers 100, 101 and 102.
                     HRechNr = HRechNr - 1
@@ -366,9 +376,8 @@ Partial Class H5PAbr4
 
                 ' Item 0 is deselected first because setting Selected to True on an item that is
                 ' already selected raises no SelectedIndexChanged, and the first unit's data would
-                ' then not be loaded before its print. On an empty list, Items(0) throws, and the
-                ' handler ends the program.
-                If ListViewEhtNr.Items(0).Selected = True Then ListViewEhtNr.Items(0).Selected = False
+                ' then not be loaded before its print. On an empty list nothing is printed.
+                If ListViewEhtNr.Items.Count > 0 AndAlso ListViewEhtNr.Items(0).Selected = True Then ListViewEhtNr.Items(0).Selected = False
 
                 For ZEht1 = 0 To ListViewEhtNr.Items.Count - 1
 

@@ -135,4 +135,45 @@ Public Class H5PAbr4Tests
                 Assert.Equal(0, a1.ListViewObjNr.SelectedItems.Count)
             End Sub)
     End Sub
+
+    ' An invoice number beyond the Long range is refused as a wrong number by every print entry.
+    <Fact>
+    Public Sub ZuGrosseRechnungsNrWirdAbgewiesen()
+        Run(Sub()
+                Dim s = StartMitHaus("M")
+                s.MnuAbrAbr.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PAbr1.ButtonAbr1Vor.PerformClick()
+                Dim a4 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr4
+                a4.RadioAbr4RechNrJ.Checked = True
+                a4.TxtAbr4RechNr.Text = "99999999999999999999"
+                a4.DruckvorschauAbr1.PerformClick()
+                a4.DruckenAbr1.PerformClick()
+                a4.DruckenAbrA.PerformClick()
+                Assert.Equal(3, Messages.Where(Function(m) m = "Rechnungs-Nr. falsch !").Count())
+                Assert.True(a4.Visible)
+            End Sub)
+    End Sub
+
+    ' When no flat falls into the period the list stays empty; printing all prints nothing.
+    <Fact>
+    Public Sub AlleDruckenOhneWohnungImZeitraum()
+        Run(Sub()
+                Dim s = StartMitHaus("M")
+                H5PALLG2.SubEht6Open()
+                For n = 1 To 2
+                    HEhtSatzNr = n : H5PALLG2.SubEht6GetH() : HEhtVEnd = "31.12.2023" : H5PALLG2.SubEht6PutH()
+                Next
+                FileClose()
+                s.MnuAbrAbr.PerformClick()
+                Global.HAUS6Test.My.MyProject.Forms.H5PAbr1.ButtonAbr1Vor.PerformClick()
+                Dim a4 = Global.HAUS6Test.My.MyProject.Forms.H5PAbr4
+                Assert.Equal(0, a4.ListViewEhtNr.Items.Count)
+                Dim seiten = 0
+                AddHandler a4.PrintDocumentNKAbr.EndPrint, Sub() seiten += 1
+                OnDialog = Sub(d) d.Hide()
+                a4.DruckenAbrA.PerformClick()
+                Assert.Equal(0, seiten)
+                Assert.True(a4.Visible)
+            End Sub)
+    End Sub
 End Class
