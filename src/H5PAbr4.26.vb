@@ -10,6 +10,11 @@ Partial Friend Class H5PAbr4
     ''' </summary>
     Private Sub PrintDocumentNKAbr_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentNKAbr.PrintPage
 10:
+        Dim DruStift03 As New Pen(Color.Black, 0.3F)
+        Dim DruStift04 As New Pen(Color.Black, 0.4F)
+        Dim DruStift05 As New Pen(Color.Black, 0.5F)
+        Dim DruBriefFontBold As Font = Nothing
+        Dim DruBriefFontStandard As Font = Nothing
         Try
             ' Used only to tell zero from non-zero. The most it can reach is 8.
             Dim AnzElemente1 As Short = 0
@@ -54,12 +59,10 @@ Partial Friend Class H5PAbr4
 
             H5PKonst.HDruFeldWeite = 0
 
-            Dim DruBriefFontBold As Font
             ' Both fonts are copied from labels on Haus6Start, so the print follows those labels'
             ' fonts. They are built again on every page.
             DruBriefFontBold = New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size,
                                Haus6Start.LblDruSchriftFontBold.Font.Style)
-            Dim DruBriefFontStandard As Font
             DruBriefFontStandard = New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size,
                                             Haus6Start.LblDruSchriftFontStandard.Font.Style)
             ' The letterhead starts at whatever XPos and YPos H5PKonst holds on entry; this
@@ -135,8 +138,6 @@ Partial Friend Class H5PAbr4
             ' rounds the floating operand to Long and then divides as integers, so x is whole
             ' millimetres. Example: XPosDatumSeite 150, HSysDruRandLinks 20, title 61.4 mm wide:
             ' 170 - 61.4 = 108.6, rounded to 109, and 109 \ 2 = 54.
-            H5PKonst.XPos = (H5PKonst.XPosDatumSeite + H5PKonst.HSysDruRandLinks - e.Graphics.MeasureString(HTextUebHausgeldAbrVonBis, DruBriefFontBold, 0, StringFormat.GenericTypographic).Width) \ 2
-            H5PKonst.XPos1 = H5PKonst.XPos
             ' "E" prints the Hausgeld heading; every other value prints the heading built from
             ' LblListViewNKAbr.
             If H5PKonst.HObjEM = "E" Then
@@ -144,6 +145,8 @@ Partial Friend Class H5PAbr4
             Else
                 H5PKonst.HText1 = Trim(HTextUebNKAbrVonBis)
             End If
+            H5PKonst.XPos = (H5PKonst.XPosDatumSeite + H5PKonst.HSysDruRandLinks - e.Graphics.MeasureString(H5PKonst.HText1, DruBriefFontBold, 0, StringFormat.GenericTypographic).Width) \ 2
+            H5PKonst.XPos1 = H5PKonst.XPos
             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontBold, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
 
             ' The date shares the title's line. The page number goes one line lower at the same x.
@@ -154,7 +157,7 @@ Partial Friend Class H5PAbr4
             ' kept in XPos1.
             H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HText1, DruBriefFontBold, 0, StringFormat.GenericTypographic).Width
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4F),
+            e.Graphics.DrawLine(DruStift04,
                                 H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
 
             H5PKonst.XPos = H5PKonst.XPosDatumSeite
@@ -168,7 +171,7 @@ Partial Friend Class H5PAbr4
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
             H5PKonst.YPos += 0.4 'damit die Linie 0,3 unter dem Text steht
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+            e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             H5PKonst.YPos += 1
 100:
@@ -185,7 +188,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -202,12 +205,12 @@ Partial Friend Class H5PAbr4
                     'beim Druck erfolgt dies später automatisch, wenn die Strichstärke angegeben wird
                     H5PKonst.HDruFeldWeite = H5PKonst.HDruFeldWeite * 0.6
                     If ListViewHausgeld.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontBold, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontBold, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -215,7 +218,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 'ListView Druck füllen
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
@@ -250,7 +253,7 @@ Partial Friend Class H5PAbr4
                         ' height lower, after the columns. The 0.5 mm stays in YPos, so every such
                         ' row pushes all later rows down, and the next page test does see that
                         ' shift.
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -275,13 +278,13 @@ Partial Friend Class H5PAbr4
                             End If
                         End If
                         If ListViewHausgeld.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
 152:
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -295,7 +298,7 @@ Partial Friend Class H5PAbr4
                         ' The rule is drawn one line below the row, and YPos is stepped back, so
                         ' the net change is zero.
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                     End If
@@ -343,7 +346,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
                 H5PKonst.YPos += 1
@@ -353,12 +356,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HText1 = ListViewNKAbr.Columns(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = (ListViewNKAbr.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                     If ListViewNKAbr.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -366,7 +369,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
                 'ListView Druck füllen
@@ -387,7 +390,7 @@ Partial Friend Class H5PAbr4
                     ' and LightGray rows only the thicker one below.
                     If LVItemNKAbr.BackColor = Color.WhiteSmoke Or LVItemNKAbr.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -401,13 +404,13 @@ Partial Friend Class H5PAbr4
                             Continue For
                         End If
                         If ListViewNKAbr.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
 252:
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -419,7 +422,7 @@ Partial Friend Class H5PAbr4
                     If LVItemNKAbr.BackColor = Color.LightGray Or LVItemNKAbr.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                         ' This leaves the row 0.5 mm lower, so every LightGray or Gainsboro row
@@ -472,7 +475,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -482,12 +485,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HDruFeldWeite = (ListViewRueck1.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
 355:
                     If ListViewRueck1.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -496,7 +499,7 @@ Partial Friend Class H5PAbr4
 360:
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                 H5PKonst.YPos += 0.5
@@ -514,7 +517,7 @@ Partial Friend Class H5PAbr4
                     LVItemRueck1 = ListViewRueck1.Items(H5PKonst.HDruZ1)
                     If LVItemRueck1.BackColor = Color.WhiteSmoke Or LVItemRueck1.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -525,13 +528,13 @@ Partial Friend Class H5PAbr4
                         H5PKonst.HDruFeldWeite = (ListViewRueck1.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
 377:
                         If ListViewRueck1.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
 378:
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -542,7 +545,7 @@ Partial Friend Class H5PAbr4
                     If LVItemRueck1.BackColor = Color.LightGray Or LVItemRueck1.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                         H5PKonst.YPos += 0.5
@@ -571,7 +574,7 @@ Partial Friend Class H5PAbr4
 
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                     H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                    e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     H5PKonst.YPos += 1
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -579,12 +582,12 @@ Partial Friend Class H5PAbr4
                         H5PKonst.HText1 = ListViewRueck2.Columns(H5PKonst.Z1).Text
                         H5PKonst.HDruFeldWeite = (ListViewRueck2.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                         If ListViewRueck2.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -592,7 +595,7 @@ Partial Friend Class H5PAbr4
                     Next H5PKonst.Z1
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                     H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                    e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                     H5PKonst.YPos += 0.5
@@ -607,7 +610,7 @@ Partial Friend Class H5PAbr4
                         LVItemRueck2 = ListViewRueck2.Items(H5PKonst.HDruZ1)
                         If LVItemRueck2.BackColor = Color.WhiteSmoke Or LVItemRueck2.BackColor = Color.Gainsboro Then
                             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                            e.Graphics.DrawLine(DruStift03,
                                                 H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                             H5PKonst.YPos += 0.5
                         End If
@@ -615,12 +618,12 @@ Partial Friend Class H5PAbr4
                             H5PKonst.HText1 = LVItemRueck2.SubItems(H5PKonst.Z1).Text
                             H5PKonst.HDruFeldWeite = (ListViewRueck2.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                             If ListViewRueck2.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                                H5PKonst.SF = New Drawing.StringFormat
+                                H5PKonst.SF = DruNeuesSF()
                                 H5PKonst.SF.Alignment = StringAlignment.Far
                                 H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                                 e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                             Else
-                                H5PKonst.SF = New Drawing.StringFormat
+                                H5PKonst.SF = DruNeuesSF()
                                 H5PKonst.SF.Alignment = StringAlignment.Near
                                 e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                             End If
@@ -630,7 +633,7 @@ Partial Friend Class H5PAbr4
                         If LVItemRueck2.BackColor = Color.LightGray Or LVItemRueck2.BackColor = Color.Gainsboro Then
                             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                             H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                            e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                            e.Graphics.DrawLine(DruStift05,
                                                 H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                             H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                             H5PKonst.YPos += 0.5
@@ -658,7 +661,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -666,12 +669,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HText1 = ListViewRueck3.Columns(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = (ListViewRueck3.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                     If ListViewRueck3.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -679,7 +682,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                 H5PKonst.YPos += 0.5
@@ -694,7 +697,7 @@ Partial Friend Class H5PAbr4
                     LVItemRueck3 = ListViewRueck3.Items(H5PKonst.HDruZ1)
                     If LVItemRueck3.BackColor = Color.WhiteSmoke Or LVItemRueck3.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -702,12 +705,12 @@ Partial Friend Class H5PAbr4
                         H5PKonst.HText1 = LVItemRueck3.SubItems(H5PKonst.Z1).Text
                         H5PKonst.HDruFeldWeite = (ListViewRueck3.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                         If ListViewRueck3.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -717,7 +720,7 @@ Partial Friend Class H5PAbr4
                     If LVItemRueck3.BackColor = Color.LightGray Or LVItemRueck3.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                         H5PKonst.YPos += 0.5
@@ -744,7 +747,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -752,12 +755,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HText1 = ListViewRueck4.Columns(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = (ListViewRueck4.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                     If ListViewRueck4.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -765,7 +768,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                 H5PKonst.YPos += 0.5
@@ -780,7 +783,7 @@ Partial Friend Class H5PAbr4
                     LVItemRueck4 = ListViewRueck4.Items(H5PKonst.HDruZ1)
                     If LVItemRueck4.BackColor = Color.WhiteSmoke Or LVItemRueck4.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -788,12 +791,12 @@ Partial Friend Class H5PAbr4
                         H5PKonst.HText1 = LVItemRueck4.SubItems(H5PKonst.Z1).Text
                         H5PKonst.HDruFeldWeite = (ListViewRueck4.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                         If ListViewRueck4.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -803,7 +806,7 @@ Partial Friend Class H5PAbr4
                     If LVItemRueck4.BackColor = Color.LightGray Or LVItemRueck4.BackColor = Color.Gainsboro Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                         H5PKonst.YPos += 0.5
@@ -831,7 +834,7 @@ Partial Friend Class H5PAbr4
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
                 ' The rule under this table's title is 0.4 mm, against 0.3 mm in the tables above.
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.4F),
+                e.Graphics.DrawLine(DruStift04,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -839,12 +842,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HText1 = ListViewIhreEinzEM.Columns(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = (ListViewIhreEinzEM.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                     If ListViewIhreEinzEM.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -852,7 +855,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                 H5PKonst.YPos += 0.5
@@ -868,7 +871,7 @@ Partial Friend Class H5PAbr4
                     ' Only WhiteSmoke counts as shaded in this table.
                     If LVItemIhreEinzEM.BackColor = Color.WhiteSmoke Then
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         H5PKonst.YPos += 0.5
                     End If
@@ -876,12 +879,12 @@ Partial Friend Class H5PAbr4
                         H5PKonst.HText1 = LVItemIhreEinzEM.SubItems(H5PKonst.Z1).Text
                         H5PKonst.HDruFeldWeite = (ListViewIhreEinzEM.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                         If ListViewIhreEinzEM.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -893,7 +896,7 @@ Partial Friend Class H5PAbr4
                         ' YPos is not moved back here, so the row after a WhiteSmoke row starts
                         ' one extra line height lower.
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                     End If
                 Next H5PKonst.HDruZ1
@@ -918,7 +921,7 @@ Partial Friend Class H5PAbr4
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.4F),
+                e.Graphics.DrawLine(DruStift04,
                                         H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos += 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -926,12 +929,12 @@ Partial Friend Class H5PAbr4
                     H5PKonst.HText1 = ListViewLohnAnt.Columns(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = (ListViewLohnAnt.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                     If ListViewLohnAnt.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Far
                         H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                     Else
-                        H5PKonst.SF = New Drawing.StringFormat
+                        H5PKonst.SF = DruNeuesSF()
                         H5PKonst.SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
@@ -939,7 +942,7 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.Z1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                 H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                e.Graphics.DrawLine(DruStift03,
                                     H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
                 ' The first LohnAnt row starts 3 mm below the header rule instead of 0.5 mm.
@@ -956,19 +959,19 @@ Partial Friend Class H5PAbr4
                     If LVItemLohnAnt.BackColor = Color.WhiteSmoke Or LVItemLohnAnt.BackColor = Color.Gainsboro Then
                         ' The rule above a shaded row does not move the text down here, unlike in
                         ' the other tables.
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.3F),
+                        e.Graphics.DrawLine(DruStift03,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)              'GrenzLinie oben
                     End If
                     For H5PKonst.Z1 = 1 To ListViewLohnAnt.Columns.Count - 1
                         H5PKonst.HText1 = LVItemLohnAnt.SubItems(H5PKonst.Z1).Text
                         H5PKonst.HDruFeldWeite = (ListViewLohnAnt.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite * (H5PKonst.HDruBlattWeiteGes / 100)
                         If ListViewLohnAnt.Columns(H5PKonst.Z1).TextAlign = HorizontalAlignment.Right Then
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Far
                             H5PKonst.XPos1 = H5PKonst.XPos + H5PKonst.HDruFeldWeite
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
                         Else
-                            H5PKonst.SF = New Drawing.StringFormat
+                            H5PKonst.SF = DruNeuesSF()
                             H5PKonst.SF.Alignment = StringAlignment.Near
                             e.Graphics.DrawString(H5PKonst.HText1, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                         End If
@@ -977,7 +980,7 @@ Partial Friend Class H5PAbr4
                     If LVItemLohnAnt.BackColor = Color.Gainsboro Or LVItemLohnAnt.BackColor = Color.LightGray Then  'Schattierung
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5F),
+                        e.Graphics.DrawLine(DruStift05,
                                             H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                         ' No 0.5 mm is added, so rows stay exactly HDruZeilenhoehe apart.
                         H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe
@@ -1005,7 +1008,19 @@ Partial Friend Class H5PAbr4
             ' and the program together.
             FileClose()
             End
+        Finally
+            DruStift03.Dispose()
+            DruStift04.Dispose()
+            DruStift05.Dispose()
+            If DruBriefFontBold IsNot Nothing Then DruBriefFontBold.Dispose()
+            If DruBriefFontStandard IsNot Nothing Then DruBriefFontStandard.Dispose()
         End Try
     End Sub
+
+    ' Gibt das bisherige StringFormat frei und liefert ein neues.
+    Private Function DruNeuesSF() As Drawing.StringFormat
+        If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
+        Return New Drawing.StringFormat
+    End Function
 
 End Class
