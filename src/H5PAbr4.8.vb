@@ -330,6 +330,7 @@ Partial Class H5PAbr4
                     ' Units before this row are already written back, and the rest are not
                     ' processed.
                     MsgBox("Fehler in SubAbr4Endgueltig, falsche EhtSatzNr!")
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 H5PKonst.HEhtSatzNr = CInt(H5PKonst.HText1)
@@ -409,6 +410,8 @@ Partial Class H5PAbr4
                 H5PKonst.HText1 = LVItemEhtNr.SubItems(KopfEhtNr.EhtSatzNr).Text
                 If IsNumeric(H5PKonst.HText1) = False Then
                     MsgBox("Fehler In SubAbr4EndgNeueVorauszahlungen, falsche EhtSatzNr!")
+                    FileClose(H5PKonst.DNr6Eht)
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
                 H5PKonst.HEhtSatzNr = CInt(H5PKonst.HText1)
