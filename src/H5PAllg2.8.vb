@@ -76,7 +76,7 @@ Partial Module H5PALLG2
                 HEingabeDatumVonDate = HEhtPers1cBeg
                 HEingabeDatumBisDate = HEhtPers1cEnd
                 If HEingabeDatumBisDate < HEingabeDatumVonDate Then
-                    HFehlText = HFehlText & "vom-bis-Datum bei Änderung der Personen 1 prüfen !"
+                    HFehlText = HFehlText & "vom-bis-Datum bei Änderung der Personen 2 prüfen !"
                     HFehlKzSubEhtPruefenPers = False
                     Exit Sub
                 End If
@@ -103,7 +103,7 @@ Partial Module H5PALLG2
                     Exit Sub
                 End If
                 If HEhtPers1cAnz > 0 And IsDate(HEhtPers1cEnd) = False Then
-                    HFehlText = HFehlText & "bis-Datum bei Änderung der Personen 1 fehlt !"
+                    HFehlText = HFehlText & "bis-Datum bei Änderung der Personen 2 fehlt !"
                     HFehlKzSubEhtPruefenPers = False
                     Exit Sub
                 End If
