@@ -211,10 +211,10 @@ Module H5PALLG2
             MySortAlphaList(25, 2) = "B"
             MySortAlphaList(26, 1) = "Z"
             MySortAlphaList(26, 2) = "A"
-            ' The digits 1 to 9 become two characters, so the key can be longer than the input
+            ' The digits 0 to 9 become two characters, so the key can be longer than the input
             ' text.
             MySortAlphaList(27, 1) = "0"
-            MySortAlphaList(27, 2) = "9"
+            MySortAlphaList(27, 2) = "Z9"
             MySortAlphaList(28, 1) = "1"
             MySortAlphaList(28, 2) = "Z8"
             MySortAlphaList(29, 1) = "2"
@@ -492,8 +492,8 @@ Module H5PALLG2
         Try
 
             'Range-Check 2stellig (zwei Stellen links des Dezimalzeichen)
-            If HNumD < -99.9 Or HNumD > 99.9 Then
-                ' Only -99.9 to 99.9 is accepted, and anything outside returns five question
+            If HNumD < -99.99D Or HNumD > 99.99D Then
+                ' Only -99.99 to 99.99 is accepted, and anything outside returns five question
                 ' marks.
                 FunNumDru22 = New String("?"c, 5)
                 Exit Function
@@ -607,12 +607,13 @@ Module H5PALLG2
                 Exit Function
             End If
 
-            ' The result is padded to fourteen characters, the width of "9,999,999.999 " with its
-            ' trailing blank. Overflow gives the same width in question marks.
-            FunNumDru73 = Format(HNumD, "#,###,##0.000 ;#,-###,##0.000 ")
+            ' Shorter results are padded to fourteen characters, the width of "9,999,999.999 " with its
+            ' trailing blank; negatives near the limit reach fifteen and are not shortened.
+            ' Overflow gives fourteen question marks.
+            FunNumDru73 = Format(HNumD, "#,###,##0.000 ;-#,###,##0.000 ")
 
             'Leertext vorsetzen falls nur maximal neun Stellen
-            FunNumDru73 = Space(14 - Len(FunNumDru73)) & FunNumDru73
+            If Len(FunNumDru73) < 14 Then FunNumDru73 = Space(14 - Len(FunNumDru73)) & FunNumDru73
 
 
         Catch ex As Exception

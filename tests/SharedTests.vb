@@ -108,4 +108,26 @@ Public Class SharedTests
                 Forms.H5PEhtSuAbr.Close()
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AmountsAndDescendingSortKeysKeepTheirFormat()
+        Run(Sub()
+                Start()
+                ' a negative of a million or more: minus in front, and no error that ends the program
+                Assert.Equal("-1.234.567,500 ", FunNumDru73(-1234567.5D))
+                Assert.Equal("   -1.234,000 ", FunNumDru73(-1234D))
+                Assert.Equal("99,95 ", FunNumDru22(99.95D))
+                Assert.Equal("?????", FunNumDru22(100D))
+                ' descending keys as the lists sort them: letters first, then 9 down to 1, then 0
+                Dim keys As New List(Of String)
+                For Each eingabe In {"0", "1", "9", "A"}
+                    HSortAlphaFeldAbVorgabe = eingabe
+                    SubSortAlphaFeldAb()
+                    keys.Add(HSortAlphaFeldAbAusgabe)
+                Next
+                Assert.True(String.Compare(keys(1), keys(0)) < 0)
+                Assert.True(String.Compare(keys(2), keys(1)) < 0)
+                Assert.True(String.Compare(keys(3), keys(2)) < 0)
+            End Sub)
+    End Sub
 End Class
