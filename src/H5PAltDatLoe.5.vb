@@ -5,8 +5,8 @@ Partial Class H5PAltDatLoe
 #Region "Drucken"
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim FontNormal As System.Drawing.Font
-        Dim FontFett As System.Drawing.Font
+        Dim FontNormal As System.Drawing.Font = Nothing
+        Dim FontFett As System.Drawing.Font = Nothing
         Try
 12:         If ListViewAnzeige.Items.Count = 0 Then
                 ' Leaving without HasMorePages ends the print job after this message.
@@ -126,7 +126,9 @@ Partial Class H5PAltDatLoe
                 ' Gainsboro rows get a rule above them.
                 If LVItemAnzeige.BackColor = Color.WhiteSmoke Or LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    Using PenZeile As New Pen(Color.Black, 0.3)
+                        e.Graphics.DrawLine(PenZeile, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    End Using
                     YPos = YPos + 0.5
                 End If
                 'Aktuelle Ausgabezeile drucken
@@ -150,13 +152,16 @@ Partial Class H5PAltDatLoe
                         SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(HText1, FontNormal, Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
                     XPos = XPos + HDruFeldWeite
                 Next
                 ' A Gainsboro row also gets a heavier rule below it and 1 mm of extra space.
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
                     YPos = YPos + HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    Using PenGruppe As New Pen(Color.Black, 0.5)
+                        e.Graphics.DrawLine(PenGruppe, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    End Using
                     YPos = YPos + 1
                 End If
             Next
@@ -180,6 +185,9 @@ Partial Class H5PAltDatLoe
             SubFehlermeldung()
             FileClose()
             End
+        Finally
+            If FontFett IsNot Nothing Then FontFett.Dispose()
+            If FontNormal IsNot Nothing Then FontNormal.Dispose()
         End Try
     End Sub
 #End Region
