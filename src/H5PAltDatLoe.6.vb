@@ -218,6 +218,8 @@ Partial Friend Class H5PAltDatLoe
                     '6/63 GuV
                     '6/64 als SOLL-Buchung gespeicherte monatl. Mietzahlung
 
+                    HZwAlphaCode = Nothing
+
                     For Z5 = 0 To ListViewEhtNr.Items.Count - 1
 
 370:                    LVItemEhtNr = ListViewEhtNr.Items(Z5)
