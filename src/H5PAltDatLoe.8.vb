@@ -140,6 +140,10 @@ Partial Friend Class H5PAltDatLoe
                 Exit Sub
             End If
 100:
+            If ListViewObjNr.SelectedItems.Count = 0 Then
+                MsgBox("Kein Haus markiert !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
+                Exit Sub
+            End If
             For Each LVItemObjNr In ListViewObjNr.SelectedItems
                 ' Column 1 holds the house number. Text that is not a number makes CShort throw,
                 ' and the program ends through the catch block.
