@@ -161,7 +161,7 @@ SubAnwPruefenErr:
 			' Column 2 holds the display names, column 4 the sort key built from the same names.
 			For Each LVItemAnwNr In ListViewAnwNr.SelectedItems
 				LVItemAnwNr.SubItems(2).Text = Trim(HAnwName1) & Space(2) & Trim(HAnwName2) & Space(2) & Trim(HAnwName3) & Space(2) & Trim(HAnwName4)
-				HSortAlphaFeldAbVorgabe = Trim(HAnwName1) & Space(2) & Trim(HAnwName2 & Space(2) & Trim(HAnwName3) & Space(2) & Trim(HAnwName4))
+				HSortAlphaFeldAbVorgabe = Trim(HAnwName1) & Space(2) & Trim(HAnwName2) & Space(2) & Trim(HAnwName3) & Space(2) & Trim(HAnwName4)
 				SubSortAlphaFeldAb()
 				LVItemAnwNr.SubItems(4).Text = HSortAlphaFeldAbAusgabe
 			Next LVItemAnwNr
@@ -179,7 +179,7 @@ SubAnwPruefenErr:
 			' Column 3 holds 100 minus the number, e.g. 7 gives 93, so an ascending sort on it
 			' lists high numbers first.
 			LVItemAnwNr.SubItems.Add(FunAnz3N(HFunAnz1))
-			HSortAlphaFeldAbVorgabe = Trim(HAnwName1) & Space(2) & Trim(HAnwName2 & Space(2) & Trim(HAnwName3) & Space(2) & Trim(HAnwName4))
+			HSortAlphaFeldAbVorgabe = Trim(HAnwName1) & Space(2) & Trim(HAnwName2) & Space(2) & Trim(HAnwName3) & Space(2) & Trim(HAnwName4)
 			SubSortAlphaFeldAb()
 			LVItemAnwNr.SubItems.Add(HSortAlphaFeldAbAusgabe)
 		End If
@@ -198,7 +198,7 @@ SubAnwPruefenErr:
 300:	HMarkierteSpalte = 1
 		Call SubListViewAnwNrSort()
 		
-450:	For Z1 = 1 To ListViewAnwNr.Items.Count - 1
+450:	For Z1 = 0 To ListViewAnwNr.Items.Count - 1
 452:		LVItemAnwNr = ListViewAnwNr.Items.Item(Z1)
 455:		HText1 = LVItemAnwNr.SubItems(1).Text
 456:		If CShort(HText1) = H6AnwNr Then
@@ -281,9 +281,9 @@ H5PAnwCloseErr:
 		
 		LblAnwSpEnde.Visible = False
 		
-		' Only characters from space to "z" count as changes; backspace is counted separately
+		' Only characters from space upward count as changes; backspace is counted separately
 		' below.
-		If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then
+		If eventArgs.KeyChar >= " " Then
 			ZKeyPress = ZKeyPress + 1
 		End If
 		Select Case Asc(eventArgs.KeyChar)

@@ -75,6 +75,23 @@ Public Class H5PAnwTests
     End Sub
 
     <Fact>
+    Public Sub EditTypedWithUmlautIsOfferedForSavingOnClosing()
+        Run(Sub()
+                Dim s = Start()
+                s.MnuStAnw.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAnw
+                f.TxtAnwOrt.Text = "Köln"
+                GetType(Form).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyPressEventArgs("ö"c)})
+                Answers.Enqueue(MsgBoxResult.Yes)
+                f.Close()
+                Assert.Contains("Soll der Bildschirm noch gespeichert werden ?", Messages)
+                H6AnwNr = 1
+                SubAnw6Open() : SubAnw6GetH() : CloseFiles()
+                Assert.Equal("Köln", Trim(HAnwOrt))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WrongManagerNumbersAreRefused()
         Run(Sub()
                 Dim s = Start()
