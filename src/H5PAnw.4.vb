@@ -22,6 +22,9 @@ Partial Friend Class H5PAnw
                 MsgBox("Löschung nicht möglich !" & vbCrLf & "Mindestens eine einzige Hausverwaltung muss vorhanden sein !" & vbCrLf & "Sie können den vorhandenen Hausverwalternamen ändern !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
+            If ListViewAnwNr.SelectedItems.Count = 0 Then
+                Exit Sub
+            End If
 
 120:        For Each LVItemAnwNr In ListViewAnwNr.SelectedItems
                 HText1 = (LVItemAnwNr.SubItems.Item(1).Text)

@@ -109,4 +109,25 @@ Public Class H5PAnwTests
                 f.Close()
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DeleteWithoutMarkedManagerRemovesNone()
+        Run(Sub()
+                Dim s = Start()
+                s.MnuStAnw.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAnw
+                f.MnuAnwErf.PerformClick()
+                f.TxtAnwNr.Text = "7"
+                f.TxtAnwName1.Text = "Sieben Verwaltung"
+                f.ButtonAnwSp.PerformClick()
+                ' a new entry is begun, which unmarks the list, and then delete is chosen
+                f.MnuAnwErf.PerformClick()
+                f.MnuAnwLoe.PerformClick()
+                Assert.DoesNotContain(Messages, Function(m) m.EndsWith("ist gelöscht !"))
+                Assert.True(File.Exists(Haus6DatenLw & "H6DANW.007"))
+                f.MnuAnwEnde.PerformClick()
+                Assert.Equal(2, s.ListViewAnwNr.Items.Count)
+            End Sub)
+    End Sub
+
 End Class
