@@ -66,9 +66,9 @@ Partial Class H5PAnzSt
                 End If
             Next Z1
 
-            ' Assumes one start item was selected; SelectedIndices(0) has nothing to read
-            ' otherwise.
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            ' Takes the first selected item; with no start item selected the index is set to
+            ' -1.
+            If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
             If HListViewObjNrIndex >= 0 Then
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
             End If

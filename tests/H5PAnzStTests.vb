@@ -23,6 +23,23 @@ Public Class H5PAnzStTests
             End Sub)
     End Sub
 
+    ' With no house selected in the start window, the display opens with the houses listed and
+    ' none chosen, and a report shows nothing.
+    <Fact>
+    Public Sub OpensWithNoHouseSelected()
+        Run(Sub()
+                Dim s = StartMitHaeusern()
+                s.ListViewObjNr.SelectedItems.Clear()
+                s.MnuStAnz.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAnzSt
+                Assert.Equal(2, f.ListViewObjNr.Items.Count)
+                Assert.Equal(0, f.ListViewObjNr.SelectedItems.Count)
+                f.RadioAnzStEigentuemerKurz.Checked = True
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
+                f.Close()
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AttendanceListTakesChosenShareAndIsRefreshed()
         Run(Sub()
