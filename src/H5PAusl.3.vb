@@ -81,6 +81,7 @@ Partial Friend Class H5PAusl
 			
 			' An empty unit file leaves the list with headers only and no sorter assigned.
 			If HEhtSatzAnz = 0 Then
+				Cursor = System.Windows.Forms.Cursors.Default
 				Exit Sub
 			End If
 			
