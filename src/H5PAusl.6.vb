@@ -51,7 +51,7 @@ Partial Friend Class H5PAusl
             e.Graphics.DrawString(HAnwStr, HDruSchriftFontAnw, System.Drawing.Brushes.Black, 110.0!, YPos)
 
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawString(HAnwName2, HDruSchriftFontAnw, System.Drawing.Brushes.Black, XPos, YPos)
+            e.Graphics.DrawString(HAnwName3, HDruSchriftFontAnw, System.Drawing.Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HAnwTel, HDruSchriftFontAnw, System.Drawing.Brushes.Black, 110.0!, YPos)
 
             YPos = YPos + HDruZeilenhoehe
@@ -84,7 +84,9 @@ Partial Friend Class H5PAusl
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, HDruSchriftFontUeb1, 0, System.Drawing.StringFormat.GenericTypographic).Width
 
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            Using HDruStift As New System.Drawing.Pen(Color.Black, 0.4)
+                e.Graphics.DrawLine(HDruStift, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            End Using
 
             XPos = XPosDatumSeite
             ' SZ counts pages across PrintPage calls for the page number.
@@ -101,7 +103,9 @@ Partial Friend Class H5PAusl
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using HDruStift As New System.Drawing.Pen(Color.Black, 0.3)
+                e.Graphics.DrawLine(HDruStift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
             YPos = YPos + 1
 
 
@@ -134,12 +138,15 @@ Partial Friend Class H5PAusl
                     e.Graphics.DrawString(HText1, HDruSchriftFontAnw, System.Drawing.Brushes.Black, XPos, YPos, SF)
 
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             Next
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using HDruStift As New System.Drawing.Pen(Color.Black, 0.3)
+                e.Graphics.DrawLine(HDruStift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
             ' Step back up after the rule under the headings, so the first row's line-height step
             ' lands just below that rule.
             YPos = YPos - HDruZeilenhoehe
@@ -155,6 +162,8 @@ Partial Friend Class H5PAusl
                     ' Remember the first row that did not fit so the next PrintPage call resumes
                     ' there; BeginPrint resets it to 0 for every new job.
                     HDruZ2 = HDruZ1
+                    HDruSchriftFontUeb1.Dispose()
+                    HDruSchriftFontAnw.Dispose()
                     Exit Sub
                 End If
 
@@ -166,7 +175,9 @@ Partial Friend Class H5PAusl
                 ' by 0.5 mm.
                 If LVItemAnzeige.BackColor = Color.WhiteSmoke Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    Using HDruStift As New System.Drawing.Pen(Color.Black, 0.3)
+                        e.Graphics.DrawLine(HDruStift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    End Using
                     YPos = YPos + 0.5
                 End If
 
@@ -191,6 +202,7 @@ Partial Friend Class H5PAusl
                         SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(HText1, HDruSchriftFontAnw, System.Drawing.Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
 
                     XPos = XPos + HDruFeldWeite
                 Next
@@ -198,7 +210,12 @@ Partial Friend Class H5PAusl
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using HDruStift As New System.Drawing.Pen(Color.Black, 0.4)
+                e.Graphics.DrawLine(HDruStift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
+
+            HDruSchriftFontUeb1.Dispose()
+            HDruSchriftFontAnw.Dispose()
 
         Catch ex As Exception
             ' Any error is reported, all open files are closed and the whole program ends.

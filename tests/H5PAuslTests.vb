@@ -14,8 +14,24 @@ Public Class H5PAuslTests
                 Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 1, 3, 5, 6, f.ListViewAnzeige.Columns.Count - 1)
                 Assert.Equal({"1/ 0|15.01.2024|Auslagen1|-20,00|4", "||Türschild||", "2/ 0|15.02.2024|Auslagen2|-40,00|8", "||Summe EUR|-60,00|ZZZZZZZZZZZZZZZZZZZZ"}, texte)
                 Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument1))
+                ' the address block prints the third name line under the second
+                HAnwName2 = "Zweite Zeile" : HAnwName3 = ""
+                Dim ohne = Seitenbild(f.PrintDocument1)
+                HAnwName3 = "Dritte Zeile"
+                Assert.NotEqual(ohne, Seitenbild(f.PrintDocument1))
             End Sub)
     End Sub
+
+    ' The first printed page as PNG text, drawn by the program's own print handler.
+    Private Shared Function Seitenbild(doc As System.Drawing.Printing.PrintDocument) As String
+        Dim vorschau As New System.Drawing.Printing.PreviewPrintController
+        doc.PrintController = vorschau
+        doc.Print()
+        Using bild As New IO.MemoryStream
+            vorschau.GetPreviewPageInfo()(0).Image.Save(bild, Drawing.Imaging.ImageFormat.Png)
+            Return Convert.ToBase64String(bild.ToArray())
+        End Using
+    End Function
 
     <Fact>
     Public Sub ZeitraumVonNachBisWirdAbgewiesen()
