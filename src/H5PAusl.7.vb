@@ -90,6 +90,7 @@ Partial Friend Class H5PAusl
                     HText1 = LVItemEhtNr.SubItems(9).Text
                     If IsNumeric(HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr1 !", MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub
                     Else
                         ' CShort raises an error above 32767, which ends the program through the
@@ -99,6 +100,7 @@ Partial Friend Class H5PAusl
 190:                HText1 = LVItemEhtNr.SubItems(10).Text
                     If IsNumeric(HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr2!", MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub
                     Else
                         ZEhtNr2 = CShort(HText1)
