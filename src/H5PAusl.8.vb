@@ -962,12 +962,14 @@ Partial Friend Class H5PAusl
                 'Der Ausschnitt der Listview wird so verschoben, dass der selektierte
                 'Eintrag voll sichtbar ist.
                 '----------------------------------------------------------------
+                If ListViewEhtNr.SelectedIndices.Count > 0 Then
                 HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
                 ' Only a non-negative index is scrolled to.
                 If Not HListViewEhtNrIndex < 0 Then
                     ' EnsureVisible scrolls the shrunken list so the chosen unit stays in sight
                     ' rather than disappearing above or below the smaller window.
                     ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
+                End If
                 End If
 
                 ' Brought to the front in both states, so the list is drawn over neighboring
