@@ -183,9 +183,11 @@ Partial Friend Class H5PAusl
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
                 ' The first selected index is kept in H5PKonst so other code can find the chosen
                 ' property; EnsureVisible scrolls that row into the reduced view.
-                H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-                If H5PKonst.HListViewObjNrIndex >= 0 Then
-                    ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedItems.Count > 0 Then
+                    H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                    If H5PKonst.HListViewObjNrIndex >= 0 Then
+                        ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
                 ListViewObjNr.BringToFront()
             Else

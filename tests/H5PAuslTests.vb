@@ -34,6 +34,24 @@ Public Class H5PAuslTests
     End Function
 
     <Fact>
+    Public Sub AufgeklappteListenOhneMarkierungKlappenZurueck()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.MnuAusAusl.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAusl
+                Dim privat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim hoehe = Function(name As String) CInt(GetType(H5PAusl).GetField(name, privat).GetValue(f))
+                For Each liste In {"ObjNr", "EhtNr"}
+                    Dim lv = H5PJourTests.Ctl(Of ListView)(f, "ListView" & liste)
+                    lv.SelectedItems.Clear()
+                    lv.Height = hoehe("HListView" & liste & "HoeheVoll")
+                    GetType(Control).GetMethod("OnClick", privat).Invoke(lv, {EventArgs.Empty})
+                    Assert.Equal(hoehe("HListView" & liste & "HoeheKlein"), lv.Height)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ZeitraumVonNachBisWirdAbgewiesen()
         Run(Sub()
                 Dim s = H5PJourTests.StartMitHaus("M")
