@@ -100,6 +100,7 @@ Partial Class H5PBuLoe
                     LVItemAnzeige.SubItems.Add(H5PKonst.HZwZalEhtNr12SortAuf)
                     LVItemAnzeige.SubItems.Add(H5PKonst.HZwZalEhtNr12SortAuf)
                     LVItemAnzeige.SubItems.Add(H5PKonst.HZwZalEhtNr12SortAb)
+                    H5PKonst.HZwAlphaCode = vbNullString
                     For H5PKonst.Z5 = 0 To ListViewEhtNr.Items.Count - 1
 370:                    LVItemEhtNr = ListViewEhtNr.Items(H5PKonst.Z5)
 380:                    If H5PKonst.HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then
