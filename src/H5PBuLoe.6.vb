@@ -235,6 +235,7 @@ Partial Friend Class H5PBuLoe
                     LVItemAnzeige.SubItems.Add(HZwZalEhtNr12SortAb)
                     '*****************************************************************
                     '*** alphabetischer Suchbegriff EHT-Typ
+                    HZwAlphaCode = ""
                     For Z5 = 0 To ListViewEhtNr.Items.Count - 1
 370:                    LVItemEhtNr = ListViewEhtNr.Items(Z5)
 380:                    If HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then
@@ -403,6 +404,7 @@ Partial Friend Class H5PBuLoe
                 HZwZalEhtNr12SortAb = FunAnzEhtNr12(HFunAnz1, HFunAnz2)
                 '*****************************************************************
                 '*** alphabetischer Suchbegriff EHT-Typ:
+                HZwAlphaCode = ""
                 For Z5 = 0 To ListViewEhtNr.Items.Count - 1
 370:                LVItemEhtNr = ListViewEhtNr.Items(Z5)
 380:                If HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then

@@ -12,6 +12,13 @@ Public Class H5PBuLoeTests
         Return Global.HAUS6Test.My.MyProject.Forms.H5PBuLoe
     End Function
 
+    ' A booking of flat 9, which the flat list does not hold (e.g. one deleted since).
+    Private Sub BuchungFremdeWohnung(skz As String, text As String)
+        NeueBuchung(1, skz, "20.01.2024", -50D, text)
+        HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+        SubZal6Open() : SubZal6GetH() : HZalEhtNr1 = 9 : SubZal6PutH() : CloseFiles()
+    End Sub
+
     <Fact>
     Public Sub MarkierteZahlungAllerBankenWirdGeloeschtUndListeGedruckt()
         Run(Sub()
@@ -60,6 +67,26 @@ Public Class H5PBuLoeTests
                 Answers.Enqueue(MsgBoxResult.No)
                 b.ButtonAlleSollLoe.PerformClick()
                 Assert.Equal({-500D}, Buchungen(1, "ZAL63"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BuchungEinerFremdenWohnungZeigtKeinenAlphaCode()
+        Run(Sub()
+                Dim b = Oeffnen()
+                BuchungFremdeWohnung("ZAL62", "Miete Fremd")
+                BuchungFremdeWohnung("ZAL63", "Soll Fremd")
+                Dim alpha = Function(text As String) b.ListViewAnzeige.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(8).Text.StartsWith(text)).SubItems(20).Text
+                b.DTPAlleSollVon.Value = CDate("01.01.2024")
+                b.DTPAlleSollBis.Value = CDate("31.12.2024")
+                b.RadioAlleSoll.Checked = True
+                Assert.Equal("MEIER", alpha("Soll Jan"))
+                Assert.Equal("", alpha("Soll Fremd"))
+                b.RadioAlleBanken.Checked = True
+                Assert.Equal("", alpha("Miete Fremd"))
+                b.ListViewBanken.Items(0).Selected = True
+                b.RadioEineBank.Checked = True
+                Assert.Equal("", alpha("Miete Fremd"))
             End Sub)
     End Sub
 End Class
