@@ -53,10 +53,11 @@ Partial Friend Class H5PBuLoe
                             HZalSatzNr = CInt(HText1)
                             If HZalSatzNr < 1 Then
                                 VB.MsgBox(" falsche ZAL-SatzNr = " & HZalSatzNr & vbCrLf & "keine Löschung möglich !", MsgBoxStyle.Information, HProgBez)
-                                ' Ends the whole run at the first record number below 1. The
-                                ' summary message, the rebuild and the cursor reset below are not
-                                ' reached, and entries deleted earlier in the run stay deleted.
-                                Exit Sub
+                                ' Ends the deletion loop at the first record number below 1. The
+                                ' summary message, the rebuild and the cursor reset below still
+                                ' run, and entries deleted earlier in the run stay deleted.
+                                Z3 = Z2
+                                Exit For
                             End If
                             ' The record is read and its file closed before the checks below.
                             ' HZalSKZ, HZalVKtoNr and HZalKaut are used as they stand after this
