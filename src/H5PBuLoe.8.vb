@@ -195,7 +195,10 @@ Partial Friend Class H5PBuLoe
                 End If
 
             Next Z1
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            HListViewObjNrIndex = -1
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            End If
             If HListViewObjNrIndex >= 0 Then
                 ' This scrolls the selected building into view.
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
