@@ -377,7 +377,7 @@ Partial Friend Class H5PBuLoe
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 '*** kleine Schift, einblenden von Feldern
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                HListViewEhtNrIndex = If(ListViewEhtNr.SelectedIndices.Count > 0, ListViewEhtNr.SelectedIndices(0), -1)
                 ' EnsureVisible scrolls the selected apartment into the shrunken list, so the
                 ' selection does not disappear from view.
                 If HListViewEhtNrIndex >= 0 Then

@@ -89,4 +89,23 @@ Public Class H5PBuLoeTests
                 Assert.Equal("", alpha("Miete Fremd"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OhneMarkiertesHausUndOhneMarkierteWohnungBleibtDieMaskeOffen()
+        Run(Sub()
+                Start()
+                NeuesHaus(1, "Lindenstr. 1", "Meier", "Schulz")
+                Dim s = Reopen()
+                s.ListViewObjNr.SelectedItems.Clear()
+                s.MnuBuchBuLoe.PerformClick()
+                Application.DoEvents()
+                Dim b = Global.HAUS6Test.My.MyProject.Forms.H5PBuLoe
+                Assert.Equal(0, b.ListViewObjNr.SelectedItems.Count)
+                Dim privat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim hoehe = Function(name As String) CInt(GetType(H5PBuLoe).GetField(name, privat).GetValue(b))
+                b.ListViewEhtNr.Height = hoehe("HListViewEhtNrHoeheVoll")
+                GetType(Control).GetMethod("OnClick", privat).Invoke(b.ListViewEhtNr, {EventArgs.Empty})
+                Assert.Equal(hoehe("HListViewEhtNrHoeheKlein"), b.ListViewEhtNr.Height)
+            End Sub)
+    End Sub
 End Class
