@@ -389,7 +389,7 @@ Partial Friend Class H5PEht1
             LblEht1Tab1MVNKHilfe.Width = H5PKonst.HW18
 
             LblEht1Tab1MVKGSMiete.Left = 0
-            LblEht1Tab1MVKGSMiete.Top = LblEht1Tab1MLNK.Top + LblEht1Tab1MLNK.Height
+            LblEht1Tab1MVKGSMiete.Top = LblEht1Tab1MVNK.Top + LblEht1Tab1MVNK.Height
             LblEht1Tab1MVKGSMiete.Height = H5PKonst.HH24
             LblEht1Tab1MVKGSMiete.Width = LblEht1Tab1MVNK.Width
             LblEht1Tab1MVKGSMiete.BackColor = Haus6Start.LblFarbeGainsboro.BackColor

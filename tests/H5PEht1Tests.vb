@@ -121,6 +121,8 @@ Public Class H5PEht1Tests
                 f.ButtonEht1Sp.PerformClick()
                 Assert.Contains(Messages, Function(m) m.StartsWith("Betrag prüfen: viel"))
                 Assert.Equal(1, f.TabControl.SelectedIndex)
+                ' the rent tab, laid out for the first time, puts the carried rent right below the carried charges
+                Assert.Equal(f.LblEht1Tab1MVNK.Bottom, f.LblEht1Tab1MVKGSMiete.Top)
             End Sub)
     End Sub
 
