@@ -76,7 +76,7 @@ Partial Friend Class H5PEht1
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' The underline starts at the title's left edge and runs for the measured width, one
             ' line height below the title.
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.4, Single)), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.4, Single), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.XPosDatumSeite
             ' SZ is only incremented in this method, never reset, so the page number keeps
             ' counting across calls. It is printed in the date column on the underline row.
@@ -91,7 +91,7 @@ Partial Friend Class H5PEht1
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' Every separator runs from the current XPos for the full HDruBlattWeiteGes, so XPos
             ' must be at the left margin when one is drawn.
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.3, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.3, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             ' *********** Kopfdaten ***********
@@ -103,6 +103,8 @@ Partial Friend Class H5PEht1
             ' YPos grows.
             If H5PKonst.YPos > H5PKonst.HDruBlattHoeheGes Then
                 e.HasMorePages = True
+                TxtFontBold.Dispose()
+                TxtFontNormal.Dispose()
                 Exit Sub
             End If
 
@@ -215,7 +217,7 @@ Partial Friend Class H5PEht1
             e.Graphics.DrawString(H5PKonst.HText1, TxtFontNormal, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
             ' trennlinie
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.3, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.3, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
             '*********************  Lastschrift ***************************
             H5PKonst.HText1 = LblEht1Tab1LastAbrJN.Text
@@ -599,7 +601,7 @@ Partial Friend Class H5PEht1
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.3, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.3, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 60:
             ' *********************  Wohnungsdaten ************************
@@ -910,7 +912,7 @@ Partial Friend Class H5PEht1
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.3, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.3, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 
             ' Personnendaten
@@ -1133,7 +1135,7 @@ Partial Friend Class H5PEht1
             ' *********************  Trennlinie ***************************
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.3, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.3, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 100:
             ' ************ Zusatzfelder  ***************************
@@ -1210,7 +1212,9 @@ Partial Friend Class H5PEht1
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' The closing line is drawn with the 0.5 pen, heavier than the 0.3 section separators.
             ' XPos is still at the margin here because only XPos1 changed in the last row.
-            e.Graphics.DrawLine(New Pen(Color.Black, CType(0.5, Single)), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            SubDruLinie(e.Graphics, CType(0.5, Single), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            TxtFontBold.Dispose()
+            TxtFontNormal.Dispose()
 
         Catch ex As Exception
             ' Err.Erl gives the last numeric line label passed before the exception. Here that is
@@ -1229,6 +1233,12 @@ Partial Friend Class H5PEht1
             End
         End Try
 
+    End Sub
+
+    Private Sub SubDruLinie(ByVal g As Graphics, ByVal breite As Single, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
+        Using p As New Pen(Color.Black, breite)
+            g.DrawLine(p, x1, y1, x2, y2)
+        End Using
     End Sub
 
 #End Region
