@@ -103,7 +103,7 @@ Partial Friend Class H5PEinUeb
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, SchriftFontGross, 0, StringFormat.GenericTypographic).Width
             '
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            SubDruLinie(e.Graphics, 0.4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
             '
             XPos = XPosDatumSeite
             ' The page counter rises by one on every call, so each page, preview pages included,
@@ -113,7 +113,7 @@ Partial Friend Class H5PEinUeb
             '
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
             '
 15:
@@ -128,7 +128,7 @@ Partial Friend Class H5PEinUeb
             Next
             e.Graphics.DrawString(HText1, SchriftFontKlein, Brushes.Black, XPos, YPos)
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 0.5
             '
 20:
@@ -164,7 +164,7 @@ Partial Friend Class H5PEinUeb
             ' The line goes one line below the header, and then YPos steps back. That way each row
             ' loop step can move down first and then draw.
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos - HDruZeilenhoehe
             YPos = YPos + 0.5
             '
@@ -189,7 +189,7 @@ Partial Friend Class H5PEinUeb
                 ' Rows coloured WhiteSmoke get a separator line above them and 0.5 mm extra space.
                 If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    SubDruLinie(e.Graphics, 0.3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
                 '
@@ -225,7 +225,7 @@ Partial Friend Class H5PEinUeb
             '++++++++++++++++++++++++++++++++++ Ende LVAnzeige
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.5, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             '
             YPos = YPos + 1
 200:
@@ -260,7 +260,7 @@ Partial Friend Class H5PEinUeb
             '
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.4, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos - HDruZeilenhoehe
             YPos = YPos + 0.5
             '
@@ -272,7 +272,7 @@ Partial Friend Class H5PEinUeb
                 LVItemAnzeige = ListViewUSt.Items(HDruZ1)
                 If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    SubDruLinie(e.Graphics, 0.3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
                 '
@@ -300,7 +300,7 @@ Partial Friend Class H5PEinUeb
             ' After the closing line HDruZ2 is set back to 0, so the next print or preview starts
             ' again at the first row.
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            SubDruLinie(e.Graphics, 0.4, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             '
             HDruZ2 = 0
             '
@@ -312,6 +312,9 @@ Partial Friend Class H5PEinUeb
             SubFehlermeldung()
             FileClose()
             End
+        Finally
+            If SchriftFontGross IsNot Nothing Then SchriftFontGross.Dispose()
+            If SchriftFontKlein IsNot Nothing Then SchriftFontKlein.Dispose()
         End Try
     End Sub
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -367,6 +370,13 @@ Partial Friend Class H5PEinUeb
             FileClose()
             End
         End Try
+    End Sub
+    '
+    Private Sub SubDruLinie(ByVal g As Graphics, ByVal Breite As Single, ByVal X1 As Single, ByVal Y1 As Single, _
+                            ByVal X2 As Single, ByVal Y2 As Single)
+        Using P As New Pen(Color.Black, Breite)
+            g.DrawLine(P, X1, Y1, X2, Y2)
+        End Using
     End Sub
     '
     Private Sub LblDatumBisHilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -458,8 +468,8 @@ Partial Friend Class H5PEinUeb
             Next
             '
 190:
-            ' Only the first selected row of the start list is mirrored. One row there must be
-            ' selected, or SelectedIndices(0) throws and the handler ends the program.
+            ' Only the first selected row of the start list is mirrored. If no row there is
+            ' selected, the index is set to -1.
             For Z1 = 0 To Haus6Start.ListViewObjNr.Items.Count - 1
                 If Haus6Start.ListViewObjNr.Items(Z1).Selected = True Then
                     ListViewObjNr.Items(Z1).Selected = True
@@ -467,7 +477,11 @@ Partial Friend Class H5PEinUeb
                 End If
             Next
             '
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            Else
+                HListViewObjNrIndex = -1
+            End If
             '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
             '++++++++++++++++++++++++++++++++ ListViewOberBestandstiefe schubsen 
             If Not HListViewObjNrIndex < 0 Then

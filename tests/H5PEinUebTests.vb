@@ -28,4 +28,19 @@ Public Class H5PEinUebTests
                 Assert.Contains("Buchungsdatum von-bis prüfen !", Messages)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the form opens with none marked; a click on a house
+    ' then shows its figures.
+    <Fact>
+    Public Sub OhneMarkiertesHausImStartfenster()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusEinUeb.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinUeb
+                Assert.Equal(0, f.ListViewObjNr.SelectedItems.Count)
+                f.ListViewObjNr.Items(0).Selected = True
+                Assert.Contains("Summen|2.400,00||||417,00|||1.983,00", H5PJourTests.Zeilen(f.ListViewAnzeige, 0, 1, 2, 3, 4, 5, 6))
+            End Sub)
+    End Sub
 End Class
