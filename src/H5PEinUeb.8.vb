@@ -192,8 +192,6 @@ AusgangSort:
             If ListViewBanken.Items.Count = 0 Then GoTo AusgangSelectedBanken
 
 415:
-            If ListViewBanken.SelectedItems.Count = 0 Then GoTo AusgangSelectedBanken
-
             ' SelectedIndexChanged also fires when an item is deselected. Every row is rewritten
             ' so that only selected rows carry the marker in column 0.
             For Each LVItemBanken In ListViewBanken.Items
@@ -203,6 +201,8 @@ AusgangSort:
                     LVItemBanken.SubItems(0).Text = "►"
                 End If
             Next
+
+            If ListViewBanken.SelectedItems.Count = 0 Then GoTo AusgangSelectedBanken
 
 450:
             For Each LVItemBanken In ListViewBanken.SelectedItems
