@@ -76,12 +76,6 @@ Private Sub ListViewBanken_ColumnClick(ByVal sender As System.Object, ByVal e As
     Try
         ' Column 0 never sorts, nor does any column past 2 (see Case Else below).
         If e.Column = 0 Then Return
-        ' Expands the property list to full height when it holds more than HListViewObjNrMaxAnz
-        ' items, as its own click handler does.
-        If ListViewObjNr.Items.Count > HListViewObjNrMaxAnz Then
-            ListViewObjNr.Height = HListViewObjNrHoeheVoll
-            ListViewObjNr.BringToFront()
-        End If
 6:      HColTextGes = ListViewBanken.Columns(e.Column).Text
 7:      HColTextOhneSortPfeil = Microsoft.VisualBasic.Left(HColTextGes, Len(HColTextGes) - 1)
 8:      HColZeichenRechts = Microsoft.VisualBasic.Right(HColTextGes, 1)
