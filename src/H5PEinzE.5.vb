@@ -278,9 +278,11 @@ Partial Class H5PEinzE
                 ' At reduced height it expands only when there are more items than
                 ' HListViewEhtNrMaxAnz.
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0)
-                If HListViewEhtNrIndex >= 0 Then
-                    ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
+                If ListViewEhtNr.SelectedIndices.Count > 0 Then
+                    HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0)
+                    If HListViewEhtNrIndex >= 0 Then
+                        ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
+                    End If
                 End If
             Else
                 If ListViewEhtNr.Items.Count > HListViewEhtNrMaxAnz Then
