@@ -10,9 +10,11 @@ Partial Class H5PEinzE
             ' list and expands a collapsed one.
             If ListViewObjNr.Height = (HListViewObjNrHoeheVoll) Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-                If HListViewObjNrIndex >= 0 Then
-                    ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedItems.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                    If HListViewObjNrIndex >= 0 Then
+                        ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
                 ' Brings the list to the front so the resized list is drawn over neighbouring
                 ' controls.
