@@ -190,6 +190,7 @@ Partial Friend Class H5PEinzE
 180:                H5PKonst.HText1 = LVItemEhtNr.SubItems(9).Text
                     If Not IsNumeric(H5PKonst.HText1) Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr1 !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, H5PKonst.HProgBez)
+                        Cursor = System.Windows.Forms.Cursors.Default
                         Exit Sub
                     Else
                         H5PKonst.ZEhtNr1 = CShort(H5PKonst.HText1)
@@ -197,6 +198,7 @@ Partial Friend Class H5PEinzE
 190:                H5PKonst.HText1 = LVItemEhtNr.SubItems(10).Text
                     If Not IsNumeric(H5PKonst.HText1) Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr2!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, H5PKonst.HProgBez)
+                        Cursor = System.Windows.Forms.Cursors.Default
                         Exit Sub
                     Else
                         H5PKonst.ZEhtNr2 = CShort(H5PKonst.HText1)
@@ -229,6 +231,7 @@ Partial Friend Class H5PEinzE
                     ' nothing collected so far is displayed.
                     If H5PKonst.TVKto51(H5PKonst.HZalVKtoNr) = False Then
                         MsgBox("Konto Nr. " & CStr(H5PKonst.HZalVKtoNr) & " aus Zahlungsdatei fehlt in den Haus6-Konten !" & vbCrLf & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & "keine Verabeitung möglich !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, H5PKonst.HProgBez)
+                        Cursor = System.Windows.Forms.Cursors.Default
                         Exit Sub
                     End If
                     H5PKonst.HVKtoVer = H5PKonst.TVKtoVer(H5PKonst.HZalVKtoNr)
