@@ -27,4 +27,19 @@ Public Class H5PEinzMTests
                 Assert.Equal(0, f.ListViewAnzeige.Items.Count)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the form opens with none marked; a click on a house
+    ' then lists its payments.
+    <Fact>
+    Public Sub OhneMarkiertesHausImStartfenster()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusEinzM.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinzM
+                Assert.Equal(0, f.ListViewObjNr.SelectedItems.Count)
+                f.ListViewObjNr.Items(0).Selected = True
+                Assert.Equal(3, f.ListViewAnzeige.Items.Count)
+            End Sub)
+    End Sub
 End Class
