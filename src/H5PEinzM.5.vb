@@ -363,6 +363,7 @@ Partial Friend Class H5PEinzM
     End Sub
     Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
 
+        Try
         ' The stored margins must be loaded before the conversion below reads them.
         SubSys6Open()
         SubSys6GetH()
@@ -409,6 +410,13 @@ Partial Friend Class H5PEinzM
         ' Reached after both OK and Cancel, so the settings file is closed either way.
         FileClose(DNr6Sys)
 
+        Catch ex As Exception
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SeiteEinrichten !" & vbCrLf _
+                              & "Fehlerzeile = " & Err.Erl
+            SubFehlermeldung()
+            FileClose()
+            End
+        End Try
 
     End Sub
     ''' <summary>
