@@ -120,6 +120,7 @@ Partial Friend Class H5PEinzM
                         '-------------------------------------------------------
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr1 !",
                                MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub
                         '-------------------------------------------------------
                     End If
@@ -132,6 +133,7 @@ Partial Friend Class H5PEinzM
                         '-------------------------------------------------------
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelecetedIndex für HEhtNr2!",
                                MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub
                         '-------------------------------------------------------
                     End If
