@@ -406,7 +406,7 @@ ErrorHandler:
             ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
             ' When the list shrinks, the selected unit is scrolled into view so it stays visible
             ' in the small height.
-            HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+            HListViewEhtNrIndex = If(ListViewEhtNr.SelectedIndices.Count > 0, ListViewEhtNr.SelectedIndices(0), -1)
             If HListViewEhtNrIndex >= 0 Then
                 ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
             End If
