@@ -130,6 +130,11 @@ Public Class H5PJourTests
                 j.ButtonJourAnzNeu.PerformClick()
                 Assert.Contains(Messages, Function(m) m.StartsWith("Buchungsdatum von-bis prüfen"))
                 Assert.Equal(0, j.ListViewAnzeige.Items.Count)
+                ' with no house marked in the start window the journal opens with none marked
+                j.Close()
+                s.ListViewObjNr.SelectedItems.Clear()
+                s.MnuAusJour.PerformClick()
+                Assert.Equal(0, Global.HAUS6Test.My.MyProject.Forms.H5PJour.ListViewObjNr.SelectedItems.Count)
             End Sub)
     End Sub
 End Class
