@@ -52,13 +52,13 @@ Partial Friend Class H5PJour
             ' The underline below uses the same measured width, starting at XPos1, so it spans
             ' exactly the heading text.
             H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, Fo1Bol, 0, StringFormat.GenericTypographic).Width
-            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
+            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.4, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
             ' SZ is only incremented here, once per page, and is not reset in this handler.
             H5PKonst.XPos = H5PKonst.XPosDatumSeite : H5PKonst.SZ += 1 : e.Graphics.DrawString("Seite " & H5PKonst.SZ, Fo1Std, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe * 2
             e.Graphics.DrawString("Haus Nr. " & H5PKonst.H6ObjNr & Space(1) & H5PKonst.HObjPLZ & Space(1) & Trim(H5PKonst.HObjOrt) & Space(1) & Trim(H5PKonst.HObjStr), Fo1Std, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
-            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 1
+            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 1
 
 40:         H5PKonst.YPos += 0.5 : H5PKonst.XPos = H5PKonst.HSysDruRandLinks
             ' With several accounts selected, the last one is printed. With none selected, HText1
@@ -67,7 +67,7 @@ Partial Friend Class H5PJour
                 H5PKonst.HText1 = LVItemBanken.SubItems(2).Text + Space(2) + LVItemBanken.SubItems(3).Text
             Next
             e.Graphics.DrawString(H5PKonst.HText1, Fo1Std, System.Drawing.Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
-            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
+            H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks
 
             For H5PKonst.Z1 = 1 To ListViewAnzeige.Columns.Count - 2
@@ -90,7 +90,7 @@ Partial Friend Class H5PJour
                 End If
                 H5PKonst.XPos += H5PKonst.HDruFeldWeite
             Next
-            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             ' Steps back one line because the row loop adds a line height before each row.
             H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe : H5PKonst.YPos += 0.5
             ' Rows start at HDruZ2, the first row not yet printed. Once all rows are done it holds
@@ -105,7 +105,7 @@ Partial Friend Class H5PJour
                 ' Rows shaded WhiteSmoke get a separating rule above them and 0.5 mm of extra
                 ' space.
                 If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke _
-                        Then H5PKonst.XPos = H5PKonst.HSysDruRandLinks : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
+                        Then H5PKonst.XPos = H5PKonst.HSysDruRandLinks : SubDruLinie(e.Graphics, 0.3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
 130:            For H5PKonst.Z1 = 1 To ListViewAnzeige.Columns.Count - 1
                     H5PKonst.HText1 = LVItemAnzeige.SubItems(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = ((ListViewAnzeige.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite) * (H5PKonst.HDruBlattWeiteGes / 100)
@@ -124,7 +124,7 @@ Partial Friend Class H5PJour
                     H5PKonst.XPos += H5PKonst.HDruFeldWeite
                 Next
             Next
-            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.5), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 1
+            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.5, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 1
 200:        H5PKonst.HDruZ2 = 99999999 : H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += 2 * H5PKonst.HDruZeilenhoehe
             ' The summary needs its item count plus two lines: the heading and the closing rule.
             ' If that does not fit, it goes to the next page as a whole rather than being split.
@@ -147,11 +147,11 @@ Partial Friend Class H5PJour
                 End If
                 H5PKonst.XPos += H5PKonst.HDruFeldWeite
             Next
-            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.4, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             H5PKonst.YPos -= H5PKonst.HDruZeilenhoehe : H5PKonst.YPos += 0.5
             For H5PKonst.HDruZ1 = 0 To ListViewUSt.Items.Count - 1
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : LVItemAnzeige = ListViewUSt.Items(H5PKonst.HDruZ1)
-                If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then H5PKonst.XPos = H5PKonst.HSysDruRandLinks : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
+                If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then H5PKonst.XPos = H5PKonst.HSysDruRandLinks : SubDruLinie(e.Graphics, 0.3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos) : H5PKonst.YPos += 0.5
                 For H5PKonst.Z1 = 0 To ListViewUSt.Columns.Count - 1
                     H5PKonst.HText1 = LVItemAnzeige.SubItems(H5PKonst.Z1).Text
                     H5PKonst.HDruFeldWeite = ((ListViewUSt.Columns(H5PKonst.Z1).Width * 100) / H5PKonst.HDruLVWeite) * (H5PKonst.HDruBlattWeiteGes / 100)
@@ -168,7 +168,7 @@ Partial Friend Class H5PJour
                     H5PKonst.XPos += H5PKonst.HDruFeldWeite
                 Next
             Next
-            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            H5PKonst.XPos = H5PKonst.HSysDruRandLinks : H5PKonst.YPos += H5PKonst.HDruZeilenhoehe : SubDruLinie(e.Graphics, 0.4, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             ' Reset to 0 after the last page, so the next print or preview starts again at the
             ' first row.
             H5PKonst.HDruZ2 = 0
@@ -178,8 +178,18 @@ Partial Friend Class H5PJour
             ' Any error shows the message with the failing line label, closes all open files and
             ' ends the whole application.
             SubFehlermeldung() : FileClose() : End
+        Finally
+            If Fo1Bol IsNot Nothing Then Fo1Bol.Dispose()
+            If Fo1Std IsNot Nothing Then Fo1Std.Dispose()
         End Try
 
+    End Sub
+
+    Private Sub SubDruLinie(ByVal g As Graphics, ByVal breite As Single, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
+
+        Using p As New System.Drawing.Pen(Color.Black, breite)
+            g.DrawLine(p, x1, y1, x2, y2)
+        End Using
     End Sub
 
     Private Sub Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Drucken.Click
@@ -261,7 +271,7 @@ Partial Friend Class H5PJour
         H5PKonst.Hilfe += vbNewLine & "In der Voreinstellung ist das bis-Datum das Buchungsdatum der jüngsten Zahlung."
         H5PKonst.Hilfe += vbNewLine & "Das Datum können Sie ändern."
 
-        Help.ShowPopup(Me, H5PKonst.Hilfe, DTPJourVon.PointToScreen(New Point(100, 20)))
+        Help.ShowPopup(Me, H5PKonst.Hilfe, DTPJourBis.PointToScreen(New Point(100, 20)))
     End Sub
 
     Private Sub ButtonJourAnzNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonJourAnzNeu.Click
