@@ -141,9 +141,11 @@ Partial Friend Class H5PJour
                 ' collapsed.
                 Case Is = HListViewObjNrHoeheVoll
                     ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-                    If HListViewObjNrIndex >= 0 Then
-                        ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                    If ListViewObjNr.SelectedItems.Count > 0 Then
+                        HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                        If HListViewObjNrIndex >= 0 Then
+                            ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                        End If
                     End If
                     ListViewObjNr.BringToFront()
                 Case Else
