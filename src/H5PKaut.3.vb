@@ -27,8 +27,14 @@ Partial Friend Class H5PKaut
                     Exit Sub
                 End If
             End If
-            ' This counts every selected row, not only the "A" and "Z" rows counted above, so each
-            ' selected row costs one pass.
+            For H5PKonst.Z1 = 0 To ListViewAnzeige.Items.Count - 1
+                If ListViewAnzeige.Items.Item(H5PKonst.Z1).Selected = True Then
+                    H5PKonst.HText1 = ListViewAnzeige.Items(H5PKonst.Z1).SubItems(8).Text
+                    If H5PKonst.HText1 <> "A" And H5PKonst.HText1 <> "Z" Then ListViewAnzeige.Items(H5PKonst.Z1).Selected = False
+                End If
+            Next H5PKonst.Z1
+            ' Only the "A" and "Z" rows stay selected at this point, so each of them costs one
+            ' pass.
             H5PKonst.Z2 = ListViewAnzeige.SelectedItems.Count
             ' Removing a row shifts the indices of the rows after it, so each pass scans again
             ' from index 0 and removes only the first selected row it finds. With 3 selected rows
@@ -152,8 +158,7 @@ Partial Friend Class H5PKaut
                                     MsgBox("Interner Fehler in der Routine SubKautLoeAnzeigeHaus, Zahlungen löschen !", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, H5PKonst.HProgBez)
                                     Exit Sub
                                 End If
-                            ' A selected row with any other marker stops the routine here. Rows
-                            ' removed in earlier passes stay removed, and the list is not rebuilt.
+                            ' Rows with any other marker were deselected above and never get here.
                             Case Else
                                 MsgBox("Interner Fehler in der Routine SubKautLoeAnzeigeHaus, Archiv oder Zahlungen löschen !", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, H5PKonst.HProgBez)
                                 Exit Sub

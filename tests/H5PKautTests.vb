@@ -36,6 +36,14 @@ Public Class H5PKautTests
                 f.RadioKautHaus.Checked = True
                 Dim texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 6)
                 Assert.Equal({"Kaution2|600,00", "Summe Kautionen EUR|600,00"}, texte)
+                ' the sum row marked with the payment: only the payment goes, the list is rebuilt
+                f.ListViewAnzeige.Items(0).Selected = True
+                f.ListViewAnzeige.Items(1).Selected = True
+                Answers.Enqueue(MsgBoxResult.Yes)
+                f.MnuKautLoe.PerformClick()
+                Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Interner Fehler"))
+                texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 6)
+                Assert.Equal({"Summe Kautionen EUR|0,00"}, texte)
             End Sub)
     End Sub
     <Fact>
