@@ -224,6 +224,7 @@ Partial Class H5PKaut
                         HText1 = LVItemEhtNr.SubItems(9).Text
                         If IsNumeric(HText1) = False Then
                             MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr1 !", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, HProgBez)
+                            Cursor = System.Windows.Forms.Cursors.Default
                             Exit Sub
                         Else
                             ZEhtNr1 = HText1
@@ -232,6 +233,7 @@ Partial Class H5PKaut
                         HText1 = LVItemEhtNr.SubItems(10).Text
                         If IsNumeric(HText1) = False Then
                             MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr2!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, HProgBez)
+                            Cursor = System.Windows.Forms.Cursors.Default
                             Exit Sub
                         Else
                             ZEhtNr2 = HText1
