@@ -68,11 +68,11 @@ Partial Friend Class H5PKaut
             Case 2        '## Bez
                 Select Case HColZeichenRechts
                     Case HPfeilSortAuf
-                        H5PKonst.HSortSpalte = 20
+                        H5PKonst.HSortSpalte = 18
                         Me.ListViewAnzeige.ListViewItemSorter = New CompareByColumnA()
                         HColTextGes = HColTextOhneSortPfeil & HPfeilSortAb
                     Case HPfeilSortAb
-                        H5PKonst.HSortSpalte = 18
+                        H5PKonst.HSortSpalte = 11
                         Me.ListViewAnzeige.ListViewItemSorter = New CompareByColumnA()
                         HColTextGes = HColTextOhneSortPfeil & HPfeilSortAuf
                     Case Else
@@ -290,7 +290,7 @@ Partial Friend Class H5PKaut
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
                 ' The selected row is scrolled into view after shrinking, so it stays visible in
                 ' the short list.
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                HListViewEhtNrIndex = If(ListViewEhtNr.SelectedIndices.Count > 0, ListViewEhtNr.SelectedIndices(0), -1)
                 If HListViewEhtNrIndex >= 0 Then
                     ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
                 End If
@@ -548,7 +548,7 @@ Partial Friend Class H5PKaut
                 If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                     '## verkleinern
                     ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                    HListViewObjNrIndex = If(ListViewObjNr.SelectedIndices.Count > 0, ListViewObjNr.SelectedIndices(0), -1)
                     If HListViewObjNrIndex >= 0 Then
                         ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
                     End If
