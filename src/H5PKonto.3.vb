@@ -167,7 +167,7 @@ Nexts:
                 End If
             Next Z1
 
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
             If HListViewObjNrIndex >= 0 Then
                 ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()
             End If

@@ -44,6 +44,12 @@ Public Class H5PKontoTests
                 f.ListViewEhtNr.Items(0).Selected = True
                 Assert.Contains("Abrechnungsmonate von-bis prüfen !", Messages)
                 Assert.Equal(1, f.ListViewAnzeige.Items.Count)
+                ' with no house marked in the start window the form opens with none marked
+                f.Close()
+                Dim s = Global.HAUS6Test.My.MyProject.Forms.Haus6Start
+                s.ListViewObjNr.SelectedItems.Clear()
+                s.MnuAusKonto.PerformClick()
+                Assert.Equal(0, Global.HAUS6Test.My.MyProject.Forms.H5PKonto.ListViewObjNr.SelectedItems.Count)
             End Sub)
     End Sub
 End Class
