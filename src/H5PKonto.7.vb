@@ -123,6 +123,7 @@ Partial Friend Class H5PKonto
         fo = New System.Drawing.Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
 
         fog = New System.Drawing.Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+        Dim StiftD3 As New System.Drawing.Pen(System.Drawing.Color.Black, 0.3), StiftD4 As New System.Drawing.Pen(System.Drawing.Color.Black, 0.4)
 
         ' Anwender -Anschrift
 
@@ -174,7 +175,7 @@ Partial Friend Class H5PKonto
         ' The underline below is exactly as long as the title, starting where the title starts.
         HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, fo, 0, System.Drawing.StringFormat.GenericTypographic).Width
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+        e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
         ' Seiten-Ziffer rechtsbündig
 
@@ -185,7 +186,7 @@ Partial Friend Class H5PKonto
         XPos = HSysDruRandLinks
         YPos = YPos + 2 * HDruZeilenhoehe
 
-        e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 1
         XPos = HSysDruRandLinks
 
@@ -255,7 +256,7 @@ Partial Friend Class H5PKonto
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         ' The rule is drawn one row height lower, then YPos steps back. The loop adds the row
         ' height before each row, so the first data row lands just below this rule, 0.5 mm down.
         YPos = YPos - HDruZeilenhoehe
@@ -275,6 +276,10 @@ Partial Friend Class H5PKonto
             If YPos > HDruBlattHoeheGes Then
                 e.HasMorePages = True
                 HDruZ2 = HDruZ1
+                fo.Dispose()
+                fog.Dispose()
+                StiftD3.Dispose()
+                StiftD4.Dispose()
                 Exit Sub
             End If
 
@@ -286,7 +291,7 @@ Partial Friend Class H5PKonto
             ' is not part of the page-break test for the current row.
             If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 YPos += 0.5
             End If
 
@@ -316,10 +321,14 @@ Partial Friend Class H5PKonto
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD4, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
         YPos += 1
 
+        fo.Dispose()
+        fog.Dispose()
+        StiftD3.Dispose()
+        StiftD4.Dispose()
         Exit Sub
 PrintDocument1_PrintPage_Err:
         On Error GoTo 0
