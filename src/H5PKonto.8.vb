@@ -328,6 +328,7 @@ Partial Class H5PKonto
                     ' because together they are the key the payment records are matched on.
                     If Not IsNumeric(HText1) Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr1 !", MsgBoxStyle.Critical, HProgBez)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                     ZEhtNr1 = CShort(HText1)
@@ -335,6 +336,7 @@ Partial Class H5PKonto
 190:                HText1 = LVItemEhtNr.SubItems(10).Text
                     If Not IsNumeric(HText1) Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr2!", MsgBoxStyle.Critical, HProgBez)
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
                     ZEhtNr2 = CShort(HText1)
