@@ -157,10 +157,12 @@ Partial Friend Class H5PKonto
             ' the threshold.
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                ' SelectedIndices(0) needs a selected item. If there is none, the Catch below ends
-                ' the program.
-                H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
-                If H5PKonst.HListViewEhtNrIndex >= 0 Then ListViewEhtNr.Items(H5PKonst.HListViewEhtNrIndex).EnsureVisible()
+                ' SelectedIndices(0) needs a selected item, so it is only read when one is
+                ' selected.
+                If ListViewEhtNr.SelectedItems.Count > 0 Then
+                    H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                    If H5PKonst.HListViewEhtNrIndex >= 0 Then ListViewEhtNr.Items(H5PKonst.HListViewEhtNrIndex).EnsureVisible()
+                End If
             Else
                 ' BringToFront lets the enlarged list overlap the controls below it.
                 If ListViewEhtNr.Items.Count > HListViewEhtNrMaxAnz Then : ListViewEhtNr.Height = HListViewEhtNrHoeheVoll : ListViewEhtNr.BringToFront() : End If
@@ -262,8 +264,10 @@ Partial Friend Class H5PKonto
             ' also called when shrinking.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-                If H5PKonst.HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedItems.Count > 0 Then
+                    H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                    If H5PKonst.HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                End If
                 ListViewObjNr.BringToFront()
             Else
                 If ListViewObjNr.Items.Count > HListViewObjNrMaxAnz Then : ListViewObjNr.Height = HListViewObjNrHoeheVoll : ListViewObjNr.BringToFront() : End If
