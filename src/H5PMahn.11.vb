@@ -114,9 +114,10 @@ Partial Class H5PMahn
                 ' This screen is disabled before the sub-screen opens, so input goes only to the
                 ' sub-screen.
                 Enabled = False
-                ' With several rows selected, the same sub-screen is shown once per row with the
-                ' data of each row in turn.
+                ' With several rows selected, only the first selected apartment is shown; any
+                ' further selections are ignored.
                 H5PEhtAnz.Show()
+                Exit For
             Next
 
         Catch ex As Exception
@@ -258,10 +259,12 @@ Partial Class H5PMahn
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
                 'Index merken
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-                'Wenn kein anderer Index schon aktiv ist
-                If HListViewObjNrIndex >= 0 Then
-                    ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                    'Wenn kein anderer Index schon aktiv ist
+                    If HListViewObjNrIndex >= 0 Then
+                        ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
                 ' Brings the list to the top of the z-order so it is drawn over neighbouring
                 ' controls.
