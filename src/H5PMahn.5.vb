@@ -52,7 +52,8 @@ Partial Friend Class H5PMahn
 				End If
 			Next Z1
 			
-			HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+			HListViewObjNrIndex = -1
+			If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
 			If HListViewObjNrIndex >= 0 Then
 				ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
 			End If

@@ -73,4 +73,18 @@ Public Class H5PMahnTests
                 Assert.Equal("Saldo zu Ihren Lasten EUR||||||||600,00", brief())
             End Sub)
     End Sub
+
+    ' With no house marked in the start window (a ctrl-click clears the mark) the form opens with
+    ' the houses listed and none loaded.
+    <Fact>
+    Public Sub OhneMarkiertesHausOeffnetLeer()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusMahn.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PMahn
+                Assert.Equal(1, f.ListViewObjNr.Items.Count)
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
+            End Sub)
+    End Sub
 End Class
