@@ -54,6 +54,7 @@ Partial Class H5PMahn
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim SchriftF1, SchriftF2 As Font
         Dim OneNoteHoehe As Single
+        Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
 
         Const Zeile5Rand As Integer = 5                     'Anzahl der Folgezeilen unten bis Blattende
 
@@ -174,7 +175,7 @@ Partial Class H5PMahn
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, SchriftF1, 0, System.Drawing.StringFormat.GenericTypographic).Width
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos, YPos, XPos + HDruStriWeite, YPos)
             XPos = XPosDatumSeite
             ' SZ also selects the salutation, which is printed only when SZ = 1.
             SZ = SZ + 1                             'Seitenzähler erhöhen
@@ -205,7 +206,7 @@ Partial Class H5PMahn
             'ListView-Titelzeilen-Beschriftung der Felder
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
             XPos = HSysDruRandLinks
             '.. Spalten-BEZEICHNUNG drucken
@@ -257,7 +258,7 @@ Partial Class H5PMahn
             'Endlinie
 140:        XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             ' The line was drawn one row lower. Stepping back lets the loop's first increment
             ' place the first data row 0.5 mm below that line.
             YPos = YPos - HDruZeilenhoehe
@@ -279,7 +280,7 @@ Partial Class H5PMahn
                 ' WhiteSmoke rows get a separator line above them and push the row down by 0.5 mm.
                 If LVItemKontoauszug.BackColor = Color.WhiteSmoke Then      'Wenn die Zeile weiss ist, eine Linie von oben
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
                 '-----------------------------------------------------------------------------------
@@ -305,7 +306,7 @@ Partial Class H5PMahn
             'Endlinie
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
             '-----------------------------------------------------------------------------------
             'Pos: Zahlung auf das Konto
@@ -396,6 +397,11 @@ Partial Class H5PMahn
             ' print job.
             FileClose()
             End
+        Finally
+            If SchriftF1 IsNot Nothing Then SchriftF1.Dispose()
+            If SchriftF2 IsNot Nothing Then SchriftF2.Dispose()
+            StiftD3.Dispose()
+            StiftD4.Dispose()
         End Try
     End Sub
 #End Region
