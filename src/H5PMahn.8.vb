@@ -170,6 +170,7 @@ Partial Friend Class H5PMahn
                     HText1 = LVItemEhtNr.SubItems(5).Text
                     If IsNumeric(HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr1 !", MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub ' <- - -
                     End If
                     ZEhtNr1 = CShort(HText1)
@@ -178,6 +179,7 @@ Partial Friend Class H5PMahn
                     HText1 = LVItemEhtNr.SubItems(6).Text
                     If IsNumeric(HText1) = False Then
                         MsgBox("interner Fehler in Routine SubListViewObjNr.SelectedIndex für HEhtNr2!", MsgBoxStyle.Critical, HProgBez)
+                        Cursor = Cursors.Default
                         Exit Sub ' <- - -
                     End If
                     ZEhtNr2 = CShort(HText1)
@@ -229,6 +231,7 @@ Partial Friend Class H5PMahn
                             MsgBox("Konto Nr. " & HZalVKtoNr & " fehlt !" & vbCrLf & _
                                    "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & _
                                    "keine weitere Verarbeitung möglich !", MsgBoxStyle.Critical, HProgBez)
+                            Cursor = Cursors.Default
                             Exit Sub '<<- - - - - - -
                         End If
                         HVKtoVer = TVKtoVer(HZalVKtoNr)                                 ' Kontoart aus TVKto holen
@@ -236,6 +239,7 @@ Partial Friend Class H5PMahn
                             MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & HZalVKtoNr & vbCrLf & _
                                    "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & _
                                    "keine weitere verarbeitung möglich !", MsgBoxStyle.Exclamation, HProgBez)
+                            Cursor = Cursors.Default
                             Exit Sub ' <- - - - - -
                         End If
 
