@@ -102,8 +102,10 @@ Partial Class H5PManA
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
     Handles PrintDocument1.PrintPage
 
-        Dim HFontBold14 As System.Drawing.Font
-        Dim HFontStandard As System.Drawing.Font
+        Dim HFontBold14 As System.Drawing.Font = Nothing
+        Dim HFontStandard As System.Drawing.Font = Nothing
+        Dim HPen03 As New System.Drawing.Pen(Color.Black, 0.3)
+        Dim HPen04 As New System.Drawing.Pen(Color.Black, 0.4)
 
         Try
 
@@ -170,7 +172,7 @@ Partial Class H5PManA
             'Strich unter Überschrift der Weite der Überschrift drucken
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, HFontBold14, 0, System.Drawing.StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(HPen04, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
             'Seitennummer-Zähler
             XPos = XPosDatumSeite
@@ -187,7 +189,7 @@ Partial Class H5PManA
             'Strich unter Kopfzeile bis gesamte Blattbreite
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, _
+            e.Graphics.DrawLine(HPen03, XPos, YPos, _
             XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
@@ -206,7 +208,7 @@ Partial Class H5PManA
             'Strich unter Überschrift bis gesamte feld-Breite
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, _
+            e.Graphics.DrawLine(HPen03, XPos, YPos, _
             XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
@@ -217,7 +219,7 @@ Partial Class H5PManA
             'Strich unter Überschrift bis gesamte feld-Breite
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, _
+            e.Graphics.DrawLine(HPen03, XPos, YPos, _
             XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
@@ -256,7 +258,7 @@ Partial Class H5PManA
             'Strich unter Überschrift bis gesamte feld-Breite
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, _
+            e.Graphics.DrawLine(HPen03, XPos, YPos, _
             XPos + HDruBlattWeiteGes, YPos)
 
             ' The position is moved back up one line so the first row's increment lands 0.5 mm
@@ -287,7 +289,7 @@ Partial Class H5PManA
                 If LVItemEhtNr.BackColor = Color.Gainsboro Then
 
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, _
+                    e.Graphics.DrawLine(HPen03, XPos, YPos, _
                     XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
 
@@ -328,7 +330,7 @@ Partial Class H5PManA
             'Strich unter letzter Zeile bis gesamte feld-Breite
 260:        XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos, YPos, _
+            e.Graphics.DrawLine(HPen04, XPos, YPos, _
             XPos + HDruBlattWeiteGes, YPos)
 
             ' After the last row, the start row goes back to 0 so a later print run begins at the
@@ -343,6 +345,11 @@ Partial Class H5PManA
             ' After the message, all files are closed and the program ends.
             FileClose()
             End
+        Finally
+            If HFontBold14 IsNot Nothing Then HFontBold14.Dispose()
+            If HFontStandard IsNot Nothing Then HFontStandard.Dispose()
+            HPen03.Dispose()
+            HPen04.Dispose()
         End Try
 
     End Sub
