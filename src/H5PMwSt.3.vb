@@ -368,7 +368,8 @@ Partial Class H5PMwSt
                     Exit For
                 End If
             Next Z1
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            HListViewObjNrIndex = -1
+            If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
             If HListViewObjNrIndex >= 0 Then        'Anzahl Items > 0
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
             End If

@@ -26,4 +26,18 @@ Public Class H5PMwStTests
                 Assert.Contains("Buchungsdatum von-bis prüfen !", Messages)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the form opens with the houses listed and none
+    ' loaded.
+    <Fact>
+    Public Sub OhneMarkiertesHausOeffnetLeer()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusMwSt.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PMwSt
+                Assert.Equal(1, f.ListViewObjNr.Items.Count)
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
+            End Sub)
+    End Sub
 End Class
