@@ -103,6 +103,7 @@ Partial Friend Class H5PMwSt
 
         DruFontU = New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
         DruFont = New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+        Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4), StiftD5 As New Pen(Color.Black, 0.5)
 
         e.Graphics.DrawString(HAnwName1, DruFont, Brushes.Black, XPos, YPos)
         e.Graphics.DrawString(HAnwPLZ & " " & HAnwOrt, DruFont, Brushes.Black, 110, YPos)
@@ -143,7 +144,7 @@ Partial Friend Class H5PMwSt
 
         HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, DruFontU, 0, StringFormat.GenericTypographic).Width ' Unterstreichung !!!
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+        e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
         XPos = XPosDatumSeite
 
         SZ = SZ + 1
@@ -156,7 +157,7 @@ Partial Friend Class H5PMwSt
         XPos = HSysDruRandLinks
 
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 1
 
         XPos = HSysDruRandLinks
@@ -177,6 +178,7 @@ Partial Friend Class H5PMwSt
                 SF.Alignment = StringAlignment.Near
                 e.Graphics.DrawString(HText1, DruFont, Brushes.Black, XPos, YPos, SF)
             End If
+            SF.Dispose()
             XPos = XPos + HDruFeldWeite
         Next Z1
 
@@ -185,7 +187,7 @@ Partial Friend Class H5PMwSt
         'Unterkante der Überschriften:
 
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         ' Undoes the step just taken, because the row loop adds one line height before each row.
         YPos = YPos - HDruZeilenhoehe
         '21.02.12:
@@ -200,6 +202,9 @@ Partial Friend Class H5PMwSt
             If YPos > HDruBlattHoeheGes + 8 Then ' War 5 nderung 21.02.12
                 e.HasMorePages = True
                 HDruZ2 = HDruZ1
+                DruFont.Dispose()
+                DruFontU.Dispose()
+                StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
                 Exit Sub
             End If
 
@@ -210,7 +215,7 @@ Partial Friend Class H5PMwSt
             ' the text does not touch the line.
             If LVItemAnzeige.BackColor = Color.WhiteSmoke Then
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 '31.10.10:
                 YPos = YPos + 0.5 'Wieder eingesetzt 10.10.11 + 0.25 -> 0.5
                 '   War 0.15 - Umgestellt wegen genauerer Linienführung !!! 11.04.08
@@ -237,6 +242,7 @@ Partial Friend Class H5PMwSt
                         SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(HText1, DruFont, Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
                     XPos = XPos + HDruFeldWeite
                 End If
             Next Z1
@@ -244,9 +250,12 @@ Partial Friend Class H5PMwSt
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD5, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         ' Reset after the last row so a later print job starts with the first row again.
         HDruZ2 = 0
+        DruFont.Dispose()
+        DruFontU.Dispose()
+        StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
 
         Exit Sub
 Fehler:
