@@ -11,6 +11,7 @@ Partial Friend Class H5PObj1
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim FontTitelFett, FontStandardNormal As Font
+        Dim StiftLinie As Pen
 
 10:
         Try
@@ -45,6 +46,7 @@ Partial Friend Class H5PObj1
 
             FontStandardNormal = New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, _
              Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            StiftLinie = New Pen(Color.Black, 0.3F)
 
 
             '------------------------------------------------------------------------
@@ -104,7 +106,7 @@ Partial Friend Class H5PObj1
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' The underline starts at the title's start and is exactly as long as the measured
             ' title width.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
+            e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)
             H5PKonst.XPos = H5PKonst.XPosDatumSeite
             ' SZ lives in H5PKonst and is never reset here. It goes up on every call, including
             ' continuation pages, so the printed page number counts all pages drawn since it was
@@ -126,7 +128,7 @@ Partial Friend Class H5PObj1
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
             ' Full-width rule from the left margin across HDruBlattWeiteGes. The later separator
             ' lines use the same start and length.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+            e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
             '------------------------------------------------------------------------
             '   Leerzeile
@@ -283,7 +285,7 @@ Partial Friend Class H5PObj1
 80:
                 H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
 90:
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -319,7 +321,8 @@ Partial Friend Class H5PObj1
                 ' With Far alignment the x value is the right edge of the text, so amounts of
                 ' different lengths line up on their last digit. A new StringFormat is put into
                 ' the shared H5PKonst.SF before each amount, so whatever SF held before is
-                ' replaced.
+                ' disposed and replaced.
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -358,6 +361,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 50
                 H5PKonst.HText1 = TxtObj1Tab1BkAnf2.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -393,6 +397,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 50
                 H5PKonst.HText1 = TxtObj1Tab1BkAnf3.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -428,6 +433,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 50
                 H5PKonst.HText1 = TxtObj1Tab1BkAnf4.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -463,6 +469,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 50
                 H5PKonst.HText1 = TxtObj1Tab1BkAnf5.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -499,6 +506,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 50
                 H5PKonst.HText1 = TxtObj1Tab1BkAnf6.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -535,6 +543,7 @@ Partial Friend Class H5PObj1
 
                     H5PKonst.XPos1 = H5PKonst.XPos + 30
                     H5PKonst.HText1 = TxtObj1Tab0RueckAnf1.Text
+                    If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                     H5PKonst.SF = New StringFormat
                     H5PKonst.SF.Alignment = StringAlignment.Far
                     e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -555,6 +564,7 @@ Partial Friend Class H5PObj1
 
                     H5PKonst.XPos1 = H5PKonst.XPos + 30
                     H5PKonst.HText1 = TxtObj1Tab0RueckAnf2.Text
+                    If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                     H5PKonst.SF = New StringFormat
                     H5PKonst.SF.Alignment = StringAlignment.Far
                     e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -576,6 +586,7 @@ Partial Friend Class H5PObj1
 
                     H5PKonst.XPos1 = H5PKonst.XPos + 30
                     H5PKonst.HText1 = TxtObj1Tab0RueckAnf3.Text
+                    If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                     H5PKonst.SF = New StringFormat
                     H5PKonst.SF.Alignment = StringAlignment.Far
                     e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -595,6 +606,7 @@ Partial Friend Class H5PObj1
 
                     H5PKonst.XPos1 = H5PKonst.XPos + 30
                     H5PKonst.HText1 = TxtObj1Tab0RueckAnf4.Text
+                    If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                     H5PKonst.SF = New StringFormat
                     H5PKonst.SF.Alignment = StringAlignment.Far
                     e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -610,7 +622,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
 
                 '------------------------------------------------------------------------
                 '   Hausdaten
@@ -634,6 +646,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 70
                 H5PKonst.HText1 = TxtObj1Tab2EhtAnz.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -652,6 +665,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 70
                 H5PKonst.HText1 = TxtObj1Tab2QM.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -669,6 +683,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 70
                 H5PKonst.HText1 = TxtObj1Tab2NFl.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -686,6 +701,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 70
                 H5PKonst.HText1 = TxtObj1Tab2GarAnz.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -703,6 +719,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 70
                 H5PKonst.HText1 = TxtObj1Tab2StpAnz.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -737,7 +754,7 @@ Partial Friend Class H5PObj1
                 ' YPos is not advanced after this line. The first allocation key row below is
                 ' therefore drawn at the same height, with the text top on the line.
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
                 '------------------------------------------------------------
 
                 H5PKonst.XPos = H5PKonst.HSysDruRandLinks
@@ -751,6 +768,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 35
                 H5PKonst.HText1 = TxtObj1Tab2GA1.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -767,6 +785,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 35
                 H5PKonst.HText1 = TxtObj1Tab2GA2.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -782,6 +801,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 35
                 H5PKonst.HText1 = TxtObj1Tab2GA3.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -797,6 +817,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 35
                 H5PKonst.HText1 = TxtObj1Tab2GA4.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -812,6 +833,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = H5PKonst.XPos + 35
                 H5PKonst.HText1 = TxtObj1Tab2GA5.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -829,6 +851,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus1.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -841,6 +864,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus2.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -853,6 +877,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus3.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -865,6 +890,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus4.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -877,6 +903,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus5.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -889,6 +916,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus6.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -901,6 +929,7 @@ Partial Friend Class H5PObj1
                 H5PKonst.XPos1 = 50
                 H5PKonst.HText1 = TxtObj1Tab3Zus7.Text
 
+                If H5PKonst.SF IsNot Nothing Then H5PKonst.SF.Dispose()
                 H5PKonst.SF = New StringFormat
                 H5PKonst.SF.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(H5PKonst.HText1, FontStandardNormal, Brushes.Black, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.SF)
@@ -911,8 +940,11 @@ Partial Friend Class H5PObj1
 
                 ' Closing rule. HasMorePages stays False on this path, so the job ends after this
                 ' page.
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
+                e.Graphics.DrawLine(StiftLinie, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)
             End If
+            FontTitelFett.Dispose()
+            FontStandardNormal.Dispose()
+            StiftLinie.Dispose()
 
         Catch ex As Exception
 
