@@ -340,9 +340,11 @@ Partial Friend Class H5PObj1
                 ' On collapsing, the first selected index is stored in the shared
                 ' HListViewObjNrIndex. That item is then scrolled into view so the selection stays
                 ' visible in the short list.
-                HListViewObjNrIndex = Me.ListViewObjNr.SelectedIndices(0)   ' HListView Index neu beziehen
-                If HListViewObjNrIndex >= 0 Then
-                    Me.ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                If Me.ListViewObjNr.SelectedItems.Count > 0 Then
+                    HListViewObjNrIndex = Me.ListViewObjNr.SelectedIndices(0)   ' HListView Index neu beziehen
+                    If HListViewObjNrIndex >= 0 Then
+                        Me.ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
             Else
                 ' A list with few entries stays short. It grows to full height only when it holds
