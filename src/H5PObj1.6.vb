@@ -331,11 +331,13 @@ Partial Friend Class H5PObj1
 				End If
 			Next 
 			
-			' Precondition: the main list has a selected building. With none, Item(0) throws and
-			' the error handler ends the program.
-			HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-			If HListViewObjNrIndex >= 0 Then
-				ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+			' When the main list has a selected building, that row is scrolled into view.
+			' With none selected, nothing is scrolled.
+			If ListViewObjNr.SelectedItems.Count > 0 Then
+				HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+				If HListViewObjNrIndex >= 0 Then
+					ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+				End If
 			End If
 
 		Catch Err_Renamed

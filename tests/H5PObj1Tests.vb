@@ -59,4 +59,23 @@ Public Class H5PObj1Tests
                 Assert.Equal(0, f.ListViewObjNr.Items.Count)
             End Sub)
     End Sub
+
+    ' Opened while the start window's list has no house selected (it selects its first house
+    ' only when its menu bar is clicked): the houses are listed and one can be picked.
+    <Fact>
+    Public Sub OpensWithNoHouseSelectedInTheStartWindow()
+        Run(Sub()
+                Start()
+                NewHouse(1, "M", "Ringstraße 5", 150, 2)
+                NewHouse(2, "E", "Lindenweg 7", 90, 1)
+                Dim s = Reopen()
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuStObj.PerformClick()
+                Application.DoEvents()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PObj1
+                Assert.Equal(2, f.ListViewObjNr.Items.Count)
+                f.ListViewObjNr.Items(1).Selected = True
+                Assert.Equal("Lindenweg 7", f.TxtObj1Tab0Str.Text)
+            End Sub)
+    End Sub
 End Class
