@@ -132,11 +132,11 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab2NFl.Text) Then
+        If IsNumeric(TxtObj1Tab2NFl.Text) AndAlso FunDecOk(TxtObj1Tab2NFl.Text) Then
             ' IsNumeric and CDec both read the text with the current culture, so with German
             ' settings "12,5" is accepted and becomes 12.5. A numeric text beyond the Decimal
-            ' range, such as "1E30", passes IsNumeric but makes CDec raise an OverflowException,
-            ' and this handler has no Try around it.
+            ' range, such as "1E30", passes IsNumeric but not FunDecOk, and is treated like
+            ' non-numeric text.
             HNumD = CDec(TxtObj1Tab2NFl.Text)
         Else
             ' Empty or non-numeric text becomes 0, so the field is always rewritten with a
@@ -162,7 +162,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab2EhtAnz.Text) Then
+        If IsNumeric(TxtObj1Tab2EhtAnz.Text) AndAlso FunDecOk(TxtObj1Tab2EhtAnz.Text) Then
             ' HNumD is shared, and every Leave handler on this form overwrites it. It only carries
             ' the value from this conversion to the FunNumDru72 call below, so it must not be read
             ' later as this field's value.
@@ -191,7 +191,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab2QM.Text) Then
+        If IsNumeric(TxtObj1Tab2QM.Text) AndAlso FunDecOk(TxtObj1Tab2QM.Text) Then
             ' The area field goes through the same culture-dependent conversion, so "120,5" gives
             ' 120.5 under German settings.
             HNumD = CDec(TxtObj1Tab2QM.Text)
@@ -220,7 +220,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab2StpAnz.Text) Then
+        If IsNumeric(TxtObj1Tab2StpAnz.Text) AndAlso FunDecOk(TxtObj1Tab2StpAnz.Text) Then
             ' This is the same pattern as the other tab 2 counts. Any change to the conversion
             ' rule should be made in all four handlers so the fields stay consistent.
             HNumD = CDec(TxtObj1Tab2StpAnz.Text)
@@ -336,7 +336,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus1.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus1.Text) AndAlso FunDecOk(TxtObj1Tab3Zus1.Text) Then
             ' The tab 3 prepayment fields are formatted by FunNumDru73, not FunNumDru72 as on tab
             ' 2. When copying a handler, keep the conversion paired with the formatter of its tab.
             HNumD = CDec(TxtObj1Tab3Zus1.Text)
@@ -363,9 +363,9 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus2.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus2.Text) AndAlso FunDecOk(TxtObj1Tab3Zus2.Text) Then
             ' The culture rule applies here as well, so "1.234,50" is read as 1234.5 under German
-            ' settings. A value outside the Decimal range makes CDec throw.
+            ' settings.
             HNumD = CDec(TxtObj1Tab3Zus2.Text)
         Else
             ' Unreadable text becomes 0, and the old amount is lost.
@@ -390,7 +390,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus3.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus3.Text) AndAlso FunDecOk(TxtObj1Tab3Zus3.Text) Then
             ' This conversion writes into the shared HNumD, just as the other Leave handlers do.
             HNumD = CDec(TxtObj1Tab3Zus3.Text)
         Else
@@ -416,7 +416,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus4.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus4.Text) AndAlso FunDecOk(TxtObj1Tab3Zus4.Text) Then
             ' This handler must stay identical in its rules to Zus1 to Zus7, because all seven
             ' prepayment accounts are formatted the same way.
             HNumD = CDec(TxtObj1Tab3Zus4.Text)
@@ -443,7 +443,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus5.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus5.Text) AndAlso FunDecOk(TxtObj1Tab3Zus5.Text) Then
             ' IsNumeric is checked first so that CDec never sees plain text. Without the check,
             ' any letters would raise an exception when the field loses focus.
             HNumD = CDec(TxtObj1Tab3Zus5.Text)
@@ -470,7 +470,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus6.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus6.Text) AndAlso FunDecOk(TxtObj1Tab3Zus6.Text) Then
             ' The value exists only in HNumD until FunNumDru73 turns it back into text on the next
             ' step.
             HNumD = CDec(TxtObj1Tab3Zus6.Text)
@@ -496,7 +496,7 @@ Partial Friend Class H5PObj1
 
 
         '-----------------------umwandeln des eingegebenen Textes in eine Zahl
-        If IsNumeric(TxtObj1Tab3Zus7.Text) Then
+        If IsNumeric(TxtObj1Tab3Zus7.Text) AndAlso FunDecOk(TxtObj1Tab3Zus7.Text) Then
             ' This handler follows the same conversion and FunNumDru73 pairing as the other six
             ' prepayment fields.
             HNumD = CDec(TxtObj1Tab3Zus7.Text)
@@ -1103,5 +1103,17 @@ Partial Friend Class H5PObj1
         H5PWPla1.Show()
 
     End Sub
+
+    '''<summary>
+    ''' Prüft, ob der Text in den Decimal-Bereich passt
+    '''</summary>
+    Private Function FunDecOk(ByVal sText As String) As Boolean
+        Try
+            Dim dWert As Decimal = CDec(sText)
+            Return True
+        Catch ex As OverflowException
+            Return False
+        End Try
+    End Function
 
 End Class

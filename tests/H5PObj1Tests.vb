@@ -78,4 +78,19 @@ Public Class H5PObj1Tests
                 Assert.Equal("Lindenweg 7", f.TxtObj1Tab0Str.Text)
             End Sub)
     End Sub
+
+    ' A number beyond the Decimal range typed into a number field is taken as 0 when the field is
+    ' left, as text that is not a number is.
+    <Fact>
+    Public Sub NumberBeyondDecimalRangeBecomesZeroOnLeave()
+        Run(Sub()
+                Dim f = NeuesHaus(Start(), "Hauptstraße 1")
+                f.TabControl.SelectedIndex = 2
+                f.Activate()
+                f.TxtObj1Tab2QM.Focus()
+                f.TxtObj1Tab2QM.Text = "1E30"
+                f.TxtObj1Tab2NFl.Focus()
+                Assert.Equal(FunNumDru72(0D), f.TxtObj1Tab2QM.Text)
+            End Sub)
+    End Sub
 End Class
