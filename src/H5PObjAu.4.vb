@@ -294,6 +294,7 @@ Partial Public Class H5PObjAu
 120:            H6ObjNr = LVItemObjNr.SubItems(1).Text
 130:            If H6ObjNr < 1 Or H6ObjNr > 999 Then
                     MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
+                    Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 End If
                 SubObj6Open()
@@ -329,6 +330,7 @@ Partial Public Class H5PObjAu
                 If ListViewVKtoNr.Items.Count = 0 Then
                     MsgBox("Die Stammdaten für die HAUS6-Konten fehlen In diesem Haus !" & vbNewLine & _
                            "Keine weitere Verarbeitung möglich !", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton1, HProgBez)
+                    Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 End If
 
@@ -444,7 +446,7 @@ Partial Public Class H5PObjAu
                 'Nur für Zeitraeume-->ListView wird daher in der Routine aufgebaut 
                 SubListViewAufbauStart()
             Next
-            ' The default cursor is restored only here, after all selected items.
+            ' The default cursor is restored here, after all selected items.
             Cursor = System.Windows.Forms.Cursors.Default
 
         Catch ex As Exception
