@@ -56,6 +56,7 @@ Public Class H5PObjAuAnz
             ' Mid(…, 4, 7) takes the month and year from a date text in TT.MM.JJJJ form, so this
             ' relies on that date format.
             HEingabeAbMoVonDate = DateAdd(Microsoft.VisualBasic.DateInterval.Month, 1, CDate(HObjlNKAbr)) '07.01.2009
+            HEingabeAbMoVonDate = DateSerial(HEingabeAbMoVonDate.Year, HEingabeAbMoVonDate.Month, 1)
             HEingabeAbMoVonString = HEingabeAbMoVonDate.ToString
             HEingabeAbMoVonString = Mid(HEingabeAbMoVonString, 4, 7)
             '

@@ -118,4 +118,19 @@ Public Class H5PManATests
                 Assert.Equal(0D, HEhtManAAbrB40)
             End Sub)
     End Sub
+
+    ' Anzeige > Objektausgaben lists the account's payments from the month after the last
+    ' settlement (31.12.2025) on, so January's payment is listed too.
+    <Fact>
+    Public Sub ObjektausgabenAbDemMonatNachDerAbrechnung()
+        Run(Sub()
+                Dim f = OeffneMitKonto(-600D)
+                SubZal6Form()
+                HZalSKZ = "ZAL61" : HZalVKtoNr = 40 : HZalBk = 1 : HZalAus = -100D : HZalDat = "15.01.2026" : HZalAbMo = "01.2026" : HZalSatzNr = 2
+                SubZal6Open() : SubZal6PutH() : FileClose(DNr6Zal)
+                f.MnuAnzObjAu.PerformClick()
+                Dim a = Global.HAUS6Test.My.MyProject.Forms.H5PObjAuAnz
+                Assert.Equal({"01.2026|-100,00", "06.2026|-600,00", "|-700,00"}, H5PJourTests.Zeilen(a.ListViewAnzeige, 4, 6))
+            End Sub)
+    End Sub
 End Class
