@@ -272,6 +272,7 @@ FehlerBehandlung:
 		
         Dim FontBold11 As System.Drawing.Font
         Dim Font10 As System.Drawing.Font
+        Dim Stift03, Stift04 As System.Drawing.Pen
 
 		On Error GoTo FehlerBehandlung
 		
@@ -306,6 +307,8 @@ FehlerBehandlung:
         'Fett
         Font10 = New System.Drawing.Font(HAUS6Test.Haus6Start.LblDruSchriftFontStandard.Font.Name, HAUS6Test.Haus6Start.LblDruSchriftFontStandard.Font.Size, HAUS6Test.Haus6Start.LblDruSchriftFontStandard.Font.Style)
         'Nicht fett
+        Stift03 = New System.Drawing.Pen(Color.Black, 0.3)
+        Stift04 = New System.Drawing.Pen(Color.Black, 0.4)
 
         e.Graphics.DrawString(H5PKonst.HAnwName1, Font10, System.Drawing.Brushes.Black, XPos, YPos)
         ' The second letterhead column always starts 110 mm from the left.
@@ -360,7 +363,7 @@ FehlerBehandlung:
         HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, FontBold11, 0, System.Drawing.StringFormat.GenericTypographic).Width
         YPos = YPos + HDruZeilenhoehe
 
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+        e.Graphics.DrawLine(Stift04, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
         XPos = XPosDatumSeite
 		' SZ counts pages across PrintPage calls and is reset only in BeginPrint.
@@ -372,7 +375,7 @@ FehlerBehandlung:
         e.Graphics.DrawString("Haus Nr. " & CStr(H6ObjNr) & Space(1) & HObjPLZ & Space(1) & Trim(HObjOrt) & Space(1) & Trim(HObjStr), Font10, System.Drawing.Brushes.Black, XPos, YPos)
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 1
 
 150:
@@ -398,12 +401,13 @@ FehlerBehandlung:
 				SF = New StringFormat With {.Alignment = StringAlignment.Near}
                 e.Graphics.DrawString(HText1, Font10, System.Drawing.Brushes.Black, XPos, YPos, SF)
 			End If
+            SF.Dispose()
             XPos = XPos + HDruFeldWeite
         Next Z1
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         ' This undoes the line step, because the row loop adds one line height before each row.
         YPos = YPos - HDruZeilenhoehe
         YPos = YPos + 0.5
@@ -419,6 +423,10 @@ FehlerBehandlung:
             If YPos > HDruBlattHoeheGes Then
                 e.HasMorePages = True
                 HDruZ2 = HDruZ1
+                FontBold11.Dispose()
+                Font10.Dispose()
+                Stift03.Dispose()
+                Stift04.Dispose()
                 Exit Sub
             End If
 
@@ -430,7 +438,7 @@ FehlerBehandlung:
             ' when the list is filled must stay exactly this for the line to appear.
             If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                e.Graphics.DrawLine(Stift03, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 YPos = YPos + 0.5
             End If
 
@@ -459,6 +467,7 @@ FehlerBehandlung:
 					SF = New StringFormat With {.Alignment = StringAlignment.Near}
                     e.Graphics.DrawString(HText1, Font10, System.Drawing.Brushes.Black, XPos, YPos, SF)
 				End If 
+                SF.Dispose()
 
 255:
                 XPos = XPos + HDruFeldWeite
@@ -472,12 +481,16 @@ FehlerBehandlung:
 260:
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(Stift04, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
         ' Resetting HDruZ2 after the last row makes a later print or preview start again with the
         ' first row.
         HDruZ2 = 0
 
+        FontBold11.Dispose()
+        Font10.Dispose()
+        Stift03.Dispose()
+        Stift04.Dispose()
         Exit Sub
 
 FehlerBehandlung:
