@@ -68,6 +68,7 @@ Partial Friend Class H5PSaldogO
                     ' Empty or non-numeric text already makes CShort throw, which ends in the
                     ' Catch block, so only numbers reach this check.
                     MsgBox("Haus Nr. von 1 - 999 !", vbCritical, HProgBez)
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
 
