@@ -300,10 +300,12 @@ Partial Friend Class H5PSaldogO
 				' Only exactly full height counts as expanded. Any other height is treated as
 				' small and may be enlarged.
 				ListViewObjNr.Height = HListViewObjNrHoeheKlein
-				' Gewählte Zeile zur Anzeige bringen
-				HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-				If HListViewObjNrIndex >= 0 Then
-					ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+				If ListViewObjNr.SelectedItems.Count > 0 Then
+					' Gewählte Zeile zur Anzeige bringen
+					HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+					If HListViewObjNrIndex >= 0 Then
+						ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+					End If
 				End If
 				' Keeps the list above the controls it overlaps.
 				ListViewObjNr.BringToFront()
