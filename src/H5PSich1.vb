@@ -638,7 +638,7 @@ ErrorHandler:
             If Not IsNumeric(HSich1Text1) Then
                 MsgBox("Internerner Fehler in Routine MnuSich1StartAlleObjHaus Nr. von 1 - 999 !Programmabbruch !", _
                             MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
-                Exit For
+                Exit Sub
             End If
             HLaenge = 212
             ' CShort throws for values outside -32768 to 32767 and rounds fractions; the error
