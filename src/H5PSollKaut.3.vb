@@ -199,9 +199,11 @@ Partial Class H5PSollKaut
             ' HListViewEhtNrMaxAnz, so short lists keep their size.
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0)
-                If H5PKonst.HListViewEhtNrIndex >= 0 Then
-                    ListViewEhtNr.Items(H5PKonst.HListViewEhtNrIndex).EnsureVisible()
+                If ListViewEhtNr.SelectedItems.Count > 0 Then
+                    H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0)
+                    If H5PKonst.HListViewEhtNrIndex >= 0 Then
+                        ListViewEhtNr.Items(H5PKonst.HListViewEhtNrIndex).EnsureVisible()
+                    End If
                 End If
             Else
                 If ListViewEhtNr.Items.Count > HListViewEhtNrMaxAnz Then
@@ -267,9 +269,11 @@ Partial Class H5PSollKaut
             ' property list stays above neighbouring controls.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-                If H5PKonst.HListViewObjNrIndex >= 0 Then
-                    ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedItems.Count > 0 Then
+                    H5PKonst.HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                    If H5PKonst.HListViewObjNrIndex >= 0 Then
+                        ListViewObjNr.Items(H5PKonst.HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
                 ListViewObjNr.BringToFront()
             Else
