@@ -300,21 +300,29 @@ Partial Friend Class H5PSollO
             '
             '-------------------------------------------
 600:        HZwString1 = TxtSollOTextE.Text
-            ' Each text is padded to 15 characters so the combined entry has the same 45-character
-            ' layout as the texts read from the file. For example, a 5-character text gets 10
-            ' spaces. A longer text is not cut, so the next field starts later.
+            ' Each text is padded to 15 characters so the combined entry has the 45-character
+            ' layout that picking it from the list splits back into the three fields. For
+            ' example, a 5-character text gets 10 spaces. A longer text is not cut, so the next
+            ' field starts later.
             If VB.Len(HZwString1) < 15 Then HZwString1 = HZwString1 & Space(15 - VB.Len(HZwString1))
             HZwString1 = HZwString1 & TxtSollOTextM.Text
             If VB.Len(HZwString1) < 30 Then HZwString1 = HZwString1 & Space(30 - VB.Len(HZwString1))
             HZwString1 = HZwString1 & TxtSollOText3.Text
             If VB.Len(HZwString1) < 45 Then HZwString1 = HZwString1 & Space(45 - VB.Len(HZwString1))
-            ' The sorter is removed before adding, so the new entry is appended as it is and
-            ' sorted once below.
-            ListViewBuTexte.ListViewItemSorter = Nothing
-450:        LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)
-460:        HSortAlphaFeldAbVorgabe = Trim(HZwString1)
-            SubSortAlphaFeldAb()
-790:        LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            ' As in SubListViewBuTexteFuellen, a text already in the list is not entered again.
+            HBuTextSp = True
+            For Each LVItemBuTexte In ListViewBuTexte.Items
+                If LVItemBuTexte.SubItems(0).Text = HZwString1 Then HBuTextSp = False
+            Next
+            If HBuTextSp = True Then
+                ' The sorter is removed before adding, so the new entry is appended as it is and
+                ' sorted once below.
+                ListViewBuTexte.ListViewItemSorter = Nothing
+450:            LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)
+460:            HSortAlphaFeldAbVorgabe = HZwString1
+                SubSortAlphaFeldAb()
+790:            LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            End If
             '
             '-------------------------------------------
             HMarkierteSpalte = 0
