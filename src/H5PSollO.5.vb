@@ -208,6 +208,7 @@ Fehler:
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error GoTo Fehler
         Dim HDruFontBold, HDruFont As Drawing.Font
+        Dim HDruStift As Pen
 
         ' With no rows, the message is shown and the page ends. HasMorePages stays false, so
         ' nothing further is printed.
@@ -277,7 +278,9 @@ Fehler:
 
         YPos = YPos + HDruZeilenhoehe
 
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.4), CSng(XPos1), CSng(YPos), CSng(XPos1 + HDruStriWeite), CSng(YPos))
+        HDruStift = New Pen(Color.Black, 0.4)
+        e.Graphics.DrawLine(HDruStift, CSng(XPos1), CSng(YPos), CSng(XPos1 + HDruStriWeite), CSng(YPos))
+        HDruStift.Dispose()
 
         XPos = XPosDatumSeite
         ' The page number counts up once per page within one job.
@@ -286,7 +289,9 @@ Fehler:
 
         XPos = HSysDruRandLinks
         YPos = YPos + 2 * HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift = New Pen(Color.Black, 0.3)
+        e.Graphics.DrawLine(HDruStift, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift.Dispose()
         YPos = YPos + 1
         XPos = HSysDruRandLinks
         ' The first and last columns are never printed. Columns of width 0 are skipped and take no
@@ -313,12 +318,15 @@ Fehler:
                     }
                     e.Graphics.DrawString(HText1, HDruFont, System.Drawing.Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             End If
         Next
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift = New Pen(Color.Black, 0.3)
+        e.Graphics.DrawLine(HDruStift, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift.Dispose()
         ' The item loop adds one line height before each row, so YPos is stepped back here. The
         ' extra 0.5 mm keeps the first row clear of the rule.
         YPos = YPos - HDruZeilenhoehe
@@ -333,6 +341,8 @@ Fehler:
                 ' Neue Seite drucken
                 e.HasMorePages = True
                 HDruZ2 = HDruZ1
+                HDruFontBold.Dispose()
+                HDruFont.Dispose()
                 Exit Sub
             End If
 120:        XPos = HSysDruRandLinks
@@ -340,7 +350,9 @@ Fehler:
             ' Trennezeile einfügen
             If LVItemAnzeigeEhtNr.BackColor = Color.LightGray Then
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+                HDruStift = New Pen(Color.Black, 0.3)
+                e.Graphics.DrawLine(HDruStift, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+                HDruStift.Dispose()
                 YPos = YPos + 0.5
             End If
 130:        For Z1 = 1 To ListViewAnzeigeEhtNr.Columns.Count - 2
@@ -357,16 +369,21 @@ Fehler:
                     ' it.
                     If HText1 = vbNullString Then
                         XPos = HSysDruRandLinks
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+                        HDruStift = New Pen(Color.Black, 0.5)
+                        e.Graphics.DrawLine(HDruStift, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+                        HDruStift.Dispose()
                         ' On the last item no further page is requested. This path leaves before
                         ' the reset of HDruZ2 at the end of the routine.
                         If HDruZ1 < ListViewAnzeigeEhtNr.Items.Count - 1 Then
                             e.HasMorePages = True
                             HDruZ2 = HDruZ1 + 1
+                            HDruFontBold.Dispose()
+                            HDruFont.Dispose()
                             Exit Sub
                         Else
                             e.HasMorePages = False
-
+                            HDruFontBold.Dispose()
+                            HDruFont.Dispose()
                             Exit Sub
                         End If
                     End If
@@ -383,14 +400,19 @@ Fehler:
                     }
                     e.Graphics.DrawString(HText1, HDruFont, System.Drawing.Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             Next
         Next
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.4), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift = New Pen(Color.Black, 0.4)
+        e.Graphics.DrawLine(HDruStift, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+        HDruStift.Dispose()
         ' Reached only after the last row, so the next print job starts from the first item.
         HDruZ2 = 0
+        HDruFontBold.Dispose()
+        HDruFont.Dispose()
         Exit Sub
 Fehler:
         ' Err.Erl reports 111, 120, 130 or 140, whichever label was reached last, which tells
