@@ -273,10 +273,12 @@ Partial Class H5PSolla
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
                 ' The first selected index is stored in HListViewObjNrIndex so the selection can
                 ' be scrolled into view after the list shrinks.
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
-                '*** Markierung einschalten
-                If HListViewObjNrIndex >= 0 Then
-                    ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                If ListViewObjNr.SelectedIndices.Count > 0 Then
+                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                    '*** Markierung einschalten
+                    If HListViewObjNrIndex >= 0 Then
+                        ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+                    End If
                 End If
                 ' BringToFront lets the resized list draw over neighbouring controls instead of
                 ' being hidden behind them.
