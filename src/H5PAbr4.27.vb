@@ -16,8 +16,12 @@ Partial Friend Class H5PAbr4
         If RadioAbr4RechNrJ.Checked Then
             If IsNumeric(TxtAbr4RechNr.Text) Then
                     ' Option Strict is Off, so the text is converted implicitly to the type of
-                    ' HRechNr. IsNumeric has already rejected text that cannot convert.
-                    HRechNr = TxtAbr4RechNr.Text
+                    ' HRechNr. A number beyond the Long range leaves HRechNr as it was, and
+                    ' printing reports it as a wrong number.
+                    Try
+                        HRechNr = TxtAbr4RechNr.Text
+                    Catch exOv As OverflowException
+                    End Try
             Else
                 'now FUN anzeigen
                     HRechNr = 1
