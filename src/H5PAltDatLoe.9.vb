@@ -197,6 +197,7 @@ Partial Friend Class H5PAltDatLoe
                 End If
 
             Next Z1
+            If ListViewObjNr.SelectedIndices.Count = 0 Then Exit Sub
             HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
             If HListViewObjNrIndex >= 0 Then
                 ' This scrolls the selected building into view.

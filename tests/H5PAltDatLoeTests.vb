@@ -67,4 +67,26 @@ Public Class H5PAltDatLoeTests
                 Assert.Equal(2, Buchungen(1, "ZAL61").Count)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OhneMarkiertesHausWirdKeinHausGeloescht()
+        Run(Sub()
+                Start()
+                NeuesHaus(1, "Lindenstr. 1", "Meier")
+                NeuesHaus(2, "Bahnhofstr. 7", "Krause")
+                Dim s = Reopen()
+                For Each haus As ListViewItem In s.ListViewObjNr.Items
+                    haus.Selected = False
+                Next
+                s.MnuBuchAltDatLoe.PerformClick()
+                Application.DoEvents()
+                Dim a = Global.HAUS6Test.My.MyProject.Forms.H5PAltDatLoe
+                Assert.Equal(0, a.ListViewObjNr.SelectedItems.Count)
+                a.RadioEinHausLoe.Checked = True
+                Assert.Contains("Kein Haus markiert !", Messages)
+                Assert.DoesNotContain(Messages, Function(m) m.EndsWith("ist gelöscht !"))
+                Assert.Equal(2, a.ListViewObjNr.Items.Count)
+                Assert.True(File.Exists(Haus6DatenLw & "H6D001.OBT"))
+            End Sub)
+    End Sub
 End Class
