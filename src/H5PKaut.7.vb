@@ -859,8 +859,10 @@ NaechsteEht:
                 Exit For
             End If
         Next Z1
-        HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
-        If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+        If ListViewObjNr.SelectedItems.Count > 0 Then
+            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
+        End If
         Exit Sub
 FEHLER:
         HSubFehlerText1 = "Fehler in der Routine " & Name & ".SubListViewObjNrFuellen !" _

@@ -17,6 +17,11 @@ Public Class H5PKautTests
                 texte = H5PJourTests.Zeilen(f.ListViewAnzeige, 3, 5, 6, 7)
                 Assert.Equal({"Kaution Soll|900,00||900,00", "Kaution2||600,00|300,00", "Summe EUR|900,00|600,00|300,00"}, texte)
                 Assert.Equal(1, H5PJourTests.Seiten(f.PrintDocument2))
+                ' with no house marked in the start window the form opens with none marked
+                f.Close()
+                s.ListViewObjNr.SelectedItems.Clear()
+                s.MnuAusKaut.PerformClick()
+                Assert.Equal(0, Global.HAUS6Test.My.MyProject.Forms.H5PKaut.ListViewObjNr.SelectedItems.Count)
             End Sub)
     End Sub
 
