@@ -360,7 +360,7 @@ Partial Friend Class H5PSollm
 
                 '*** ListView abgeben ***********************
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
                 ' After shrinking, EnsureVisible keeps the selected property in the visible part
                 ' of the small list.
                 If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
@@ -402,7 +402,7 @@ Partial Friend Class H5PSollm
 
                 '*** ListView abgeben ***********************
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                If ListViewEhtNr.SelectedItems.Count > 0 Then HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0) Else HListViewEhtNrIndex = -1
                 If HListViewEhtNrIndex >= 0 Then ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
                 '*******************************************
 

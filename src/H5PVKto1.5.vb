@@ -347,10 +347,8 @@ Partial Friend Class H5PVKto1
             ' Any other height is treated as closed, so the click opens it.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then ' Komplettes Listview schließen
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                ' SelectedIndices(0) assumes the click left a row selected. If none is selected,
-                ' the error goes to the catch, which ends the program. The Leave handler checks
-                ' SelectedItems.Count first.
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)      ' Index besorgen
+                ' With no row selected the index is -1 and nothing is scrolled, as in the Leave handler.
+                If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1      ' Index besorgen
                 If HListViewObjNrIndex >= 0 Then
                     ListViewObjNr.Items.Item(HListViewObjNrIndex).EnsureVisible()   ' Angeklickte Zeile sichtbar machen
                 End If

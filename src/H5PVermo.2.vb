@@ -47,7 +47,7 @@ Partial Friend Class H5PVermo
                     Exit For
                 End If
             Next
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
             ' The selected house is scrolled into view, because the list starts at its small
             ' height and may hide it.
             If Not HListViewObjNrIndex < 0 Then

@@ -201,7 +201,7 @@ Partial Friend Class H5PVermo
             ' HListViewObjNrMaxAnz.
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+                If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0) Else HListViewObjNrIndex = -1
                 If HListViewObjNrIndex >= 0 Then
                     ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
                 End If
@@ -392,7 +392,7 @@ Partial Friend Class H5PVermo
             ' the list grows only above HListViewEhtNrMaxAnz items.
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0)
+                If ListViewEhtNr.SelectedItems.Count > 0 Then HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices.Item(0) Else HListViewEhtNrIndex = -1
                 If HListViewEhtNrIndex >= 0 Then
                     ListViewEhtNr.Items(HListViewEhtNrIndex).EnsureVisible()
                 End If

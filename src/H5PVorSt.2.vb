@@ -85,7 +85,7 @@ Partial Friend Class H5PVorSt
                 End If
             Next
 
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+            If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1
 
             If HListViewObjNrIndex >= 0 Then
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()

@@ -537,7 +537,7 @@ End Sub
             ' HListViewEhtNrHoeheKlein and HListViewEhtNrHoeheVoll must differ.
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                If ListViewEhtNr.SelectedItems.Count > 0 Then H5PKonst.HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0) Else H5PKonst.HListViewEhtNrIndex = -1
                 If H5PKonst.HListViewEhtNrIndex >= 0 Then
                     ' After shrinking, the selected unit is scrolled into the small view so it
                     ' stays visible.

@@ -90,7 +90,7 @@ Partial Friend Class H5PWordgO
                     Exit For
                 End If
             Next
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)   ' ListViewObjNr
+            If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1   ' ListViewObjNr
             If HListViewObjNrIndex >= 0 Then
                 ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()   ' ListViewObjNr
             End If
@@ -205,6 +205,7 @@ Partial Friend Class H5PWordgO
                 If IsNumeric(HText1) = False Then
                     MsgBox("Interner Fehler, falsche Eht-SatzNr. in " & _
                         Me.Name & ".SubUebergabeMarkierteEht !", MsgBoxStyle.Information, HProgBez)
+                    Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 Else
                     HEhtSatzNr = CInt(HText1)   ' Eht-Satz Nr

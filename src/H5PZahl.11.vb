@@ -203,7 +203,7 @@ Partial Friend Class H5PZahl
             If ListViewEhtNr.Height = HListViewEhtNrHoeheVoll Then
                 ListViewEhtNr.Top = HListViewEhtNrTopKlein
                 ListViewEhtNr.Height = HListViewEhtNrHoeheKlein
-                HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0)
+                If ListViewEhtNr.SelectedItems.Count > 0 Then HListViewEhtNrIndex = ListViewEhtNr.SelectedIndices(0) Else HListViewEhtNrIndex = -1
 
 
                 If HListViewEhtNrIndex >= 0 Then
@@ -420,7 +420,7 @@ Partial Friend Class H5PZahl
             If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then
                 ListViewObjNr.Height = HListViewObjNrHoeheKlein
 
-                HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) 'Aktuell
+                If ListViewObjNr.SelectedItems.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0) Else HListViewObjNrIndex = -1 'Aktuell
 
                 If HListViewObjNrIndex >= 0 Then
 
