@@ -241,6 +241,7 @@ Partial Friend Class H5PVermo
                 ' raises an error that ends in the Catch block.
                 If H6ObjNr < 1 Or H6ObjNr > 999 Then
                     MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
+                    Cursor = Cursors.Default
                     Exit Sub
                 End If
                 SubObj6Open()

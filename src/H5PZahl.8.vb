@@ -369,6 +369,7 @@ Partial Friend Class H5PZahl
             FileClose(DNr6Eht)
 
             If HEhtSatzAnz = 0 Then
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
 
