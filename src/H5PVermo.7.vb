@@ -16,9 +16,9 @@ Partial Friend Class H5PVermo
         PrintDialog1.AllowSelection = True
         PrintDialog1.AllowPrintToFile = True
         PrintDialog1.AllowSomePages = True
+        PrintDialog1.Document = PrintDocument1
 
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            PrintDialog1.Document = PrintDocument1
             PrintDocument1.Print()
         End If
     End Sub
@@ -100,6 +100,7 @@ Fehler:
         PrintDialog1.AllowSelection = True
         PrintDialog1.AllowPrintToFile = True
         PrintDialog1.AllowSomePages = True
+        PrintDialog1.Document = PrintDocument1
 
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             'dimension: Eigentümer-Nr. wurde als letzte Spalte versteckt, hier auslesen:
@@ -118,7 +119,6 @@ Fehler:
                 FileClose(DNr6Eht)
 
                 Call SubDruAnschriftWohBilden()
-                PrintDialog1.Document = PrintDocument1
                 ' One print job is sent per selected owner, all using the settings chosen once in
                 ' the dialog above.
                 PrintDocument1.Print()
