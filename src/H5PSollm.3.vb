@@ -242,9 +242,9 @@ Partial Friend Class H5PSollm
     Private Sub H5PSollm_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Try
 122:        LblSollmSpEnde.Visible = False
-            ' Characters from space up to "z" count as edits, and Backspace counts as well.
-            ' Characters outside that range do not count toward the save prompt.
-            If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then ZKeyPress = ZKeyPress + 1 'V5.11.1
+            ' Characters from space upward count as edits, and Backspace counts as well.
+            ' Control characters do not count toward the save prompt.
+            If eventArgs.KeyChar >= " " Then ZKeyPress = ZKeyPress + 1 'V5.11.1
             Select Case Asc(eventArgs.KeyChar)
                 Case System.Windows.Forms.Keys.Back
                     ZKeyPress = ZKeyPress + 1

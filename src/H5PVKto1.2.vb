@@ -13,9 +13,9 @@ Partial Friend Class H5PVKto1
         ' Every key press hides LblVKto1SpEnde again, so it stays visible only until the user next
         ' types.
         LblVKto1SpEnde.Visible = False
-        ' Only characters from the space through "z" are counted. Control keys other than
+        ' Only characters from the space upward are counted. Control keys other than
         ' backspace leave ZKeyPress unchanged.
-        If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then
+        If eventArgs.KeyChar >= " " Then
             ZKeyPress = ZKeyPress + 1
         End If
         ' Asc of the key character is compared with Keys members. This works because Keys.Back,

@@ -153,9 +153,9 @@ Partial Friend Class H5PWPla3
         Try
 111:
 
-            ' Every character from blank to "z" counts as an edit. Keys outside this range, except
+            ' Every character from blank upward counts as an edit. Control keys, except
             ' Backspace, do not.
-            If CStr(eventArgs.KeyChar) >= " " And CStr(eventArgs.KeyChar) <= "z" Then ZKeyPress = ZKeyPress + 1
+            If CStr(eventArgs.KeyChar) >= " " Then ZKeyPress = ZKeyPress + 1
             Select Case Asc(eventArgs.KeyChar)
                 Case Keys.Back
                     ZKeyPress = ZKeyPress + 1

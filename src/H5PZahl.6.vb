@@ -82,9 +82,9 @@ FehlerSub:
 
         LblZahlSpEnde.Visible = False
 
-        ' Only characters from space to "z" count as changes; Backspace is counted separately
+        ' Only characters from space upward count as changes; Backspace is counted separately
         ' below.
-        If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then
+        If eventArgs.KeyChar >= " " Then
             ZKeyPress = ZKeyPress + 1
         End If
 
