@@ -222,7 +222,9 @@ Partial Friend Class H5PBuLoe
             e.Graphics.DrawString(HTagesDatumTTMMJJJJ, FontNormal, Brushes.Black, XPos, YPos)
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, FontFett, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            Using Stift As New Pen(Color.Black, 0.4)
+                e.Graphics.DrawLine(Stift, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            End Using
 
             XPos = XPosDatumSeite
             'Seitennummerierung ermitteln und unter der Überschrift drucken
@@ -237,7 +239,9 @@ Partial Friend Class H5PBuLoe
             'Spaltenüberschriften drucken
 40:         XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using Stift As New Pen(Color.Black, 0.3)
+                e.Graphics.DrawLine(Stift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
             YPos = YPos + 0.5
             XPos = HSysDruRandLinks
 
@@ -258,12 +262,15 @@ Partial Friend Class H5PBuLoe
                     SF.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(HText1, FontNormal, Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
 
                 XPos = XPos + HDruFeldWeite
             Next
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using Stift As New Pen(Color.Black, 0.3)
+                e.Graphics.DrawLine(Stift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
             ' Move back up one line so the first row's line-height step lands just below the rule.
             YPos = YPos - HDruZeilenhoehe
             YPos = YPos + 0.5
@@ -278,6 +285,8 @@ Partial Friend Class H5PBuLoe
                     ' The row that overflowed is not drawn here. Storing its index makes the next
                     ' page start with it, so no row is lost or printed twice.
                     HDruZ2 = HDruZ1
+                    FontNormal.Dispose()
+                    FontFett.Dispose()
                     Exit Sub
                 End If
 120:            XPos = HSysDruRandLinks
@@ -286,7 +295,9 @@ Partial Friend Class H5PBuLoe
                 ' Gainsboro rows get a rule above them.
                 If LVItemAnzeige.BackColor = Color.WhiteSmoke Or LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    Using Stift As New Pen(Color.Black, 0.3)
+                        e.Graphics.DrawLine(Stift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    End Using
                     YPos = YPos + 0.5
                 End If
                 'Aktuelle Ausgabezeile drucken
@@ -310,19 +321,24 @@ Partial Friend Class H5PBuLoe
                         SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(HText1, FontNormal, Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
                     XPos = XPos + HDruFeldWeite
                 Next
                 ' A Gainsboro row also gets a heavier rule below it and 1 mm of extra space.
                 If LVItemAnzeige.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
                     YPos = YPos + HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    Using Stift As New Pen(Color.Black, 0.5)
+                        e.Graphics.DrawLine(Stift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    End Using
                     YPos = YPos + 1
                 End If
             Next
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            Using Stift As New Pen(Color.Black, 0.4)
+                e.Graphics.DrawLine(Stift, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            End Using
             ' The row count is printed only on the last page, because earlier pages leave the loop
             ' through Exit Sub.
             YPos = YPos - HDruZeilenhoehe
@@ -332,6 +348,8 @@ Partial Friend Class H5PBuLoe
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
             e.Graphics.DrawString(LblBuLoeAnzahl.Text, FontNormal, Brushes.Black, XPos, YPos)
+            FontNormal.Dispose()
+            FontFett.Dispose()
 
         Catch ex As Exception
             ' Err.Erl gives the nearest numeric line label (12, 20, 30, ...) before the failing
