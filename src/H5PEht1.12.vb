@@ -37,6 +37,7 @@ Private Sub DruckerSchrift_Click(ByVal sender As System.Object, ByVal e As Syste
 	End Sub
 	
 Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeiteEinrichten.Click
+		Try
 		' The settings file must be opened and read before the margins are preset, and it is
 		' closed after the If, so Cancel closes it as well.
 		SubSys6Open()
@@ -69,6 +70,12 @@ Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As Syst
 			SubSys6PutH()
 		End If
 		FileClose(DNr6Sys)
+		Catch ex As Exception
+			HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".SeiteEinrichten !" & vbCrLf & "Fehlerzeile = " & CStr(Err.Erl)
+			SubFehlermeldung()
+			FileClose()
+			End
+		End Try
 	End Sub
 Private Sub TxtEht1Tab1MKMiete2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MKMiete2.Leave
 		TxtEht1Tab1MKMiete2.BackColor = Haus6Start.LblColorLeave.BackColor
