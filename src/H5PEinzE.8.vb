@@ -1059,9 +1059,13 @@ NaechsteEht:
                 End If
             Next Z1
 
-            ' This needs a selected row in the start window. The first selected index becomes the
-            ' marked house.
-            HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+            ' The first selected index becomes the marked house; with no selected row in the start
+            ' window it is -1.
+            If ListViewObjNr.SelectedIndices.Count > 0 Then
+                HListViewObjNrIndex = ListViewObjNr.SelectedIndices.Item(0)
+            Else
+                HListViewObjNrIndex = -1
+            End If
 
             'List schwenken, damit markierter Eintrag sichtbar
             If HListViewObjNrIndex >= 0 Then

@@ -32,4 +32,19 @@ Public Class H5PEinzETests
                 Assert.Contains("Abrechnungsmonate von-bis prüfen !", Messages)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the form opens with none marked; a click on a house
+    ' then lists its payments.
+    <Fact>
+    Public Sub OhneMarkiertesHausImStartfenster()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("E")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusEinzE.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PEinzE
+                Assert.Equal(0, f.ListViewObjNr.SelectedItems.Count)
+                f.ListViewObjNr.Items(0).Selected = True
+                Assert.Equal(3, f.ListViewAnzeige.Items.Count)
+            End Sub)
+    End Sub
 End Class
