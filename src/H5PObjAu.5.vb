@@ -324,7 +324,8 @@ Fehler_ExitAus:
                 ' collapsed.
                 Case Is = HListViewObjNrHoeheVoll
                     ListViewObjNr.Height = HListViewObjNrHoeheKlein
-                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+                    HListViewObjNrIndex = -1
+                    If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
                     If HListViewObjNrIndex >= 0 Then
                         ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
                     End If
@@ -772,7 +773,8 @@ Fehler_ExitAus:
                 Exit For
             End If
         Next Z1
-        HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
+        HListViewObjNrIndex = -1
+        If ListViewObjNr.SelectedIndices.Count > 0 Then HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
         If HListViewObjNrIndex >= 0 Then ListViewObjNr.Items(HListViewObjNrIndex).EnsureVisible()
         Exit Sub
 FEHLER:

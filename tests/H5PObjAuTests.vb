@@ -38,4 +38,18 @@ Public Class H5PObjAuTests
                 Assert.Equal(0, f.ListViewAnzeige.Items.Count)
             End Sub)
     End Sub
+
+    ' With no house marked in the start window the form opens with the houses listed and none
+    ' loaded.
+    <Fact>
+    Public Sub OhneMarkiertesHausOeffnetLeer()
+        Run(Sub()
+                Dim s = H5PJourTests.StartMitHaus("M")
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuAusObjAu.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PObjAu
+                Assert.Equal(1, f.ListViewObjNr.Items.Count)
+                Assert.Equal(0, f.ListViewAnzeige.Items.Count)
+            End Sub)
+    End Sub
 End Class
