@@ -144,8 +144,9 @@ ERRORHandler:
             End If
         Next
 
-        ' This expects a house to be selected in the start form's list. That house is then
-        ' scrolled into view.
+        ' The house selected in the start form's list is scrolled into view. With none selected,
+        ' nothing is scrolled.
+        If Me.ListViewObjNr.SelectedIndices.Count = 0 Then Exit Sub
         H5PKonst.HListViewObjNrIndex = Me.ListViewObjNr.SelectedIndices(0)
         If H5PKonst.HListViewObjNrIndex < 0 Then
             Exit Sub

@@ -107,4 +107,21 @@ Public Class H5PSollaTests
                 Assert.False(IO.File.Exists(Haus6DatenLw & HDatei36 & "ZAL") AndAlso New IO.FileInfo(Haus6DatenLw & HDatei36 & "ZAL").Length > 0)
             End Sub)
     End Sub
+
+    ' Opened while the start window's list has no house selected: a house picked in the form's
+    ' own list is charged.
+    <Fact>
+    Public Sub OhneGewaehltesHausImStartfensterWirdDasHierGewaehlteGebucht()
+        Run(Sub()
+                Dim s = StartMitMietshaus()
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuBuchSolla.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PSolla
+                Application.DoEvents()
+                f.ListViewObjNr.Items(0).Selected = True
+                f.ButtonAnzeigeNeu.PerformClick()
+                f.ButtonSollaStart.PerformClick()
+                Assert.Equal("2 Sollstellungen für Haus Nr. 1 gebucht !", f.LblSollaFertig.Text)
+            End Sub)
+    End Sub
 End Class
