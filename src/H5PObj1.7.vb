@@ -255,7 +255,7 @@ Partial Friend Class H5PObj1
     ''' </summary>
     Private Sub TxtObj1Tab1BkAnf1_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf1.Leave
         TxtObj1Tab1BkAnf1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf1.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf1.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf1.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf1.Text)
         Else
             HNumD = 0
@@ -265,7 +265,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab1BkAnf2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf2.Leave
         TxtObj1Tab1BkAnf2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf2.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf2.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf2.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf2.Text)
         Else
             HNumD = 0
@@ -275,7 +275,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab1BkAnf3_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf3.Leave
         TxtObj1Tab1BkAnf3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf3.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf3.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf3.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf3.Text)
         Else
             HNumD = 0
@@ -285,7 +285,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab1BkAnf4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf4.Leave
         TxtObj1Tab1BkAnf4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf4.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf4.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf4.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf4.Text)
         Else
             HNumD = 0
@@ -295,7 +295,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab1BkAnf5_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf5.Leave
         TxtObj1Tab1BkAnf5.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf5.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf5.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf5.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf5.Text)
         Else
             HNumD = 0
@@ -305,7 +305,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab1BkAnf6_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkAnf6.Leave
         TxtObj1Tab1BkAnf6.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab1BkAnf6.Text) Then
+        If IsNumeric(TxtObj1Tab1BkAnf6.Text) AndAlso FunDecOk(TxtObj1Tab1BkAnf6.Text) Then
             HNumD = CDec(TxtObj1Tab1BkAnf6.Text)
         Else
             HNumD = 0
@@ -354,7 +354,7 @@ Partial Friend Class H5PObj1
     ''' </summary>
     Private Sub TxtObj1Tab2GA1_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GA1.Leave
         TxtObj1Tab2GA1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GA1.Text) Then
+        If IsNumeric(TxtObj1Tab2GA1.Text) AndAlso FunDecOk(TxtObj1Tab2GA1.Text) Then
             HNumD = CDec(TxtObj1Tab2GA1.Text)
         Else
             HNumD = 0
@@ -374,7 +374,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab2GA2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GA2.Leave
         TxtObj1Tab2GA2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GA2.Text) Then
+        If IsNumeric(TxtObj1Tab2GA2.Text) AndAlso FunDecOk(TxtObj1Tab2GA2.Text) Then
             HNumD = CDec(TxtObj1Tab2GA2.Text)
         Else
             HNumD = 0
@@ -394,7 +394,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab2GA3_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GA3.Leave
         TxtObj1Tab2GA3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GA3.Text) Then
+        If IsNumeric(TxtObj1Tab2GA3.Text) AndAlso FunDecOk(TxtObj1Tab2GA3.Text) Then
             HNumD = CDec(TxtObj1Tab2GA3.Text)
         Else
             HNumD = 0
@@ -414,7 +414,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab2GA4_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GA4.Leave
         TxtObj1Tab2GA4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GA4.Text) Then
+        If IsNumeric(TxtObj1Tab2GA4.Text) AndAlso FunDecOk(TxtObj1Tab2GA4.Text) Then
             HNumD = CDec(TxtObj1Tab2GA4.Text)
         Else
             HNumD = 0
@@ -434,7 +434,7 @@ Partial Friend Class H5PObj1
 
     Private Sub TxtObj1Tab2GA5_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GA5.Leave
         TxtObj1Tab2GA5.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GA5.Text) Then
+        If IsNumeric(TxtObj1Tab2GA5.Text) AndAlso FunDecOk(TxtObj1Tab2GA5.Text) Then
             HNumD = CDec(TxtObj1Tab2GA5.Text)
         Else
             HNumD = 0
@@ -457,7 +457,7 @@ Partial Friend Class H5PObj1
     ''' </summary>
     Private Sub TxtObj1Tab2GarAnz_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab2GarAnz.Leave
         TxtObj1Tab2GarAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab2GarAnz.Text) Then
+        If IsNumeric(TxtObj1Tab2GarAnz.Text) AndAlso FunDecOk(TxtObj1Tab2GarAnz.Text) Then
             HNumD = CDec(TxtObj1Tab2GarAnz.Text)
         Else
             HNumD = 0
