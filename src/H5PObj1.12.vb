@@ -206,7 +206,7 @@ Partial Class H5PObj1
         TxtObj1Tab0RueckAnf1.BackColor = Haus6Start.LblColorLeave.BackColor
         ' Empty or non-numeric text is treated as 0. CDec runs only after IsNumeric accepts the
         ' text, so leaving the field with bad input does not raise a conversion error.
-        If IsNumeric(TxtObj1Tab0RueckAnf1.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf1.Text) Else HNumD = 0
+        If IsNumeric(TxtObj1Tab0RueckAnf1.Text) AndAlso FunDecOk(TxtObj1Tab0RueckAnf1.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf1.Text) Else HNumD = 0
         ' HNumD is shared by all four reserve fields. It is overwritten on every Leave, so it
         ' holds only the value of the field left last.
         TxtObj1Tab0RueckAnf1.Text = FunNumDru72(HNumD)
@@ -214,19 +214,19 @@ Partial Class H5PObj1
 
     Private Sub TxtObj1Tab0RueckAnf2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtObj1Tab0RueckAnf2.Leave
         TxtObj1Tab0RueckAnf2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab0RueckAnf2.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf2.Text) Else HNumD = 0
+        If IsNumeric(TxtObj1Tab0RueckAnf2.Text) AndAlso FunDecOk(TxtObj1Tab0RueckAnf2.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf2.Text) Else HNumD = 0
         TxtObj1Tab0RueckAnf2.Text = FunNumDru72(HNumD)
     End Sub
 
     Private Sub TxtObj1Tab0RueckAnf3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtObj1Tab0RueckAnf3.Leave
         TxtObj1Tab0RueckAnf3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab0RueckAnf3.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf3.Text) Else HNumD = 0
+        If IsNumeric(TxtObj1Tab0RueckAnf3.Text) AndAlso FunDecOk(TxtObj1Tab0RueckAnf3.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf3.Text) Else HNumD = 0
         TxtObj1Tab0RueckAnf3.Text = FunNumDru72(HNumD)
     End Sub
 
     Private Sub TxtObj1Tab0RueckAnf4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtObj1Tab0RueckAnf4.Leave
         TxtObj1Tab0RueckAnf4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtObj1Tab0RueckAnf4.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf4.Text) Else HNumD = 0
+        If IsNumeric(TxtObj1Tab0RueckAnf4.Text) AndAlso FunDecOk(TxtObj1Tab0RueckAnf4.Text) Then HNumD = CDec(TxtObj1Tab0RueckAnf4.Text) Else HNumD = 0
         TxtObj1Tab0RueckAnf4.Text = FunNumDru72(HNumD)
     End Sub
 #End Region
