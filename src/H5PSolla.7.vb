@@ -461,11 +461,14 @@ Partial Friend Class H5PSolla
                     Else
                         e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos), CSng(YPos), SF)
                     End If
+                    SF.Dispose()
                     XPos = XPos + HDruFeldWeite
                 Next
                 YPos = YPos + HDruZeilenhoehe
                 If HDruZ1 < HDruZ2 Or HDruZ1 = ListViewAnzeigeEhtNr.Items.Count - 2 Then
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(HSysDruRandLinks), CSng(YPos), CSng(HSysDruRandLinks + HDruBlattWeiteGes), CSng(YPos))
+                    Using HDruStift As New Pen(Color.Black, 0.3)
+                        e.Graphics.DrawLine(HDruStift, CSng(HSysDruRandLinks), CSng(YPos), CSng(HSysDruRandLinks + HDruBlattWeiteGes), CSng(YPos))
+                    End Using
                 End If
             Next
             e.HasMorePages = False
@@ -475,6 +478,8 @@ Partial Friend Class H5PSolla
             SubFehlermeldung()
             FileClose()
             End
+        Finally
+            If HDruFont IsNot Nothing Then HDruFontBold.Dispose() : HDruFont.Dispose()
         End Try
     End Sub
 #End Region
