@@ -510,7 +510,9 @@ Partial Friend Class H5PSollKaut
                     If HDruZ1 < HDruZ2 Then HText1 = ListViewAnzeige.Columns(Z1).Text Else HText1 = ListViewAnzeige.Items(HDruZ1).SubItems(Z1).Text
                     HDruFeldWeite = ListViewAnzeige.Columns(Z1).Width * HDruBlattWeiteGes / HDruLVWeite
                     If ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right Then
-                        e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos + HDruFeldWeite), CSng(YPos), New StringFormat With {.Alignment = StringAlignment.Far})
+                        Using HDruSF As New StringFormat With {.Alignment = StringAlignment.Far}
+                            e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos + HDruFeldWeite), CSng(YPos), HDruSF)
+                        End Using
                     Else
                         e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos), CSng(YPos))
                     End If
@@ -525,6 +527,8 @@ Partial Friend Class H5PSollKaut
             SubFehlermeldung()
             FileClose()
             End
+        Finally
+            If HDruFont IsNot Nothing Then HDruFont.Dispose()
         End Try
     End Sub
 
