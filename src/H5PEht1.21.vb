@@ -161,7 +161,7 @@ Partial Friend Class H5PEht1
 
     Private Sub H5PEht1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         LblEht1SpEnde.Visible = False
-        If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then
+        If eventArgs.KeyChar >= " " Then
             ZKeyPress = ZKeyPress + 1
         End If
         Select Case Asc(eventArgs.KeyChar)

@@ -447,9 +447,9 @@ Partial Friend Class H5PManA
     Private Sub H5PManA_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 111:
         Try
-            ' Only characters from space to "z" count as edits. Characters above "z", such as
-            ' umlauts, "{" or "~", do not, while Backspace is counted below.
-            If (eventArgs.KeyChar >= " ") And (eventArgs.KeyChar <= "z") Then
+            ' Characters from space upward count as edits, umlauts included, and Backspace is
+            ' counted below.
+            If (eventArgs.KeyChar >= " ") Then
                 ZKeyPress = ZKeyPress + 1
             End If
             Select Case Asc(eventArgs.KeyChar)

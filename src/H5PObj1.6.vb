@@ -113,9 +113,9 @@ Partial Friend Class H5PObj1
 		Try 
 111:		LblObj1SpEnde.Visible = False
 			
-			' Only characters from space through lowercase z count as edits, plus backspace below.
+			' Only characters from space upward count as edits, plus backspace below.
 			' Return and Escape do not count.
-			If eventArgs.KeyChar >= " " And eventArgs.KeyChar <= "z" Then
+			If eventArgs.KeyChar >= " " Then
 				ZKeyPress += 1
 			End If
 			

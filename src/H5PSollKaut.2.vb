@@ -78,9 +78,9 @@ Partial Friend Class H5PSollKaut
         Try
             LblSollKautSpEnde.Visible = False
 
-            ' Only characters from space to "z" count as input; Backspace is counted separately
+            ' Only characters from space upward count as input; Backspace is counted separately
             ' below.
-            If e.KeyChar >= " " And e.KeyChar <= "z" Then ZKeyPress = ZKeyPress + 1
+            If e.KeyChar >= " " Then ZKeyPress = ZKeyPress + 1
             Select Case Asc(e.KeyChar)
                 Case 13 'Carriage Return, Enter
                     ' Enter is swallowed and turned into Tab, moving focus to the next field.
