@@ -141,7 +141,7 @@ FehlerMeldung:
         ' HAbr2RueckSu2, HRueckAuft2 and TVerArt as they were.
         Const VbModulName As String = ".SubAbr2PruefRueck2 "
         '#############################################################################
-        If Not IsNumeric(TxtAbr2R2Betr.Text) Then Exit Sub
+        If Not IsNumeric(TxtAbr2R2Betr.Text) OrElse Not FunDecOk(TxtAbr2R2Betr.Text) Then Exit Sub
         ' HNumD is shared state and is overwritten here. Its decimal value is what goes into
         ' HAbr2RueckSu2, not the formatted text.
         H5PKonst.HNumD = CDec(TxtAbr2R2Betr.Text)
@@ -201,7 +201,7 @@ FehlerMeldung:
         ' HAbr2RueckSu3 and HRueckAuft3. Both sections write into the same TVerArt array.
         Const VbModulName As String = ".SubAbr2PruefRueck3 "
         '#############################################################################
-        If Not IsNumeric(TxtAbr2R3Betr.Text) Then Exit Sub
+        If Not IsNumeric(TxtAbr2R3Betr.Text) OrElse Not FunDecOk(TxtAbr2R3Betr.Text) Then Exit Sub
         ' HNumD is shared with section 2, so after both routines run it holds the amount of
         ' whichever ran last.
         H5PKonst.HNumD = CDec(TxtAbr2R3Betr.Text)

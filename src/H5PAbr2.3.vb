@@ -13,10 +13,10 @@ Partial Friend Class H5PAbr2
 10:
 		Try
 
-			If IsNumeric(TxtAbr2R4Betr.Text) Then
+			If IsNumeric(TxtAbr2R4Betr.Text) AndAlso FunDecOk(TxtAbr2R4Betr.Text) Then
 
-				' An entry that passes IsNumeric but lies outside the Decimal range makes CDec
-				' throw, which ends the program through the Catch.
+				' An entry that passes IsNumeric but lies outside the Decimal range fails FunDecOk
+				' and is treated like a non-numeric one.
 				HNumD = CDec(TxtAbr2R4Betr.Text)
 				' The box shows the formatted amount, while HAbr2RueckSu4 keeps the parsed
 				' decimal.
@@ -141,7 +141,7 @@ Partial Friend Class H5PAbr2
 10:
 		Try
 
-			If IsNumeric(TxtAbr2R1Betr.Text) Then
+			If IsNumeric(TxtAbr2R1Betr.Text) AndAlso FunDecOk(TxtAbr2R1Betr.Text) Then
 
 				HNumD = CDec(TxtAbr2R1Betr.Text)
 				TxtAbr2R1Betr.Text = FunNumDru72(HNumD)

@@ -21,7 +21,7 @@ Partial Friend Class H5PAbr2
         TxtAbr2R1Betr.BackColor = Haus6Start.LblColorLeave.BackColor 'Anzeigefarbe
 
         'Runden
-        If IsNumeric(TxtAbr2R1Betr.Text) Then
+        If IsNumeric(TxtAbr2R1Betr.Text) AndAlso FunDecOk(TxtAbr2R1Betr.Text) Then
             ' Empty or non-numeric text becomes 0, so the field never keeps text that cannot be
             ' read as an amount.
             HNumD = CDec(TxtAbr2R1Betr.Text)
@@ -41,7 +41,7 @@ Partial Friend Class H5PAbr2
         TxtAbr2R2Betr.BackColor = Haus6Start.LblColorLeave.BackColor 'Anzeigefarbe
 
         'Runden
-        If IsNumeric(TxtAbr2R2Betr.Text) Then
+        If IsNumeric(TxtAbr2R2Betr.Text) AndAlso FunDecOk(TxtAbr2R2Betr.Text) Then
             HNumD = CDec(TxtAbr2R2Betr.Text)
         Else : HNumD = 0
         End If
@@ -58,7 +58,7 @@ Partial Friend Class H5PAbr2
         TxtAbr2R3Betr.BackColor = Haus6Start.LblColorLeave.BackColor 'Anzeigefarbe
 
         'Runden
-        If IsNumeric(TxtAbr2R3Betr.Text) Then
+        If IsNumeric(TxtAbr2R3Betr.Text) AndAlso FunDecOk(TxtAbr2R3Betr.Text) Then
             HNumD = CDec(TxtAbr2R3Betr.Text)
         Else : HNumD = 0
         End If
@@ -75,7 +75,7 @@ Partial Friend Class H5PAbr2
         TxtAbr2R4Betr.BackColor = Haus6Start.LblColorLeave.BackColor 'Anzeigefarbe
 
         'Runden
-        If IsNumeric(TxtAbr2R4Betr.Text) Then
+        If IsNumeric(TxtAbr2R4Betr.Text) AndAlso FunDecOk(TxtAbr2R4Betr.Text) Then
             HNumD = CDec(TxtAbr2R4Betr.Text)
         Else : HNumD = 0
         End If

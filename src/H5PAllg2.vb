@@ -484,6 +484,16 @@ Module H5PALLG2
     End Sub
     '****************************************************************************
     '****************************************************************************
+    Public Function FunDecOk(ByVal sText As String) As Boolean
+        ' Prüft, ob der Text in den Decimal-Bereich passt: "1E30" besteht IsNumeric, CDec läuft über
+        Try
+            Dim dWert As Decimal = CDec(sText)
+            Return True
+        Catch ex As OverflowException
+            Return False
+        End Try
+    End Function
+    '****************************************************************************
     Public Function FunNumDru22(ByRef HNumD As Decimal) As String
         '     Formatieren: Numerischer Usereingabewert mit maximal n Stellen
         '                  verwendet für Monitorausgaben und Druckvariable

@@ -68,7 +68,7 @@ Partial Friend Class H5PEht1
         TxtEht1Tab1MKMiete1.BackColor = Haus6Start.LblColorLeave.BackColor
         ' IsNumeric and CDec both read the text with the current culture. So "12,50" becomes 12.5
         ' only where the comma is the decimal separator.
-        If IsNumeric(TxtEht1Tab1MKMiete1.Text) Then
+        If IsNumeric(TxtEht1Tab1MKMiete1.Text) AndAlso FunDecOk(TxtEht1Tab1MKMiete1.Text) Then
             ' HNumD is not declared in this handler, so it is shared scratch. After any Leave
             ' handler it keeps the value of whichever numeric box was left last. Read it only
             ' between this assignment and the formatting call below.
@@ -91,7 +91,7 @@ Sld1:
 
     Private Sub TxtEht1Tab1MSMiete1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MSMiete1.Leave
         TxtEht1Tab1MSMiete1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MSMiete1.Text) Then
+        If IsNumeric(TxtEht1Tab1MSMiete1.Text) AndAlso FunDecOk(TxtEht1Tab1MSMiete1.Text) Then
             HNumD = CDec(TxtEht1Tab1MSMiete1.Text)
             GoTo Sld1
         End If
@@ -102,7 +102,7 @@ Sld1:
 
     Private Sub TxtEht1Tab1MSMiete2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MSMiete2.Leave
         TxtEht1Tab1MSMiete2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MSMiete2.Text) Then
+        If IsNumeric(TxtEht1Tab1MSMiete2.Text) AndAlso FunDecOk(TxtEht1Tab1MSMiete2.Text) Then
             HNumD = CDec(TxtEht1Tab1MSMiete2.Text)
             GoTo Sld1
         End If
@@ -113,7 +113,7 @@ Sld1:
 
     Private Sub TxtEht1Tab1MSMiete3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MSMiete3.Leave
         TxtEht1Tab1MSMiete3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MSMiete3.Text) Then
+        If IsNumeric(TxtEht1Tab1MSMiete3.Text) AndAlso FunDecOk(TxtEht1Tab1MSMiete3.Text) Then
             HNumD = CDec(TxtEht1Tab1MSMiete3.Text)
             GoTo Sld1
         End If
@@ -124,7 +124,7 @@ Sld1:
 
     Private Sub TxtEht1Tab1MSMiete4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MSMiete4.Leave
         TxtEht1Tab1MSMiete4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MSMiete4.Text) Then
+        If IsNumeric(TxtEht1Tab1MSMiete4.Text) AndAlso FunDecOk(TxtEht1Tab1MSMiete4.Text) Then
             HNumD = CDec(TxtEht1Tab1MSMiete4.Text)
             GoTo Sld1
         End If
@@ -134,7 +134,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MSMiete5_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MSMiete5.Leave
         TxtEht1Tab1MSMiete5.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MSMiete5.Text) Then
+        If IsNumeric(TxtEht1Tab1MSMiete5.Text) AndAlso FunDecOk(TxtEht1Tab1MSMiete5.Text) Then
             HNumD = CDec(TxtEht1Tab1MSMiete5.Text)
             GoTo Sld1
         End If
@@ -145,7 +145,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MGMiete1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MGMiete1.Leave
         TxtEht1Tab1MGMiete1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MGMiete1.Text) Then
+        If IsNumeric(TxtEht1Tab1MGMiete1.Text) AndAlso FunDecOk(TxtEht1Tab1MGMiete1.Text) Then
             HNumD = CDec(TxtEht1Tab1MGMiete1.Text)
             GoTo Sld1
         End If
@@ -156,7 +156,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MGMiete2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MGMiete2.Leave
         TxtEht1Tab1MGMiete2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MGMiete2.Text) Then
+        If IsNumeric(TxtEht1Tab1MGMiete2.Text) AndAlso FunDecOk(TxtEht1Tab1MGMiete2.Text) Then
             HNumD = CDec(TxtEht1Tab1MGMiete2.Text)
             GoTo Sld1
         End If
@@ -167,7 +167,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MGMiete3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MGMiete3.Leave
         TxtEht1Tab1MGMiete3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MGMiete3.Text) Then
+        If IsNumeric(TxtEht1Tab1MGMiete3.Text) AndAlso FunDecOk(TxtEht1Tab1MGMiete3.Text) Then
             HNumD = CDec(TxtEht1Tab1MGMiete3.Text)
             GoTo Sld1
         End If
@@ -178,7 +178,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MGMiete4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MGMiete4.Leave
         TxtEht1Tab1MGMiete4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MGMiete4.Text) Then
+        If IsNumeric(TxtEht1Tab1MGMiete4.Text) AndAlso FunDecOk(TxtEht1Tab1MGMiete4.Text) Then
             HNumD = CDec(TxtEht1Tab1MGMiete4.Text)
             GoTo Sld1
         End If
@@ -189,7 +189,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab1MGMiete5_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MGMiete5.Leave
         TxtEht1Tab1MGMiete5.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MGMiete5.Text) Then
+        If IsNumeric(TxtEht1Tab1MGMiete5.Text) AndAlso FunDecOk(TxtEht1Tab1MGMiete5.Text) Then
             HNumD = CDec(TxtEht1Tab1MGMiete5.Text)
             GoTo Sld1
         End If
@@ -226,7 +226,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab2Z1End_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z1End.Leave
         TxtEht1Tab2Z1End.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z1End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z1End.Text) AndAlso FunDecOk(TxtEht1Tab2Z1End.Text) Then
             HNumD = CDec(TxtEht1Tab2Z1End.Text)
             GoTo Sld1End
         End If
@@ -242,7 +242,7 @@ Sld1End:
     End Sub
     Private Sub TxtEht1Tab2Z1Anf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z1Anf.Leave
         TxtEht1Tab2Z1Anf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z1Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z1Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z1Anf.Text) Then
             HNumD = CDec(TxtEht1Tab2Z1Anf.Text)
             GoTo Sld1Anf
         End If
@@ -255,7 +255,7 @@ Sld1Anf:
     End Sub
     Private Sub TxtEht1Tab2Z2Anf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z2Anf.Leave
         TxtEht1Tab2Z2Anf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z2Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z2Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z2Anf.Text) Then
             HNumD = CDec(TxtEht1Tab2Z2Anf.Text)
             GoTo Sld2Anf
         End If
@@ -266,7 +266,7 @@ Sld2Anf:
     End Sub
     Private Sub TxtEht1Tab2Z3Anf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z3Anf.Leave
         TxtEht1Tab2Z3Anf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z3Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z3Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z3Anf.Text) Then
             HNumD = CDec(TxtEht1Tab2Z3Anf.Text)
             GoTo Sld3Anf
         End If
@@ -278,7 +278,7 @@ Sld3Anf:
 
     Private Sub TxtEht1Tab2Z4Anf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z4Anf.Leave
         TxtEht1Tab2Z4Anf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z4Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z4Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z4Anf.Text) Then
             HNumD = CDec(TxtEht1Tab2Z4Anf.Text)
             GoTo Sld4Anf
         End If
@@ -289,7 +289,7 @@ Sld4Anf:
     End Sub
     Private Sub TxtEht1Tab2Z5Anf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z5Anf.Leave
         TxtEht1Tab2Z5Anf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z5Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z5Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z5Anf.Text) Then
             HNumD = CDec(TxtEht1Tab2Z5Anf.Text)
             GoTo Sld5Anf
         End If
@@ -300,7 +300,7 @@ Sld5Anf:
     End Sub
     Private Sub TxtEht1Tab2Z2End_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z2End.Leave
         TxtEht1Tab2Z2End.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z2End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z2End.Text) AndAlso FunDecOk(TxtEht1Tab2Z2End.Text) Then
             HNumD = CDec(TxtEht1Tab2Z2End.Text)
             GoTo Sld2End
         End If
@@ -311,7 +311,7 @@ Sld2End:
     End Sub
     Private Sub TxtEht1Tab2Z3End_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z3End.Leave
         TxtEht1Tab2Z3End.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z3End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z3End.Text) AndAlso FunDecOk(TxtEht1Tab2Z3End.Text) Then
             HNumD = CDec(TxtEht1Tab2Z3End.Text)
             GoTo Sld3End
         End If
@@ -322,7 +322,7 @@ Sld3End:
     End Sub
     Private Sub TxtEht1Tab2Z4End_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z4End.Leave
         TxtEht1Tab2Z4End.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z4End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z4End.Text) AndAlso FunDecOk(TxtEht1Tab2Z4End.Text) Then
             HNumD = CDec(TxtEht1Tab2Z4End.Text)
             GoTo Sld4End
         End If
@@ -333,7 +333,7 @@ Sld4End:
     End Sub
     Private Sub TxtEht1Tab2Z5End_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab2Z5End.Leave
         TxtEht1Tab2Z5End.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2Z5End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z5End.Text) AndAlso FunDecOk(TxtEht1Tab2Z5End.Text) Then
             HNumD = CDec(TxtEht1Tab2Z5End.Text)
             GoTo Sld5End
         End If
@@ -345,7 +345,7 @@ Sld5End:
     '--------TAB3 
     Private Sub TxtEht1Tab3Pers1aAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers1aAnz.Leave
         TxtEht1Tab3Pers1aAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers1aAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers1aAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers1aAnz.Text) Then
             ' Person counts go through CDec, not an integer conversion. A fractional entry such as
             ' 0.5 is therefore kept as a decimal instead of being rejected.
             HNumD = CDec(TxtEht1Tab3Pers1aAnz.Text)
@@ -358,7 +358,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers1bAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers1bAnz.Leave
         TxtEht1Tab3Pers1bAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers1bAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers1bAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers1bAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers1bAnz.Text)
             GoTo Sld1
         End If
@@ -368,7 +368,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers1cAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers1cAnz.Leave
         TxtEht1Tab3Pers1cAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers1cAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers1cAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers1cAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers1cAnz.Text)
             GoTo Sld1
         End If
@@ -378,7 +378,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers2aAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers2aAnz.Leave
         TxtEht1Tab3Pers2aAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers2aAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers2aAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers2aAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers2aAnz.Text)
             GoTo Sld1
         End If
@@ -388,7 +388,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers2bAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers2bAnz.Leave
         TxtEht1Tab3Pers2bAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers2bAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers2bAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers2bAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers2bAnz.Text)
             GoTo Sld1
         End If
@@ -398,7 +398,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers2cAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers2cAnz.Leave
         TxtEht1Tab3Pers2cAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers2cAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers2cAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers2cAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers2cAnz.Text)
             GoTo Sld1
         End If
@@ -408,7 +408,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers3aAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers3aAnz.Leave
         TxtEht1Tab3Pers3aAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers3aAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers3aAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers3aAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers3aAnz.Text)
             GoTo Sld1
         End If
@@ -418,7 +418,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers3bAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers3bAnz.Leave
         TxtEht1Tab3Pers3bAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers3bAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers3bAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers3bAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers3bAnz.Text)
             GoTo Sld1
         End If
@@ -428,7 +428,7 @@ Sld1:
     End Sub
     Private Sub TxtEht1Tab3Pers3cAnz_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab3Pers3cAnz.Leave
         TxtEht1Tab3Pers3cAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab3Pers3cAnz.Text) Then
+        If IsNumeric(TxtEht1Tab3Pers3cAnz.Text) AndAlso FunDecOk(TxtEht1Tab3Pers3cAnz.Text) Then
             HNumD = CDec(TxtEht1Tab3Pers3cAnz.Text)
             GoTo Sld1
         End If
@@ -440,7 +440,7 @@ Sld1:
     '------------ TAB4 
     Private Sub TxtEht1Tab4Zus1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus1.Leave
         TxtEht1Tab4Zus1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab4Zus1.Text) Then
+        If IsNumeric(TxtEht1Tab4Zus1.Text) AndAlso FunDecOk(TxtEht1Tab4Zus1.Text) Then
             HNumD = CDec(TxtEht1Tab4Zus1.Text)
             ' Sld4End repeats the label name used on the meter tab, but it is local to this
             ' handler and unrelated to it.
@@ -454,7 +454,7 @@ Sld4End:
     End Sub
     Private Sub TxtEht1Tab4Zus2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus2.Leave
         TxtEht1Tab4Zus2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab4Zus2.Text) Then
+        If IsNumeric(TxtEht1Tab4Zus2.Text) AndAlso FunDecOk(TxtEht1Tab4Zus2.Text) Then
             HNumD = CDec(TxtEht1Tab4Zus2.Text)
             GoTo Sld4End
         End If
@@ -465,7 +465,7 @@ Sld4End:
     End Sub
     Private Sub TxtEht1Tab4Zus3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus3.Leave
         TxtEht1Tab4Zus3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab4Zus3.Text) Then
+        If IsNumeric(TxtEht1Tab4Zus3.Text) AndAlso FunDecOk(TxtEht1Tab4Zus3.Text) Then
             HNumD = CDec(TxtEht1Tab4Zus3.Text)
             GoTo Sld4End
         End If

@@ -10,22 +10,22 @@ Private Sub TxtEht1Tab4Zus4_Leave(ByVal sender As System.Object, ByVal e As Syst
 		TxtEht1Tab4Zus4.BackColor = Haus6Start.LblColorLeave.BackColor
 		' Empty or non-numeric text counts as 0, so leaving the field never leaves unparsable text
 		' behind. HNumD is shared, so it holds only the last value formatted.
-		If IsNumeric(TxtEht1Tab4Zus4.Text) Then HNumD = CDec(TxtEht1Tab4Zus4.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab4Zus4.Text) AndAlso FunDecOk(TxtEht1Tab4Zus4.Text) Then HNumD = CDec(TxtEht1Tab4Zus4.Text) Else HNumD = CDec(0)
 		TxtEht1Tab4Zus4.Text = FunNumDru73(HNumD)
 	End Sub
 Private Sub TxtEht1Tab4Zus5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus5.Leave
 		TxtEht1Tab4Zus5.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab4Zus5.Text) Then HNumD = CDec(TxtEht1Tab4Zus5.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab4Zus5.Text) AndAlso FunDecOk(TxtEht1Tab4Zus5.Text) Then HNumD = CDec(TxtEht1Tab4Zus5.Text) Else HNumD = CDec(0)
 		TxtEht1Tab4Zus5.Text = FunNumDru73(HNumD)
 	End Sub
 Private Sub TxtEht1Tab4Zus6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus6.Leave
 		TxtEht1Tab4Zus6.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab4Zus6.Text) Then HNumD = CDec(TxtEht1Tab4Zus6.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab4Zus6.Text) AndAlso FunDecOk(TxtEht1Tab4Zus6.Text) Then HNumD = CDec(TxtEht1Tab4Zus6.Text) Else HNumD = CDec(0)
 		TxtEht1Tab4Zus6.Text = FunNumDru73(HNumD)
 	End Sub
 Private Sub TxtEht1Tab4Zus7_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab4Zus7.Leave
 		TxtEht1Tab4Zus7.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab4Zus7.Text) Then HNumD = CDec(TxtEht1Tab4Zus7.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab4Zus7.Text) AndAlso FunDecOk(TxtEht1Tab4Zus7.Text) Then HNumD = CDec(TxtEht1Tab4Zus7.Text) Else HNumD = CDec(0)
 		TxtEht1Tab4Zus7.Text = FunNumDru73(HNumD)
 	End Sub
 	
@@ -79,24 +79,24 @@ Private Sub SeiteEinrichten_Click(ByVal sender As System.Object, ByVal e As Syst
 	End Sub
 Private Sub TxtEht1Tab1MKMiete2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MKMiete2.Leave
 		TxtEht1Tab1MKMiete2.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab1MKMiete2.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete2.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab1MKMiete2.Text) AndAlso FunDecOk(TxtEht1Tab1MKMiete2.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete2.Text) Else HNumD = CDec(0)
 		' The rent fields use FunNumDru72 and the Zus fields use FunNumDru73. Keep each field on
 		' its own function when copying a handler.
 		TxtEht1Tab1MKMiete2.Text = FunNumDru72(HNumD)
 	End Sub
 Private Sub TxtEht1Tab1MKMiete3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MKMiete3.Leave
 		TxtEht1Tab1MKMiete3.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab1MKMiete3.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete3.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab1MKMiete3.Text) AndAlso FunDecOk(TxtEht1Tab1MKMiete3.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete3.Text) Else HNumD = CDec(0)
 		TxtEht1Tab1MKMiete3.Text = FunNumDru72(HNumD)
 	End Sub
 Private Sub TxtEht1Tab1MKMiete4_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MKMiete4.Leave
 		TxtEht1Tab1MKMiete4.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab1MKMiete4.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete4.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab1MKMiete4.Text) AndAlso FunDecOk(TxtEht1Tab1MKMiete4.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete4.Text) Else HNumD = CDec(0)
 		TxtEht1Tab1MKMiete4.Text = FunNumDru72(HNumD)
 	End Sub
 Private Sub TxtEht1Tab1MKMiete5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtEht1Tab1MKMiete5.Leave
 		TxtEht1Tab1MKMiete5.BackColor = Haus6Start.LblColorLeave.BackColor
-		If IsNumeric(TxtEht1Tab1MKMiete5.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete5.Text) Else HNumD = CDec(0)
+		If IsNumeric(TxtEht1Tab1MKMiete5.Text) AndAlso FunDecOk(TxtEht1Tab1MKMiete5.Text) Then HNumD = CDec(TxtEht1Tab1MKMiete5.Text) Else HNumD = CDec(0)
 		TxtEht1Tab1MKMiete5.Text = FunNumDru72(HNumD)
 	End Sub
 	

@@ -251,8 +251,8 @@ Partial Friend Class H5PEht1
 
         ' IsNumeric returns False for an empty or non-numeric entry, so such input becomes 0
         ' instead of raising an error. A number beyond Decimal's range still passes IsNumeric, but
-        ' it makes CDec throw an OverflowException.
-        If IsNumeric(TxtEht1Tab1ELRueck2.Text) Then
+        ' not FunDecOk, and also becomes 0.
+        If IsNumeric(TxtEht1Tab1ELRueck2.Text) AndAlso FunDecOk(TxtEht1Tab1ELRueck2.Text) Then
             ' HNumD is a shared working variable. It is overwritten on every leave, so its value
             ' is only meaningful within this handler.
             HNumD = CDec(TxtEht1Tab1ELRueck2.Text)
@@ -274,7 +274,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab1ELRueck3.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1ELRueck3.Text) Then
+        If IsNumeric(TxtEht1Tab1ELRueck3.Text) AndAlso FunDecOk(TxtEht1Tab1ELRueck3.Text) Then
             HNumD = CDec(TxtEht1Tab1ELRueck3.Text)
         Else
             HNumD = 0
@@ -293,7 +293,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab1ELRueck4.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1ELRueck4.Text) Then
+        If IsNumeric(TxtEht1Tab1ELRueck4.Text) AndAlso FunDecOk(TxtEht1Tab1ELRueck4.Text) Then
             HNumD = CDec(TxtEht1Tab1ELRueck4.Text)
         Else
             HNumD = 0
@@ -332,7 +332,7 @@ Partial Friend Class H5PEht1
         ' total.
         TxtEht1Tab1EVRueck1.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1EVRueck1.Text) Then
+        If IsNumeric(TxtEht1Tab1EVRueck1.Text) AndAlso FunDecOk(TxtEht1Tab1EVRueck1.Text) Then
             HNumD = CDec(TxtEht1Tab1EVRueck1.Text)
         Else
             HNumD = 0
@@ -349,7 +349,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab1EVRueck2.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1EVRueck2.Text) Then
+        If IsNumeric(TxtEht1Tab1EVRueck2.Text) AndAlso FunDecOk(TxtEht1Tab1EVRueck2.Text) Then
             HNumD = CDec(TxtEht1Tab1EVRueck2.Text)
         Else
             HNumD = 0
@@ -366,7 +366,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab1EVRueck3.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1EVRueck3.Text) Then
+        If IsNumeric(TxtEht1Tab1EVRueck3.Text) AndAlso FunDecOk(TxtEht1Tab1EVRueck3.Text) Then
             HNumD = CDec(TxtEht1Tab1EVRueck3.Text)
         Else
             HNumD = 0
@@ -384,7 +384,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab1EVRueck4.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab1EVRueck4.Text) Then
+        If IsNumeric(TxtEht1Tab1EVRueck4.Text) AndAlso FunDecOk(TxtEht1Tab1EVRueck4.Text) Then
             HNumD = CDec(TxtEht1Tab1EVRueck4.Text)
         Else
             HNumD = 0

@@ -9,7 +9,7 @@ Partial Friend Class H5PEht1
             ' HFehlKz True means all seven amounts passed. It is set to False at the first field
             ' that fails, and checking stops there. Amounts already read before that field keep
             ' their new values, and later ones keep their old ones.
-            If IsNumeric(TxtEht1Tab4Zus1.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus1.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus1.Text) Then
                 HEhtZus1 = CDec(TxtEht1Tab4Zus1.Text)
             Else
                 ' IsNumeric is False for an empty field, so every amount must be filled in, with 0
@@ -18,42 +18,42 @@ Partial Friend Class H5PEht1
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus2.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus2.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus2.Text) Then
                 HEhtZus2 = CDec(TxtEht1Tab4Zus2.Text)
             Else
                 MsgBox(LblEht1Tab4Zus2.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus3.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus3.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus3.Text) Then
                 HEhtZus3 = CDec(TxtEht1Tab4Zus3.Text)
             Else
                 MsgBox(LblEht1Tab4Zus3.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus4.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus4.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus4.Text) Then
                 HEhtZus4 = CDec(TxtEht1Tab4Zus4.Text)
             Else
                 MsgBox(LblEht1Tab4Zus4.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus5.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus5.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus5.Text) Then
                 HEhtZus5 = CDec(TxtEht1Tab4Zus5.Text)
             Else
                 MsgBox(LblEht1Tab4Zus5.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus6.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus6.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus6.Text) Then
                 HEhtZus6 = CDec(TxtEht1Tab4Zus6.Text)
             Else
                 MsgBox(LblEht1Tab4Zus6.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)
                 HFehlKz = False
                 Exit Sub
             End If
-            If IsNumeric(TxtEht1Tab4Zus7.Text) = True Then
+            If IsNumeric(TxtEht1Tab4Zus7.Text) = True AndAlso FunDecOk(TxtEht1Tab4Zus7.Text) Then
                 HEhtZus7 = CDec(TxtEht1Tab4Zus7.Text)
             Else
                 MsgBox(LblEht1Tab4Zus7.Text & " fehlt.", MsgBoxStyle.Critical, HProgBez)

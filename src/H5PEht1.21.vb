@@ -601,7 +601,7 @@ Partial Friend Class H5PEht1
     '====================================================================================================================
 
     Private Function FunEht1Betrag(ByVal Txt As TextBox) As Decimal
-        If IsNumeric(Txt.Text) Then Return CDec(Txt.Text)
+        If IsNumeric(Txt.Text) AndAlso FunDecOk(Txt.Text) Then Return CDec(Txt.Text)
         Return 0
     End Function
 
@@ -635,7 +635,7 @@ Partial Friend Class H5PEht1
                           TxtEht1Tab1MKMiete5, TxtEht1Tab1MGMiete5, TxtEht1Tab1MSMiete5}
             End If
             For Each HBox As TextBox In HBoxen
-                If IsNumeric(HBox.Text) = False Then
+                If IsNumeric(HBox.Text) = False OrElse Not FunDecOk(HBox.Text) Then
                     MsgBox("Betrag prüfen: " & HBox.Text, MsgBoxStyle.Critical, HProgBez)
                     HFehlKz = False
                     Exit Sub

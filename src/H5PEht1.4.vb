@@ -16,10 +16,10 @@ Partial Friend Class H5PEht1
 
 
 '++++Input prüfen und in Variable
-        If IsNumeric(TxtEht1Tab2EhtAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2EhtAnz.Text) AndAlso FunDecOk(TxtEht1Tab2EhtAnz.Text) Then
             ' IsNumeric rejects an empty box, so a blank field fails the check and is not stored
             ' as zero. A value that passes IsNumeric but is outside the Decimal range, such as
-            ' 1E30, makes CDec overflow. That goes to the error handler, which ends the program.
+            ' 1E30, fails FunDecOk and gets the same message.
             HEhtEhtAnz = CDec(TxtEht1Tab2EhtAnz.Text)
         Else
             ' The message is the field's own label followed by " ?", so each label must name its
@@ -30,7 +30,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2QM.Text) Then
+        If IsNumeric(TxtEht1Tab2QM.Text) AndAlso FunDecOk(TxtEht1Tab2QM.Text) Then
             HEhtQM = CDec(TxtEht1Tab2QM.Text)
         Else
             MsgBox(LblEht1Tab2QM.Text & " ?", vbCritical, HProgBez)
@@ -39,7 +39,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2NFl.Text) Then
+        If IsNumeric(TxtEht1Tab2NFl.Text) AndAlso FunDecOk(TxtEht1Tab2NFl.Text) Then
             HEhtNFl = CDec(TxtEht1Tab2NFl.Text)
         Else
             MsgBox(LblEht1Tab2NFl.Text & " ?", vbCritical, HProgBez)
@@ -48,7 +48,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GarAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2GarAnz.Text) AndAlso FunDecOk(TxtEht1Tab2GarAnz.Text) Then
             HEhtGarAnz = CDec(TxtEht1Tab2GarAnz.Text)
         Else
             MsgBox(LblEht1Tab2GarAnz.Text & " ?", vbCritical, HProgBez)
@@ -58,7 +58,7 @@ Partial Friend Class H5PEht1
 
 
 
-        If IsNumeric(TxtEht1Tab2StpAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2StpAnz.Text) AndAlso FunDecOk(TxtEht1Tab2StpAnz.Text) Then
             HEhtStpAnz = CDec(TxtEht1Tab2StpAnz.Text)
         Else
             MsgBox(LblEht1Tab2StpAnz.Text & " ?", vbCritical, HProgBez)
@@ -67,7 +67,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Proz1.Text) Then
+        If IsNumeric(TxtEht1Tab2Proz1.Text) AndAlso FunDecOk(TxtEht1Tab2Proz1.Text) Then
             HEhtProz1 = CDec(TxtEht1Tab2Proz1.Text)
         Else
             MsgBox(LblEht1Tab2Proz1.Text & " ?", vbCritical, HProgBez)
@@ -76,7 +76,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Proz2.Text) Then
+        If IsNumeric(TxtEht1Tab2Proz2.Text) AndAlso FunDecOk(TxtEht1Tab2Proz2.Text) Then
             HEhtProz2 = CDec(TxtEht1Tab2Proz2.Text)
         Else
             MsgBox(LblEht1Tab2Proz2.Text & " ?", vbCritical, HProgBez)
@@ -85,7 +85,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GA1.Text) Then
+        If IsNumeric(TxtEht1Tab2GA1.Text) AndAlso FunDecOk(TxtEht1Tab2GA1.Text) Then
             HEhtGA1 = CDec(TxtEht1Tab2GA1.Text)
         Else
             MsgBox(LblEht1Tab2GA1.Text & " ?", vbCritical, HProgBez)
@@ -94,7 +94,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GA2.Text) Then
+        If IsNumeric(TxtEht1Tab2GA2.Text) AndAlso FunDecOk(TxtEht1Tab2GA2.Text) Then
             HEhtGA2 = CDec(TxtEht1Tab2GA2.Text)
         Else
             MsgBox(LblEht1Tab2GA2.Text & " ?", vbCritical, HProgBez)
@@ -103,7 +103,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GA3.Text) Then
+        If IsNumeric(TxtEht1Tab2GA3.Text) AndAlso FunDecOk(TxtEht1Tab2GA3.Text) Then
             HEhtGA3 = CDec(TxtEht1Tab2GA3.Text)
         Else
             MsgBox(LblEht1Tab2GA3.Text & " ?", vbCritical, HProgBez)
@@ -112,7 +112,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GA4.Text) Then
+        If IsNumeric(TxtEht1Tab2GA4.Text) AndAlso FunDecOk(TxtEht1Tab2GA4.Text) Then
             HEhtGA4 = CDec(TxtEht1Tab2GA4.Text)
         Else
             MsgBox(LblEht1Tab2GA4.Text & " ?", vbCritical, HProgBez)
@@ -121,7 +121,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2GA5.Text) Then
+        If IsNumeric(TxtEht1Tab2GA5.Text) AndAlso FunDecOk(TxtEht1Tab2GA5.Text) Then
             HEhtGA5 = CDec(TxtEht1Tab2GA5.Text)
         Else
             MsgBox(LblEht1Tab2GA5.Text & " ?", vbCritical, HProgBez)
@@ -140,7 +140,7 @@ Partial Friend Class H5PEht1
         HEhtZ4Nr = CStr(TxtEht1Tab2Z4Nr.Text)
         HEhtZ5Nr = CStr(TxtEht1Tab2Z5Nr.Text)
         '--------------------------------------------------------
-        If IsNumeric(TxtEht1Tab2Z1Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z1Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z1Anf.Text) Then
             ' For meter readings the message uses the meter's label, not the reading's own label.
             HEhtZ1Anf = CDec(TxtEht1Tab2Z1Anf.Text)
         Else
@@ -150,7 +150,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z2Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z2Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z2Anf.Text) Then
             HEhtZ2Anf = CDec(TxtEht1Tab2Z2Anf.Text)
         Else
             MsgBox(LblEht1Tab2Z2Bez.Text & " ?", vbCritical, HProgBez)
@@ -159,7 +159,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z3Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z3Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z3Anf.Text) Then
             HEhtZ3Anf = CDec(TxtEht1Tab2Z3Anf.Text)
         Else
             MsgBox(LblEht1Tab2Z3Bez.Text & " ?", vbCritical, HProgBez)
@@ -168,7 +168,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z4Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z4Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z4Anf.Text) Then
             HEhtZ4Anf = CDec(TxtEht1Tab2Z4Anf.Text)
         Else
             MsgBox(LblEht1Tab2Z4Bez.Text & " ?", vbCritical, HProgBez)
@@ -177,7 +177,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z5Anf.Text) Then
+        If IsNumeric(TxtEht1Tab2Z5Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z5Anf.Text) Then
             HEhtZ5Anf = CDec(TxtEht1Tab2Z5Anf.Text)
         Else
             MsgBox(LblEht1Tab2Z5Bez.Text & " ?", vbCritical, HProgBez)
@@ -187,7 +187,7 @@ Partial Friend Class H5PEht1
 
         ' End readings use the same meter label as the start readings. The message therefore does
         ' not say which of the two readings failed.
-        If IsNumeric(TxtEht1Tab2Z1End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z1End.Text) AndAlso FunDecOk(TxtEht1Tab2Z1End.Text) Then
             HEhtZ1End = CDec(TxtEht1Tab2Z1End.Text)
         Else
             MsgBox(LblEht1Tab2Z1Bez.Text & " ?", vbCritical, HProgBez)
@@ -196,7 +196,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z2End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z2End.Text) AndAlso FunDecOk(TxtEht1Tab2Z2End.Text) Then
             HEhtZ2End = CDec(TxtEht1Tab2Z2End.Text)
         Else
             MsgBox(LblEht1Tab2Z2Bez.Text & " ?", vbCritical, HProgBez)
@@ -205,7 +205,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z3End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z3End.Text) AndAlso FunDecOk(TxtEht1Tab2Z3End.Text) Then
             HEhtZ3End = CDec(TxtEht1Tab2Z3End.Text)
         Else
             MsgBox(LblEht1Tab2Z3Bez.Text & " ?", vbCritical, HProgBez)
@@ -214,7 +214,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z4End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z4End.Text) AndAlso FunDecOk(TxtEht1Tab2Z4End.Text) Then
             HEhtZ4End = CDec(TxtEht1Tab2Z4End.Text)
         Else
             MsgBox(LblEht1Tab2Z4Bez.Text & " ?", vbCritical, HProgBez)
@@ -223,7 +223,7 @@ Partial Friend Class H5PEht1
         End If
 
 
-        If IsNumeric(TxtEht1Tab2Z5End.Text) Then
+        If IsNumeric(TxtEht1Tab2Z5End.Text) AndAlso FunDecOk(TxtEht1Tab2Z5End.Text) Then
             HEhtZ5End = CDec(TxtEht1Tab2Z5End.Text)
         Else
             MsgBox(LblEht1Tab2Z5Bez.Text & " ?", vbCritical, HProgBez)

@@ -252,7 +252,7 @@ NaechsterEht:
 		
 		TxtManAEhtVStBetr.BackColor = Haus6Start.LblColorLeave.BackColor
 		' Non-numeric input is left as typed, and HManAVStBetr keeps its previous value.
-		If IsNumeric(TxtManAEhtVStBetr.Text) Then
+		If IsNumeric(TxtManAEhtVStBetr.Text) AndAlso FunDecOk(TxtManAEhtVStBetr.Text) Then
 			HNumD = CDec(TxtManAEhtVStBetr.Text)
 			TxtManAEhtVStBetr.Text = FunNumDru72(HNumD)
 			HManAVStBetr = HNumD

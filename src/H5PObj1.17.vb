@@ -301,7 +301,7 @@ Partial Friend Class H5PObj1
     Private Function FunObj1Zahl(ByVal Feld As TextBox, ByVal Bez As String) As Boolean
         HText1 = Trim(Feld.Text)
         If HText1 = vbNullString Then HText1 = "0"
-        If Not IsNumeric(HText1) Then
+        If Not IsNumeric(HText1) OrElse Not FunDecOk(HText1) Then
             MsgBox(Bez & " ist nicht numerisch !", MsgBoxStyle.Critical, HProgBez)
             Feld.Focus()
             Return False
@@ -314,7 +314,7 @@ Partial Friend Class H5PObj1
         Try
 300:        If HObjErfAend <> "E" And HObjErfAend <> "A" Then Exit Try
             HText1 = Trim(TxtObj1Tab0ObjNr.Text)
-            If Not IsNumeric(HText1) Then
+            If Not IsNumeric(HText1) OrElse Not FunDecOk(HText1) Then
                 MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, HProgBez)
                 TabControl.SelectedIndex = 0
                 TxtObj1Tab0ObjNr.Focus()

@@ -139,7 +139,7 @@ Partial Friend Class H5PObj1
             ' IsNumeric rejects an empty box, so a blank opening balance stops the check; the user
             ' has to type 0. CDec runs only after IsNumeric succeeds, so it gets text that was
             ' already accepted as numeric.
-            If IsNumeric(TxtObj1Tab1BkAnf1.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf1.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf1.Text) Then
                 H5PKonst.HObjBkAnf1 = CDec(TxtObj1Tab1BkAnf1.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 1 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -171,7 +171,7 @@ Partial Friend Class H5PObj1
             H5PKonst.HObjBkIBAN2 = TxtObj1Tab1BkIBAN2.Text
             H5PKonst.HObjBkBIC2 = TxtObj1Tab1BkBIC2.Text
             H5PKonst.HObjBkKtoInh2 = Trim(TxtObj1Tab1BkKtoInh2.Text)
-            If IsNumeric(TxtObj1Tab1BkAnf2.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf2.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf2.Text) Then
                 H5PKonst.HObjBkAnf2 = CDec(TxtObj1Tab1BkAnf2.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 2 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -199,7 +199,7 @@ Partial Friend Class H5PObj1
             H5PKonst.HObjBkIBAN3 = TxtObj1Tab1BkIBAN3.Text
             H5PKonst.HObjBkBIC3 = TxtObj1Tab1BkBIC3.Text
             H5PKonst.HObjBkKtoInh3 = Trim(TxtObj1Tab1BkKtoInh3.Text)
-            If IsNumeric(TxtObj1Tab1BkAnf3.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf3.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf3.Text) Then
                 H5PKonst.HObjBkAnf3 = CDec(TxtObj1Tab1BkAnf3.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 3 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -228,7 +228,7 @@ Partial Friend Class H5PObj1
             H5PKonst.HObjBkBIC4 = TxtObj1Tab1BkBIC4.Text
             H5PKonst.HObjBkKtoInh4 = Trim(TxtObj1Tab1BkKtoInh4.Text)
 647:
-            If IsNumeric(TxtObj1Tab1BkAnf4.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf4.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf4.Text) Then
                 H5PKonst.HObjBkAnf4 = CDec(TxtObj1Tab1BkAnf4.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 4 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -256,7 +256,7 @@ Partial Friend Class H5PObj1
             H5PKonst.HObjBkIBAN5 = TxtObj1Tab1BkIBAN5.Text
             H5PKonst.HObjBkBIC5 = TxtObj1Tab1BkBIC5.Text
             H5PKonst.HObjBkKtoInh5 = Trim(TxtObj1Tab1BkKtoInh5.Text)
-            If IsNumeric(TxtObj1Tab1BkAnf5.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf5.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf5.Text) Then
                 H5PKonst.HObjBkAnf5 = CDec(TxtObj1Tab1BkAnf5.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 5 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
@@ -284,7 +284,7 @@ Partial Friend Class H5PObj1
             H5PKonst.HObjBkIBAN6 = TxtObj1Tab1BkIBAN6.Text
             H5PKonst.HObjBkBIC6 = TxtObj1Tab1BkBIC6.Text
             H5PKonst.HObjBkKtoInh6 = Trim(TxtObj1Tab1BkKtoInh6.Text)
-            If IsNumeric(TxtObj1Tab1BkAnf6.Text) = True Then
+            If IsNumeric(TxtObj1Tab1BkAnf6.Text) = True AndAlso FunDecOk(TxtObj1Tab1BkAnf6.Text) Then
                 H5PKonst.HObjBkAnf6 = CDec(TxtObj1Tab1BkAnf6.Text)
             Else
                 MsgBox("Kontoanfangsstand Bank 6 ist falsch !", MsgBoxStyle.Critical, H5PKonst.HProgBez)

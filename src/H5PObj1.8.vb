@@ -1104,16 +1104,4 @@ Partial Friend Class H5PObj1
 
     End Sub
 
-    '''<summary>
-    ''' Prüft, ob der Text in den Decimal-Bereich passt
-    '''</summary>
-    Private Function FunDecOk(ByVal sText As String) As Boolean
-        Try
-            Dim dWert As Decimal = CDec(sText)
-            Return True
-        Catch ex As OverflowException
-            Return False
-        End Try
-    End Function
-
 End Class

@@ -136,7 +136,7 @@ Partial Friend Class H5PSollKaut
                 MsgBox("Hier fehlt die Markierung für die Wohnung !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
-            If Not IsNumeric(TxtSollKautBetr.Text) Then
+            If Not IsNumeric(TxtSollKautBetr.Text) OrElse Not FunDecOk(TxtSollKautBetr.Text) Then
                 MsgBox(LblSollKautBetr.Text & " fehlt !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If

@@ -33,7 +33,7 @@ Partial Friend Class H5PSollm
 
 30:         If HEhtEM = "E" Then
                 If TxtSollmENK.Visible = True Then
-                    If IsNumeric(TxtSollmENK.Text) Then
+                    If IsNumeric(TxtSollmENK.Text) AndAlso FunDecOk(TxtSollmENK.Text) Then
                         HNumD = CDec(TxtSollmENK.Text)
                         TxtSollmENK.Text = FunNumDru72(HNumD)
                     Else
@@ -43,7 +43,7 @@ Partial Friend Class H5PSollm
                 End If
 
                 If TxtSollmERueck1.Visible = True Then
-                    If IsNumeric(TxtSollmERueck1.Text) Then
+                    If IsNumeric(TxtSollmERueck1.Text) AndAlso FunDecOk(TxtSollmERueck1.Text) Then
                         HNumD = CDec(TxtSollmERueck1.Text)
                         TxtSollmERueck1.Text = FunNumDru72(HNumD)
                     Else
@@ -53,7 +53,7 @@ Partial Friend Class H5PSollm
                 End If
 
                 If TxtSollmERueck2.Visible = True Then
-                    If IsNumeric(TxtSollmERueck2.Text) Then
+                    If IsNumeric(TxtSollmERueck2.Text) AndAlso FunDecOk(TxtSollmERueck2.Text) Then
                         HNumD = CDec(TxtSollmERueck2.Text)
                         TxtSollmERueck2.Text = FunNumDru72(HNumD)
                     Else
@@ -63,7 +63,7 @@ Partial Friend Class H5PSollm
                 End If
 
                 If TxtSollmERueck3.Visible = True Then
-                    If IsNumeric(TxtSollmERueck3.Text) Then
+                    If IsNumeric(TxtSollmERueck3.Text) AndAlso FunDecOk(TxtSollmERueck3.Text) Then
                         HNumD = CDec(TxtSollmERueck3.Text)
                         TxtSollmERueck3.Text = FunNumDru72(HNumD)
                     Else
@@ -73,7 +73,7 @@ Partial Friend Class H5PSollm
                 End If
 
                 If TxtSollmERueck4.Visible = True Then
-                    If IsNumeric(TxtSollmERueck4.Text) Then
+                    If IsNumeric(TxtSollmERueck4.Text) AndAlso FunDecOk(TxtSollmERueck4.Text) Then
                         HNumD = CDec(TxtSollmERueck4.Text)
                         TxtSollmERueck4.Text = FunNumDru72(HNumD)
                     Else
@@ -84,7 +84,7 @@ Partial Friend Class H5PSollm
             End If
 40:         If HEhtEM = "M" Then
                 If TxtSollmMKMiete.Visible = True Then
-                    If IsNumeric(TxtSollmMKMiete.Text) Then
+                    If IsNumeric(TxtSollmMKMiete.Text) AndAlso FunDecOk(TxtSollmMKMiete.Text) Then
                         HNumD = CDec(TxtSollmMKMiete.Text)
                         TxtSollmMKMiete.Text = FunNumDru72(HNumD)
                     Else
@@ -93,7 +93,7 @@ Partial Friend Class H5PSollm
                     End If
                 End If
                 If TxtSollmMGSMiete.Visible = True Then
-                    If IsNumeric(TxtSollmMGSMiete.Text) Then
+                    If IsNumeric(TxtSollmMGSMiete.Text) AndAlso FunDecOk(TxtSollmMGSMiete.Text) Then
                         HNumD = CDec(TxtSollmMGSMiete.Text)
                         TxtSollmMGSMiete.Text = FunNumDru72(HNumD)
                     Else
@@ -102,7 +102,7 @@ Partial Friend Class H5PSollm
                     End If
                 End If
                 If TxtSollmMNK.Visible = True Then
-                    If IsNumeric(TxtSollmMNK.Text) Then
+                    If IsNumeric(TxtSollmMNK.Text) AndAlso FunDecOk(TxtSollmMNK.Text) Then
                         HNumD = CDec(TxtSollmMNK.Text)
                         TxtSollmMNK.Text = FunNumDru72(HNumD)
                     Else

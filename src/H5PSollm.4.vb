@@ -196,28 +196,28 @@ FehlerZeile:
         TxtSollmERueck1.BackColor = Haus6Start.LblColorLeave.BackColor
         ' Input that is not numeric becomes 0. The field is rewritten in print format before
         ' SubSollmESumme re-totals.
-        If IsNumeric(TxtSollmERueck1.Text) Then HNumD = TxtSollmERueck1.Text Else HNumD = 0
+        If IsNumeric(TxtSollmERueck1.Text) AndAlso FunDecOk(TxtSollmERueck1.Text) Then HNumD = TxtSollmERueck1.Text Else HNumD = 0
         TxtSollmERueck1.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub
 
     Private Sub TxtSollmERueck2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck2.Leave
         TxtSollmERueck2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtSollmERueck2.Text) Then HNumD = TxtSollmERueck2.Text Else HNumD = 0
+        If IsNumeric(TxtSollmERueck2.Text) AndAlso FunDecOk(TxtSollmERueck2.Text) Then HNumD = TxtSollmERueck2.Text Else HNumD = 0
         TxtSollmERueck2.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub
 
     Private Sub TxtSollmERueck3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck3.Leave
         TxtSollmERueck3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtSollmERueck3.Text) Then HNumD = TxtSollmERueck3.Text Else HNumD = 0
+        If IsNumeric(TxtSollmERueck3.Text) AndAlso FunDecOk(TxtSollmERueck3.Text) Then HNumD = TxtSollmERueck3.Text Else HNumD = 0
         TxtSollmERueck3.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub
 
     Private Sub TxtSollmERueck4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmERueck4.Leave
         TxtSollmERueck4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtSollmERueck4.Text) Then HNumD = TxtSollmERueck4.Text Else HNumD = 0
+        If IsNumeric(TxtSollmERueck4.Text) AndAlso FunDecOk(TxtSollmERueck4.Text) Then HNumD = TxtSollmERueck4.Text Else HNumD = 0
         TxtSollmERueck4.Text = FunNumDru72(HNumD)
         SubSollmESumme()
     End Sub

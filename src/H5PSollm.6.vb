@@ -552,15 +552,15 @@ Partial Friend Class H5PSollm
 
             ' Empty or non-numeric fields count as 0 instead of raising an error. IsNumeric and
             ' CDec both follow the current culture, so German input such as "120,50" is accepted.
-            If IsNumeric(TxtSollmMKMiete.Text) = True Then
+            If IsNumeric(TxtSollmMKMiete.Text) = True AndAlso FunDecOk(TxtSollmMKMiete.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtSollmMKMiete.Text)
             End If
 
-            If IsNumeric(TxtSollmMGSMiete.Text) = True Then
+            If IsNumeric(TxtSollmMGSMiete.Text) = True AndAlso FunDecOk(TxtSollmMGSMiete.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtSollmMGSMiete.Text)
             End If
 
-            If IsNumeric(TxtSollmMNK.Text) = True Then
+            If IsNumeric(TxtSollmMNK.Text) = True AndAlso FunDecOk(TxtSollmMNK.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtSollmMNK.Text)
             End If
 
@@ -593,23 +593,23 @@ Partial Friend Class H5PSollm
 
             ' The owner total adds the service charge field and the four ERueck fields, skipping
             ' non-numeric ones the same way as the rent total.
-            If IsNumeric(TxtSollmENK.Text) = True Then
+            If IsNumeric(TxtSollmENK.Text) = True AndAlso FunDecOk(TxtSollmENK.Text) Then
                 HNumD = HNumD + CDec(TxtSollmENK.Text)
             End If
 
-            If IsNumeric(TxtSollmERueck1.Text) = True Then
+            If IsNumeric(TxtSollmERueck1.Text) = True AndAlso FunDecOk(TxtSollmERueck1.Text) Then
                 HNumD = HNumD + CDec(TxtSollmERueck1.Text)
             End If
 
-            If IsNumeric(TxtSollmERueck2.Text) = True Then
+            If IsNumeric(TxtSollmERueck2.Text) = True AndAlso FunDecOk(TxtSollmERueck2.Text) Then
                 HNumD = HNumD + CDec(TxtSollmERueck2.Text)
             End If
 
-            If IsNumeric(TxtSollmERueck3.Text) = True Then
+            If IsNumeric(TxtSollmERueck3.Text) = True AndAlso FunDecOk(TxtSollmERueck3.Text) Then
                 HNumD = HNumD + CDec(TxtSollmERueck3.Text)
             End If
 
-            If IsNumeric(TxtSollmERueck4.Text) = True Then
+            If IsNumeric(TxtSollmERueck4.Text) = True AndAlso FunDecOk(TxtSollmERueck4.Text) Then
                 HNumD = HNumD + CDec(TxtSollmERueck4.Text)
             End If
 

@@ -228,7 +228,7 @@ Partial Friend Class H5PSollm
     Private Sub TxtSollmM_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSollmMKMiete.Leave, TxtSollmMGSMiete.Leave, TxtSollmMNK.Leave, TxtSollmENK.Leave
         Dim Txt As TextBox = CType(sender, TextBox)
         Txt.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(Txt.Text) Then HNumD = Txt.Text Else HNumD = 0
+        If IsNumeric(Txt.Text) AndAlso FunDecOk(Txt.Text) Then HNumD = Txt.Text Else HNumD = 0
         Txt.Text = FunNumDru72(HNumD)
         If Txt Is TxtSollmENK Then SubSollmESumme() Else SubSollmMSumme()
     End Sub

@@ -235,7 +235,7 @@ Partial Friend Class H5PVKto1
                 Exit Try
             End If
             HText1 = Trim(TxtVKto1Nr.Text)
-            If Not IsNumeric(HText1) Then
+            If Not IsNumeric(HText1) OrElse Not FunDecOk(HText1) Then
                 MsgBox("falsche HAUS6-KontoNr. ", MsgBoxStyle.Critical, HProgBez)
                 TxtVKto1Nr.Focus()
                 Exit Try
@@ -258,7 +258,7 @@ Partial Friend Class H5PVKto1
             End If
             HText2 = Trim(TxtVKto1MwStProz.Text)
             If HText2 = vbNullString Then HText2 = "0"
-            If Not IsNumeric(HText2) Then
+            If Not IsNumeric(HText2) OrElse Not FunDecOk(HText2) Then
                 MsgBox("MwSt. % nicht numerisch !", MsgBoxStyle.Critical, HProgBez)
                 TxtVKto1MwStProz.Focus()
                 Exit Try
@@ -390,7 +390,7 @@ Partial Friend Class H5PVKto1
     Private Sub TxtVKto1MwStProz_Leave(sender As Object, e As EventArgs) Handles TxtVKto1MwStProz.Leave
         HText2 = Trim(TxtVKto1MwStProz.Text)
         If HText2 = vbNullString Then Exit Sub
-        If Not IsNumeric(HText2) Then
+        If Not IsNumeric(HText2) OrElse Not FunDecOk(HText2) Then
             MsgBox("MwSt. % nicht numerisch !", MsgBoxStyle.Critical, HProgBez)
             TxtVKto1MwStProz.Text = HZwMwStHilfe
             Exit Sub

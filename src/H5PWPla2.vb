@@ -109,7 +109,7 @@ Partial Friend Class H5PWPla2
             MsgBox("Kein HAUS6-Konto markiert !", MsgBoxStyle.Information, HProgBez)
             Exit Sub
         End If
-        If Not IsNumeric(TxtWPla2Neu.Text) Then
+        If Not IsNumeric(TxtWPla2Neu.Text) OrElse Not FunDecOk(TxtWPla2Neu.Text) Then
             MsgBox(LblWPla2Neu.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
             Exit Sub
         End If

@@ -4,7 +4,7 @@ Partial Friend Class H5PWPla3
     Private Sub ButtonWPla3Sp_Click(eventSender As System.Object, eventArgs As System.EventArgs) Handles ButtonWPla3Sp.Click
         Try
 100:
-            If IsNumeric(TxtWPla3NeuerAnteil.Text) = True Then
+            If IsNumeric(TxtWPla3NeuerAnteil.Text) = True AndAlso FunDecOk(TxtWPla3NeuerAnteil.Text) Then
                 HNumD = CDec(TxtWPla3NeuerAnteil.Text)
                 ' Shows the value again in the display format so the user sees what was taken.
                 TxtWPla3NeuerAnteil.Text = FunNumDru72(HNumD)

@@ -233,7 +233,7 @@ Partial Friend Class H5PWPla3
 		' Restore the normal colour when focus leaves the box.
 		TxtWPla3NeuerAnteil.BackColor = Haus6Start.LblColorLeave.BackColor
 		' Text that is not numeric, including an empty box, counts as 0.
-		If IsNumeric(TxtWPla3NeuerAnteil.Text) Then
+		If IsNumeric(TxtWPla3NeuerAnteil.Text) AndAlso FunDecOk(TxtWPla3NeuerAnteil.Text) Then
 			H5PKonst.HNumD = TxtWPla3NeuerAnteil.Text
 		Else
 			H5PKonst.HNumD = 0

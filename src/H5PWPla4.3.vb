@@ -136,7 +136,7 @@ Partial Friend Class H5PWPla4
             ' Set before any check so that only the non-numeric branch can clear it.
             H5PKonst.HFehlKz = True
             'Rücksetzung schreiben und prüfen
-            If IsNumeric(TxtWPla4R1Betr.Text) = True Then
+            If IsNumeric(TxtWPla4R1Betr.Text) = True AndAlso FunDecOk(TxtWPla4R1Betr.Text) Then
                 ' CDec parses with the current culture, so decimal and thousands separators follow
                 ' the user's regional settings.
                 H5PKonst.HNumD = CDec(TxtWPla4R1Betr.Text)   'Feld in HNumD
@@ -253,7 +253,7 @@ Partial Friend Class H5PWPla4
 102:    Try
             H5PKonst.HFehlKz = True
             'Rücksetzung schreiben und prüfen
-            If IsNumeric(TxtWPla4R2Betr.Text) = True Then
+            If IsNumeric(TxtWPla4R2Betr.Text) = True AndAlso FunDecOk(TxtWPla4R2Betr.Text) Then
                 H5PKonst.HNumD = CDec(TxtWPla4R2Betr.Text)   'Feld in HNumD
                 TxtWPla4R2Betr.Text = FunNumDru72(H5PKonst.HNumD)   'druckreif machen
                 ' Stored only after a successful parse. On bad input the previous HWPla4RueckSu2

@@ -18,7 +18,7 @@ Partial Friend Class H5PWPla4
 			HFehlKz = True
 			' CDec runs only after IsNumeric accepts the text, so bad input gives a message
 			' instead of a conversion exception.
-			If IsNumeric(TxtWPla4R3Betr.Text) = True Then
+			If IsNumeric(TxtWPla4R3Betr.Text) = True AndAlso FunDecOk(TxtWPla4R3Betr.Text) Then
 				HNumD = CDec(TxtWPla4R3Betr.Text)
 				TxtWPla4R3Betr.Text = FunNumDru72(HNumD)
 				HWPla4RueckSu3 = HNumD
@@ -118,7 +118,7 @@ Partial Friend Class H5PWPla4
 104:
 		Try
 			HFehlKz = True
-			If IsNumeric(TxtWPla4R4Betr.Text) = True Then
+			If IsNumeric(TxtWPla4R4Betr.Text) = True AndAlso FunDecOk(TxtWPla4R4Betr.Text) Then
 				HNumD = CDec(TxtWPla4R4Betr.Text)
 				TxtWPla4R4Betr.Text = FunNumDru72(HNumD)
 				HWPla4RueckSu4 = HNumD

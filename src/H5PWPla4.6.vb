@@ -17,7 +17,7 @@ Partial Friend Class H5PWPla4
         ' Leaving the field turns the entry into an amount. Text that IsNumeric rejects, including
         ' an empty box, is stored as 0. IsNumeric and CDec read the text by the current culture's
         ' number format.
-        If IsNumeric(TxtWPla4R1Betr.Text) Then
+        If IsNumeric(TxtWPla4R1Betr.Text) AndAlso FunDecOk(TxtWPla4R1Betr.Text) Then
             ' HNumD is a shared scratch value. It must be set and used within this one handler.
             HNumD = CDec(TxtWPla4R1Betr.Text)
         Else
@@ -32,7 +32,7 @@ Partial Friend Class H5PWPla4
 
     Private Sub TxtWPla4R2Betr_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles TxtWPla4R2Betr.Leave
         TxtWPla4R2Betr.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtWPla4R2Betr.Text) Then
+        If IsNumeric(TxtWPla4R2Betr.Text) AndAlso FunDecOk(TxtWPla4R2Betr.Text) Then
             HNumD = CDec(TxtWPla4R2Betr.Text)
         Else
             HNumD = 0
@@ -43,7 +43,7 @@ Partial Friend Class H5PWPla4
 
     Private Sub TxtWPla4R3Betr_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles TxtWPla4R3Betr.Leave
         TxtWPla4R3Betr.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtWPla4R3Betr.Text) Then
+        If IsNumeric(TxtWPla4R3Betr.Text) AndAlso FunDecOk(TxtWPla4R3Betr.Text) Then
             HNumD = CDec(TxtWPla4R3Betr.Text)
         Else
             HNumD = 0
@@ -54,7 +54,7 @@ Partial Friend Class H5PWPla4
 
     Private Sub TxtWPla4R4Betr_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles TxtWPla4R4Betr.Leave
         TxtWPla4R4Betr.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtWPla4R4Betr.Text) Then
+        If IsNumeric(TxtWPla4R4Betr.Text) AndAlso FunDecOk(TxtWPla4R4Betr.Text) Then
             HNumD = CDec(TxtWPla4R4Betr.Text)
         Else
             HNumD = 0

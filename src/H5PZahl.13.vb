@@ -298,7 +298,7 @@ Partial Friend Class H5PZahl
 23:     Try
             Hilf1 = 0
             For Each Feld As TextBox In {TxtZahlENK, TxtZahlERueck1, TxtZahlERueck2, TxtZahlERueck3, TxtZahlERueck4}
-                If IsNumeric(Feld.Text) = True Then
+                If IsNumeric(Feld.Text) = True AndAlso FunDecOk(Feld.Text) Then
                     Hilf1 = Hilf1 + CDec(Feld.Text)
                 End If
             Next
@@ -315,7 +315,7 @@ Partial Friend Class H5PZahl
     ' A non-numeric amount becomes 0 when the field is left, and the sums are formed again.
     Private Sub SubZahlBetrFeldVerlassen(Feld As TextBox)
         Feld.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(Feld.Text) Then HNumD = CDec(Feld.Text) Else HNumD = 0
+        If IsNumeric(Feld.Text) AndAlso FunDecOk(Feld.Text) Then HNumD = CDec(Feld.Text) Else HNumD = 0
         If Feld Is TxtZahlVStProz Then
             Feld.Text = FunNumDru22(HNumD)
         Else

@@ -11,13 +11,13 @@ Partial Class H5PZahl
         Try
             ' Empty or non-numeric rent fields count as zero, so the sum is always shown.
             Hilf1 = 0
-            If IsNumeric(TxtZahlMKMiete.Text) = True Then
+            If IsNumeric(TxtZahlMKMiete.Text) = True AndAlso FunDecOk(TxtZahlMKMiete.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtZahlMKMiete.Text)
             End If
-            If IsNumeric(TxtZahlMGSMiete.Text) = True Then
+            If IsNumeric(TxtZahlMGSMiete.Text) = True AndAlso FunDecOk(TxtZahlMGSMiete.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtZahlMGSMiete.Text)
             End If
-            If IsNumeric(TxtZahlMNK.Text) = True Then
+            If IsNumeric(TxtZahlMNK.Text) = True AndAlso FunDecOk(TxtZahlMNK.Text) Then
                 Hilf1 = Hilf1 + CDec(TxtZahlMNK.Text)
             End If
             HNumD = Hilf1

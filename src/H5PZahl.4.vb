@@ -12,8 +12,8 @@ Partial Friend Class H5PZahl
          'Beschreibung:  Zahl vom Brutto die VorSt herausrechen !!!
          '------------------------------------------------------------------------
          '
-         If Not IsNumeric(TxtZahlBetr.Text) Then Exit Sub
-         If Not IsNumeric(TxtZahlVStProz.Text) Then Exit Sub
+         If Not IsNumeric(TxtZahlBetr.Text) OrElse Not FunDecOk(TxtZahlBetr.Text) Then Exit Sub
+         If Not IsNumeric(TxtZahlVStProz.Text) OrElse Not FunDecOk(TxtZahlVStProz.Text) Then Exit Sub
 
          ' A zero in either field shows 0. A negative rate matches neither branch and leaves the
          ' tax field unchanged.

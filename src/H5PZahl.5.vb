@@ -145,7 +145,7 @@ Partial Friend Class H5PZahl
 				End If
 			End If
 80:
-			If IsNumeric(TxtZahlBetr.Text) Then
+			If IsNumeric(TxtZahlBetr.Text) AndAlso FunDecOk(TxtZahlBetr.Text) Then
                 HNumD = CDec(TxtZahlBetr.Text)
                 ' The amount is rewritten in display format. All later CDec calls read this
                 ' formatted text.
@@ -163,7 +163,7 @@ Partial Friend Class H5PZahl
                 MsgBox("Betrag zu groß !", MsgBoxStyle.Critical, HProgBez)
                 Exit Sub
             End If
-            If IsNumeric(TxtZahlVStBetr.Text) = False Then
+            If IsNumeric(TxtZahlVStBetr.Text) = False OrElse Not FunDecOk(TxtZahlVStBetr.Text) Then
                 MsgBox(LblZahlVStBetr.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
                 Exit Sub
             End If
@@ -205,54 +205,54 @@ Partial Friend Class H5PZahl
                 ' All split fields are checked for W, K and A, even those this mode does not
                 ' store. This keeps the CDec calls further down from failing on bad text.
                 ak = vbCrLf & " Eingabefeld prüfen !"
-                If IsNumeric(TxtZahlENK.Text) = False Then
+                If IsNumeric(TxtZahlENK.Text) = False OrElse Not FunDecOk(TxtZahlENK.Text) Then
                     MsgBox(LblZahlENK.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlERueck1.Text) = False Then
+                If IsNumeric(TxtZahlERueck1.Text) = False OrElse Not FunDecOk(TxtZahlERueck1.Text) Then
                     MsgBox(LblZahlERueck1.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlERueck2.Text) = False Then
+                If IsNumeric(TxtZahlERueck2.Text) = False OrElse Not FunDecOk(TxtZahlERueck2.Text) Then
                     MsgBox(LblZahlERueck2.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlERueck3.Text) = False Then
+                If IsNumeric(TxtZahlERueck3.Text) = False OrElse Not FunDecOk(TxtZahlERueck3.Text) Then
                     MsgBox(LblZahlERueck3.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlERueck4.Text) = False Then
+                If IsNumeric(TxtZahlERueck4.Text) = False OrElse Not FunDecOk(TxtZahlERueck4.Text) Then
                     MsgBox(LblZahlERueck4.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
 140:
-                If IsNumeric(TxtZahlMKMiete.Text) = False Then
+                If IsNumeric(TxtZahlMKMiete.Text) = False OrElse Not FunDecOk(TxtZahlMKMiete.Text) Then
                     MsgBox(LblZahlMKMiete.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlMGSMiete.Text) = False Then
+                If IsNumeric(TxtZahlMGSMiete.Text) = False OrElse Not FunDecOk(TxtZahlMGSMiete.Text) Then
                     MsgBox(LblZahlMGSMiete.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
 142:
-                If IsNumeric(TxtZahlMNK.Text) = False Then
+                If IsNumeric(TxtZahlMNK.Text) = False OrElse Not FunDecOk(TxtZahlMNK.Text) Then
                     MsgBox(LblZahlMNK.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlMMwStBetr.Text) = False Then
+                If IsNumeric(TxtZahlMMwStBetr.Text) = False OrElse Not FunDecOk(TxtZahlMMwStBetr.Text) Then
                     MsgBox(LblZahlMMwStBetr.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
 150:
-                If IsNumeric(TxtZahlArbeit2.Text) = False Then
+                If IsNumeric(TxtZahlArbeit2.Text) = False OrElse Not FunDecOk(TxtZahlArbeit2.Text) Then
                     MsgBox(LblZahlArbeit2.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlArbeit3.Text) = False Then
+                If IsNumeric(TxtZahlArbeit3.Text) = False OrElse Not FunDecOk(TxtZahlArbeit3.Text) Then
                     MsgBox(LblZahlArbeit3.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
-                If IsNumeric(TxtZahlArbeit4.Text) = False Then
+                If IsNumeric(TxtZahlArbeit4.Text) = False OrElse Not FunDecOk(TxtZahlArbeit4.Text) Then
                     MsgBox(LblZahlArbeit4.Text & ak, MsgBoxStyle.Information, HProgBez)
                     Exit Sub
                 End If
@@ -288,12 +288,12 @@ Partial Friend Class H5PZahl
 170:
 			' KESt-Betrag prüfen
 			If HZahlOW = "E" And HObjEM = "E" Then
-				If IsNumeric(TxtZahlKESt.Text) = False Then
+				If IsNumeric(TxtZahlKESt.Text) = False OrElse Not FunDecOk(TxtZahlKESt.Text) Then
 					MsgBox(LblZahlKESt.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
 					Exit Sub
 				End If
 180:
-				If IsNumeric(TxtZahlSoli.Text) = False Then
+				If IsNumeric(TxtZahlSoli.Text) = False OrElse Not FunDecOk(TxtZahlSoli.Text) Then
 					MsgBox(LblZahlSoli.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
 					Exit Sub
 				End If
@@ -324,15 +324,15 @@ Partial Friend Class H5PZahl
 			If HZahlOW = "O" Then
 				' Mode A checks these fields in the flat block above, so this check only covers
 				' mode O.
-				If IsNumeric(TxtZahlArbeit2.Text) = False Then
+				If IsNumeric(TxtZahlArbeit2.Text) = False OrElse Not FunDecOk(TxtZahlArbeit2.Text) Then
 					MsgBox(LblZahlArbeit2.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
 					Exit Sub
 				End If
-                If IsNumeric(TxtZahlArbeit3.Text) = False Then
+                If IsNumeric(TxtZahlArbeit3.Text) = False OrElse Not FunDecOk(TxtZahlArbeit3.Text) Then
                     MsgBox(LblZahlArbeit3.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
 					Exit Sub
 				End If
-                If IsNumeric(TxtZahlArbeit4.Text) = False Then
+                If IsNumeric(TxtZahlArbeit4.Text) = False OrElse Not FunDecOk(TxtZahlArbeit4.Text) Then
                     MsgBox(LblZahlArbeit4.Text & " prüfen !", MsgBoxStyle.Information, HProgBez)
 					Exit Sub
 				End If

@@ -303,7 +303,7 @@ Partial Friend Class H5PEht1
         TxtEht1Tab1ELNK.BackColor = Haus6Start.LblColorLeave.BackColor
         ' IsNumeric and the conversion to HNumD follow the current culture. Empty or non-numeric
         ' text becomes 0 and is shown formatted, not left blank.
-        If IsNumeric(TxtEht1Tab1ELNK.Text) Then
+        If IsNumeric(TxtEht1Tab1ELNK.Text) AndAlso FunDecOk(TxtEht1Tab1ELNK.Text) Then
             HNumD = TxtEht1Tab1ELNK.Text
         Else
             HNumD = 0
@@ -318,7 +318,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab1ELRueck1.Leave
 
         TxtEht1Tab1ELRueck1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1ELRueck1.Text) Then
+        If IsNumeric(TxtEht1Tab1ELRueck1.Text) AndAlso FunDecOk(TxtEht1Tab1ELRueck1.Text) Then
             HNumD = TxtEht1Tab1ELRueck1.Text
         Else
             HNumD = 0
@@ -332,7 +332,7 @@ Partial Friend Class H5PEht1
            Handles TxtEht1Tab1EVNK.Leave
 
         TxtEht1Tab1EVNK.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1EVNK.Text) Then
+        If IsNumeric(TxtEht1Tab1EVNK.Text) AndAlso FunDecOk(TxtEht1Tab1EVNK.Text) Then
             HNumD = TxtEht1Tab1EVNK.Text
         Else
             HNumD = 0
@@ -347,7 +347,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab1MahnGeb.Leave
 
         TxtEht1Tab1MahnGeb.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MahnGeb.Text) Then
+        If IsNumeric(TxtEht1Tab1MahnGeb.Text) AndAlso FunDecOk(TxtEht1Tab1MahnGeb.Text) Then
             HNumD = TxtEht1Tab1MahnGeb.Text
         Else
             HNumD = 0
@@ -360,7 +360,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab1MLNK.Leave
 
         TxtEht1Tab1MLNK.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MLNK.Text) Then
+        If IsNumeric(TxtEht1Tab1MLNK.Text) AndAlso FunDecOk(TxtEht1Tab1MLNK.Text) Then
             HNumD = TxtEht1Tab1MLNK.Text
         Else
             HNumD = 0
@@ -373,7 +373,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab1MUmlAusf.Leave
 
         TxtEht1Tab1MUmlAusf.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MUmlAusf.Text) Then
+        If IsNumeric(TxtEht1Tab1MUmlAusf.Text) AndAlso FunDecOk(TxtEht1Tab1MUmlAusf.Text) Then
             HNumD = TxtEht1Tab1MUmlAusf.Text
         Else
             HNumD = 0
@@ -386,7 +386,7 @@ Partial Friend Class H5PEht1
            Handles TxtEht1Tab1MVKGSMiete.Leave
 
         TxtEht1Tab1MVKGSMiete.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MVKGSMiete.Text) Then
+        If IsNumeric(TxtEht1Tab1MVKGSMiete.Text) AndAlso FunDecOk(TxtEht1Tab1MVKGSMiete.Text) Then
             HNumD = TxtEht1Tab1MVKGSMiete.Text
         Else
             HNumD = 0
@@ -399,7 +399,7 @@ Partial Friend Class H5PEht1
            Handles TxtEht1Tab1MVNK.Leave
 
         TxtEht1Tab1MVNK.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab1MVNK.Text) Then
+        If IsNumeric(TxtEht1Tab1MVNK.Text) AndAlso FunDecOk(TxtEht1Tab1MVNK.Text) Then
             HNumD = TxtEht1Tab1MVNK.Text
         Else
             HNumD = 0
@@ -411,7 +411,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2EhtAnz.Leave
 
         TxtEht1Tab2EhtAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2EhtAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2EhtAnz.Text) AndAlso FunDecOk(TxtEht1Tab2EhtAnz.Text) Then
             ' HNumD is a shared variable reused by every leave handler. It is only valid between
             ' the assignment and the formatting call.
             HNumD = TxtEht1Tab2EhtAnz.Text
@@ -426,7 +426,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2GA1.Leave
 
         TxtEht1Tab2GA1.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GA1.Text) Then
+        If IsNumeric(TxtEht1Tab2GA1.Text) AndAlso FunDecOk(TxtEht1Tab2GA1.Text) Then
             HNumD = TxtEht1Tab2GA1.Text
         Else
             HNumD = 0
@@ -439,7 +439,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2GA2.Leave
 
         TxtEht1Tab2GA2.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GA2.Text) Then
+        If IsNumeric(TxtEht1Tab2GA2.Text) AndAlso FunDecOk(TxtEht1Tab2GA2.Text) Then
             HNumD = TxtEht1Tab2GA2.Text
         Else
             HNumD = 0
@@ -452,7 +452,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2GA3.Leave
 
         TxtEht1Tab2GA3.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GA3.Text) Then
+        If IsNumeric(TxtEht1Tab2GA3.Text) AndAlso FunDecOk(TxtEht1Tab2GA3.Text) Then
             HNumD = TxtEht1Tab2GA3.Text
         Else
             HNumD = 0
@@ -465,7 +465,7 @@ Partial Friend Class H5PEht1
           Handles TxtEht1Tab2GA4.Leave
 
         TxtEht1Tab2GA4.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GA4.Text) Then
+        If IsNumeric(TxtEht1Tab2GA4.Text) AndAlso FunDecOk(TxtEht1Tab2GA4.Text) Then
             HNumD = TxtEht1Tab2GA4.Text
         Else
             HNumD = 0
@@ -478,7 +478,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2GA5.Leave
 
         TxtEht1Tab2GA5.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GA5.Text) Then
+        If IsNumeric(TxtEht1Tab2GA5.Text) AndAlso FunDecOk(TxtEht1Tab2GA5.Text) Then
             HNumD = TxtEht1Tab2GA5.Text
         Else
             HNumD = 0
@@ -490,7 +490,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2GarAnz.Leave
 
         TxtEht1Tab2GarAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2GarAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2GarAnz.Text) AndAlso FunDecOk(TxtEht1Tab2GarAnz.Text) Then
             HNumD = TxtEht1Tab2GarAnz.Text
         Else
             HNumD = 0
@@ -503,7 +503,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab2NFl.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab2NFl.Text) Then
+        If IsNumeric(TxtEht1Tab2NFl.Text) AndAlso FunDecOk(TxtEht1Tab2NFl.Text) Then
             HNumD = TxtEht1Tab2NFl.Text
         Else
             HNumD = 0
@@ -515,7 +515,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab2Proz1.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab2Proz1.Text) Then
+        If IsNumeric(TxtEht1Tab2Proz1.Text) AndAlso FunDecOk(TxtEht1Tab2Proz1.Text) Then
             HNumD = TxtEht1Tab2Proz1.Text
         Else
             HNumD = 0
@@ -527,7 +527,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab2Proz2.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab2Proz2.Text) Then
+        If IsNumeric(TxtEht1Tab2Proz2.Text) AndAlso FunDecOk(TxtEht1Tab2Proz2.Text) Then
             HNumD = TxtEht1Tab2Proz2.Text
         Else
             HNumD = 0
@@ -540,7 +540,7 @@ Partial Friend Class H5PEht1
 
         TxtEht1Tab2QM.BackColor = Haus6Start.LblColorLeave.BackColor
 
-        If IsNumeric(TxtEht1Tab2QM.Text) Then
+        If IsNumeric(TxtEht1Tab2QM.Text) AndAlso FunDecOk(TxtEht1Tab2QM.Text) Then
             HNumD = TxtEht1Tab2QM.Text
         Else
             HNumD = 0
@@ -552,7 +552,7 @@ Partial Friend Class H5PEht1
             Handles TxtEht1Tab2StpAnz.Leave
 
         TxtEht1Tab2StpAnz.BackColor = Haus6Start.LblColorLeave.BackColor
-        If IsNumeric(TxtEht1Tab2StpAnz.Text) Then
+        If IsNumeric(TxtEht1Tab2StpAnz.Text) AndAlso FunDecOk(TxtEht1Tab2StpAnz.Text) Then
             HNumD = TxtEht1Tab2StpAnz.Text
         Else
             HNumD = 0

@@ -67,6 +67,9 @@ Public Class H5PZahlTests
                 z.TxtZahlBetr.Text = "0"
                 z.ButtonZahlSp.PerformClick()
                 Assert.Contains(Messages, Function(m) m.EndsWith(" = Null ?"))
+                z.TxtZahlBetr.Text = "1E30"                            ' numeric, but beyond Decimal
+                z.TxtZahlBetr.Focus() : z.TxtZahlText1.Focus()
+                Assert.Equal("0,00", Trim(z.TxtZahlBetr.Text))
                 Assert.Empty(Buchungen(1, "ZAL61"))
                 Assert.False(z.LblZahlSpEnde.Visible)
             End Sub)
