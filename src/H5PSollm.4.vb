@@ -37,6 +37,7 @@ Partial Friend Class H5PSollm
 
         SFont1Big = New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
         SFont2Small = New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+        Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4), StiftD5 As New Pen(Color.Black, 0.5)
 
         ' Kopfdaten rechts oben
 
@@ -64,7 +65,7 @@ Partial Friend Class H5PSollm
         e.Graphics.DrawString(HTagesDatumTTMMJJJJ, SFont2Small, Brushes.Black, XPos, YPos)
         HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, SFont1Big, 0, StringFormat.GenericTypographic).Width
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+        e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
         XPos = XPosDatumSeite
         ' The page counter keeps counting across PrintPage calls within one job.
         SZ = SZ + 1
@@ -73,7 +74,7 @@ Partial Friend Class H5PSollm
         ' Spaltenüberschriften
         XPos = HSysDruRandLinks
         YPos = YPos + 2 * HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 1
 
         XPos = HSysDruRandLinks
@@ -92,13 +93,14 @@ Partial Friend Class H5PSollm
                 SF = New StringFormat With {.Alignment = StringAlignment.Near}
                 e.Graphics.DrawString(HText1, SFont2Small, Brushes.Black, XPos, YPos, SF)
             End If
+            SF.Dispose()
             XPos = XPos + HDruFeldWeite
         Next Z1
 
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         YPos = YPos + 1
         ' Step back one line, because the row loop adds a line height before each row. This puts
         ' the first row directly under the heading rule.
@@ -113,6 +115,7 @@ Partial Friend Class H5PSollm
                 ' Remember the row that did not fit, so the next PrintPage call starts with it.
                 ' The row is printed on the next page, not lost.
                 HDruZ2 = HDruZ1
+                SFont1Big.Dispose() : SFont2Small.Dispose() : StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
                 Exit Sub
             End If
 
@@ -122,7 +125,7 @@ Partial Friend Class H5PSollm
             If LVItemAnzeige.BackColor = Color.LightGray Then
                 ' Areal
                 XPos = HSysDruRandLinks
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                 YPos = YPos + 0.5
             End If
 
@@ -140,6 +143,7 @@ Partial Friend Class H5PSollm
                     SF = New StringFormat With {.Alignment = StringAlignment.Near}
                     e.Graphics.DrawString(HText1, SFont2Small, Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             Next Z1
 
@@ -147,9 +151,10 @@ Partial Friend Class H5PSollm
 
         XPos = HSysDruRandLinks
         YPos = YPos + HDruZeilenhoehe
-        e.Graphics.DrawLine(New Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+        e.Graphics.DrawLine(StiftD5, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
         ' Reset the start row so that the next print job begins with the first posting again.
         HDruZ2 = 0
+        SFont1Big.Dispose() : SFont2Small.Dispose() : StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
         Exit Sub
 
 FehlerZeile:
