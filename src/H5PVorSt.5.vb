@@ -65,6 +65,7 @@ Partial Friend Class H5PVorSt
 		Dim OSKfont As System.Drawing.Font
 		OSKfontDR = New System.Drawing.Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
 		OSKfont = New System.Drawing.Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+		Dim StiftD3 As New Pen(Color.Black, 0.3f), StiftD4 As New Pen(Color.Black, 0.4f), StiftD5 As New Pen(Color.Black, 0.5f)
 		'OPos 1.01(Anwender)
 		e.Graphics.DrawString(HAnwName1, OSKfont, Brushes.Black, XPos, YPos)
 		e.Graphics.DrawString(HAnwPLZ & " " & HAnwOrt, OSKfont, Brushes.Black, 110, YPos)
@@ -92,7 +93,7 @@ Partial Friend Class H5PVorSt
 		
 		HDruStriWeite = (e.Graphics.MeasureString(HTextUeb1, OSKfontDR, 0, StringFormat.GenericTypographic).Width)
 		YPos = YPos + HDruZeilenhoehe
-		e.Graphics.DrawLine(New Pen(Color.Black, 0.4f), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+		e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 		
 		XPos = XPosDatumSeite
 		SZ = SZ + 1
@@ -104,7 +105,7 @@ Partial Friend Class H5PVorSt
 		
 		XPos = HSysDruRandLinks
 		YPos = YPos + HDruZeilenhoehe
-		e.Graphics.DrawLine(New Pen(Color.Black, 0.3f), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+		e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 		YPos = YPos + 1
 		
 		XPos = HSysDruRandLinks
@@ -123,12 +124,13 @@ Partial Friend Class H5PVorSt
 				SF.Alignment = StringAlignment.Near
 				e.Graphics.DrawString(HText1, OSKfont, Brushes.Black, XPos, YPos, SF)
 			End If
+			SF.Dispose()
 			XPos = XPos + HDruFeldWeite
 		Next 
 		
 30: 	XPos = HSysDruRandLinks
 		YPos = YPos + HDruZeilenhoehe
-		e.Graphics.DrawLine(New Pen(Color.Black, 0.3f), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+		e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 		
 		' The row loop adds one line height before each row, so step back one first. The extra 0.5
 		' mm keeps the text off the rule.
@@ -143,6 +145,7 @@ Partial Friend Class H5PVorSt
 			If YPos > HDruBlattHoeheGes + 8 Then
 				e.HasMorePages = True
 				HDruZ2 = HDruZ1
+				OSKfontDR.Dispose() : OSKfont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
 				Exit Sub
 			End If
 120: 		XPos = HSysDruRandLinks
@@ -150,7 +153,7 @@ Partial Friend Class H5PVorSt
 			' A WhiteSmoke row gets a rule above it and is moved 0.5 mm lower.
 			If LVItemAnzeige.BackColor = System.Drawing.Color.WhiteSmoke Then
 				XPos = HSysDruRandLinks
-				e.Graphics.DrawLine(New Pen(Color.Black, 0.3f), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+				e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 				YPos = YPos + 0.5
 			End If
 130: 		For Z1 = 1 To ListViewAnzeige.Columns.Count - 1
@@ -168,15 +171,17 @@ Partial Friend Class H5PVorSt
 					SF.Alignment = StringAlignment.Near
 					e.Graphics.DrawString(HText1, OSKfont, Brushes.Black, XPos, YPos, SF)
 				End If
+				SF.Dispose()
 				XPos = XPos + HDruFeldWeite
 			Next 
 		Next 
 		XPos = HSysDruRandLinks
 		YPos = YPos + HDruZeilenhoehe
-		e.Graphics.DrawLine(New Pen(Color.Black, 0.5f), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+		e.Graphics.DrawLine(StiftD5, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 		
 		' After the last page, the next job starts again at the first row.
 		HDruZ2 = 0
+		OSKfontDR.Dispose() : OSKfont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
 		Exit Sub
 		
 ErrorHandler: 
