@@ -95,6 +95,7 @@ Partial Friend Class H5PTermigO
             ' changes the printout.
             H5Liegtbold = New System.Drawing.Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
             H5LiegtStandard = New System.Drawing.Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
             ' XPos and YPos are not set in this method before this point, so their start values
             ' must already hold in H5PKonst.
             e.Graphics.DrawString(H5PKonst.HAnwName1, H5LiegtStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)   'Schreiben H_AnwName
@@ -122,7 +123,7 @@ Partial Friend Class H5PTermigO
             ' matches the title width without padding.
             H5PKonst.HDruStriWeite = e.Graphics.MeasureString(H5PKonst.HTextUeb1, H5Liegtbold, 0, StringFormat.GenericTypographic).Width    'Breite der Überschrift
             H5PKonst.YPos = H5PKonst.YPos + H5PKonst.HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)  'Untere Linie zur Kasten schließen.
+            e.Graphics.DrawLine(StiftD4, H5PKonst.XPos1, H5PKonst.YPos, H5PKonst.XPos1 + H5PKonst.HDruStriWeite, H5PKonst.YPos)  'Untere Linie zur Kasten schließen.
             H5PKonst.XPos = H5PKonst.XPosDatumSeite                                               'Seitenzahl ganz rechts drucken
             ' SZ is only reset in BeginPrint, so it counts the pages of one job.
             H5PKonst.SZ = H5PKonst.SZ + 1
@@ -130,7 +131,7 @@ Partial Friend Class H5PTermigO
 
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks                                             'Startpunkte zum Kasten zeichnen setzen
             H5PKonst.YPos = H5PKonst.YPos + (H5PKonst.HDruZeilenhoehe * 2)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)    'Untere Linie zu Textbox schließen.
+            e.Graphics.DrawLine(StiftD3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)    'Untere Linie zu Textbox schließen.
             H5PKonst.YPos = H5PKonst.YPos + 0.5                                                   'Texthöhe 0,5 mm dazu zählen, dann so wie in der Textbox
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks                                             'Startpunkte zum Kasten zeichnen setzen
             'Beschriftung drucken
@@ -152,6 +153,7 @@ Partial Friend Class H5PTermigO
                     H5PKonst.SF = New StringFormat() With {.Alignment = StringAlignment.Near}
                     e.Graphics.DrawString(H5PKonst.HText1, H5LiegtStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                 End If
+                H5PKonst.SF.Dispose()
                 H5PKonst.XPos = H5PKonst.XPos + H5PKonst.HDruFeldWeite             'Aktuallisieren aktuelle Zeile
                 ' The 1 mm gap after each field adds 5 mm beyond the column shares across the five
                 ' fields.
@@ -159,7 +161,7 @@ Partial Friend Class H5PTermigO
             Next
             H5PKonst.XPos = H5PKonst.HSysDruRandLinks                                             'Startpunkte zum Kasten zeichnen setzen
             H5PKonst.YPos = H5PKonst.YPos + (H5PKonst.HDruZeilenhoehe)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)    'Untere Linie zu Textbox schließen.
+            e.Graphics.DrawLine(StiftD3, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.XPos + H5PKonst.HDruBlattWeiteGes, H5PKonst.YPos)    'Untere Linie zu Textbox schließen.
             'Hier Wert abziehen, damit vernünftiges Cursorergebnis erzielt wird.
             H5PKonst.YPos = H5PKonst.YPos - (H5PKonst.HDruZeilenhoehe)
             H5PKonst.YPos = H5PKonst.YPos + 0.5                                                   'Texthöhe 0,5 mm dazu zählen, dann so wie in der Textbox
@@ -177,6 +179,7 @@ Partial Friend Class H5PTermigO
                     H5PKonst.HDruZ2 = H5PKonst.HDruZ1
                     ' After the last row the loop ends with HasMorePages still False, which ends
                     ' the job.
+                    H5Liegtbold.Dispose() : H5LiegtStandard.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Return
                 End If
                 LVItemAnzeige = ListViewAnzeige.Items.Item(H5PKonst.HDruZ1)                    'Jede untergeordnete Zeilenobjekt halten
@@ -202,10 +205,12 @@ Partial Friend Class H5PTermigO
                         H5PKonst.SF = New StringFormat() With {.Alignment = StringAlignment.Near}
                         e.Graphics.DrawString(H5PKonst.HText1, H5LiegtStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos, H5PKonst.SF)
                     End If
+                    H5PKonst.SF.Dispose()
                     H5PKonst.XPos = H5PKonst.XPos + H5PKonst.HDruFeldWeite             'Aktuallisieren aktuelle Zeile
                     H5PKonst.XPos = H5PKonst.XPos + 1                                  'Abstand zwischen Spalten einhalten
                 Next
             Next
+            H5Liegtbold.Dispose() : H5LiegtStandard.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
 
         Catch exc As Exception
             ' Err.Erl gives the last numbered label passed (500, 510 or 530), which shows the
