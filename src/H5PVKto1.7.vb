@@ -9,6 +9,7 @@ Partial Friend Class H5PVKto1
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim Fo1Bol, Fo1Std As Font
+        Dim StiftD3 As New System.Drawing.Pen(Color.Black, 0.3), StiftD4 As New System.Drawing.Pen(Color.Black, 0.4), StiftD5 As New System.Drawing.Pen(Color.Black, 0.5)
 
 10:
         Try
@@ -36,12 +37,12 @@ Partial Friend Class H5PVKto1
             e.Graphics.DrawString(HTextUeb1, Fo1Bol, Brushes.Black, XPos, YPos)
             XPos = XPosDatumSeite : e.Graphics.DrawString(HTagesDatumTTMMJJJJ, Fo1Std, Brushes.Black, XPos, YPos)
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, Fo1Bol, 0, StringFormat.GenericTypographic).Width
-            YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
             XPos = XPosDatumSeite : SZ += 1 : e.Graphics.DrawString("Seite " & SZ, Fo1Std, Brushes.Black, XPos, YPos)
 
 40:         XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe * 2
             e.Graphics.DrawString("Haus Nr. " & H6ObjNr & Space(1) & HObjPLZ & Space(1) & Trim(HObjOrt) & Space(1) & Trim(HObjStr), Fo1Std, Brushes.Black, XPos, YPos)
-            YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 0.5
+            YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 0.5
 
             ' Spalte 0 (Markierung) und die Sortierhilfsspalten mit Breite 0 werden nicht gedruckt
 50:         For Z1 = 1 To ListViewVKtoNr.Columns.Count - 1
@@ -49,7 +50,7 @@ Partial Friend Class H5PVKto1
                 If HDruFeldWeite = 0 Then Continue For
                 SubVKto1DruFeld(e, ListViewVKtoNr.Columns(Z1).Text, ListViewVKtoNr.Columns(Z1).TextAlign, Fo1Std)
             Next
-            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos -= HDruZeilenhoehe : YPos += 0.5
             ' HDruZ2 ist die erste noch nicht gedruckte Zeile; BeginPrint setzt sie für jeden Druck auf 0
 60:         For HDruZ1 = HDruZ2 To ListViewVKtoNr.Items.Count - 1
@@ -62,13 +63,17 @@ Partial Friend Class H5PVKto1
                     SubVKto1DruFeld(e, LVItemVKtoNr.SubItems(Z1).Text, ListViewVKtoNr.Columns(Z1).TextAlign, Fo1Std)
                 Next
             Next
-70:         XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New System.Drawing.Pen(Color.Black, 0.5), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+70:         XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD5, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             HDruZ2 = 0
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".PrintDocument1.PrintPage !" & vbNewLine & "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
             FileClose()
             End
+        Finally
+            If Fo1Bol IsNot Nothing Then Fo1Bol.Dispose()
+            If Fo1Std IsNot Nothing Then Fo1Std.Dispose()
+            StiftD3.Dispose() : StiftD4.Dispose() : StiftD5.Dispose()
         End Try
     End Sub
 
@@ -82,6 +87,7 @@ Partial Friend Class H5PVKto1
             SF.Alignment = StringAlignment.Near
             e.Graphics.DrawString(HFeldText, Fo1Std, Brushes.Black, XPos, YPos, SF)
         End If
+        SF.Dispose()
         XPos += HDruFeldWeite
     End Sub
 
