@@ -193,24 +193,26 @@ Partial Friend Class H5PSaldoaO
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
-10:         Dim MFont As New Font("Arial", 9)
+10:         Dim MFont As New Font("Arial", 9), MFontUeb As New Font("Arial", 11, FontStyle.Bold)
             Dim MZeilenhoehe As Single = MFont.GetHeight(e.Graphics) + 2
             Dim YPos As Single = e.MarginBounds.Top
             Dim MBreite As Single = e.MarginBounds.Width / 6
-            e.Graphics.DrawString(LblSaldoaOUeb1.Text & "   " & HTagesDatumTTMMJJJJ, New Font("Arial", 11, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, YPos)
+            e.Graphics.DrawString(LblSaldoaOUeb1.Text & "   " & HTagesDatumTTMMJJJJ, MFontUeb, Brushes.Black, e.MarginBounds.Left, YPos)
             YPos += MZeilenhoehe * 2
 20:         For HDruZ1 = -1 To ListViewAnzeige.Items.Count - 1
                 If HDruZ1 >= 0 And HDruZ1 < HDruZeileSaldoaO Then Continue For
-                If YPos > e.MarginBounds.Bottom Then e.HasMorePages = True : HDruZeileSaldoaO = HDruZ1 : Exit Sub
+                If YPos > e.MarginBounds.Bottom Then e.HasMorePages = True : HDruZeileSaldoaO = HDruZ1 : MFont.Dispose() : MFontUeb.Dispose() : Exit Sub
                 For Z1 = 1 To 6
                     HText1 = If(HDruZ1 < 0, ListViewAnzeige.Columns(Z1).Text, ListViewAnzeige.Items(HDruZ1).SubItems(Z1).Text)
                     Dim SF As New StringFormat With {.Alignment = If(ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right, StringAlignment.Far, StringAlignment.Near)}
                     Dim MX As Single = e.MarginBounds.Left + (Z1 - 1) * MBreite + If(SF.Alignment = StringAlignment.Far, MBreite, 0)
                     e.Graphics.DrawString(HText1, MFont, Brushes.Black, MX, YPos, SF)
+                    SF.Dispose()
                 Next
                 YPos += MZeilenhoehe
             Next
             e.HasMorePages = False
+            MFont.Dispose() : MFontUeb.Dispose()
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".PrintDocument1_PrintPage !" & vbNewLine & "Fehlerzeile = " & Err.Erl
             SubFehlermeldung() : FileClose() : End
