@@ -24,6 +24,7 @@ Partial Friend Class H5PWPla3
 
             Dim Fontcell_Bold As New System.Drawing.Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
             Dim Fontcell As New System.Drawing.Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
 
             e.Graphics.DrawString(HAnwName1, Fontcell, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HAnwPLZ & " " & HAnwOrt, Fontcell, Brushes.Black, 110, YPos)
@@ -54,7 +55,7 @@ Partial Friend Class H5PWPla3
             'Überschrift unterstreichen
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, Fontcell_Bold, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
             XPos = XPosDatumSeite
             ' SZ only ever counts up here, so the page number continues across pages of one job.
             SZ = SZ + 1
@@ -67,7 +68,7 @@ Partial Friend Class H5PWPla3
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             YPos = YPos + 1
             ' HTextUeb1 is rebuilt for each selected account, so only the last selected item is
@@ -82,7 +83,7 @@ Partial Friend Class H5PWPla3
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             YPos = YPos + 1
             'Zeile Su 
@@ -92,7 +93,7 @@ Partial Friend Class H5PWPla3
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             YPos = YPos + 1
             'ListViewEhtNr
@@ -128,12 +129,13 @@ Partial Friend Class H5PWPla3
 
                     e.Graphics.DrawString(HText1, Fontcell, Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = XPos + HDruFeldWeite
             Next Z1
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             ' The row loop adds one line height before each row, so the position is first moved
             ' back one line. The first row then sits just below the header rule.
@@ -150,6 +152,7 @@ Partial Friend Class H5PWPla3
                     e.HasMorePages = True
 
                     HDruZ2 = HDruZ1 'Blattende erreicht
+                    Fontcell_Bold.Dispose() : Fontcell.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Exit Sub
                 End If
 
@@ -162,7 +165,7 @@ Partial Friend Class H5PWPla3
                 If LVItemEhtNr.BackColor = Color.WhiteSmoke Then
 
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
 330:
@@ -191,6 +194,7 @@ Partial Friend Class H5PWPla3
                         e.Graphics.DrawString(HText1, Fontcell, Brushes.Black, XPos, YPos, SF)
 
                     End If
+                    SF.Dispose()
 
                     XPos = XPos + HDruFeldWeite
 357:
@@ -202,10 +206,11 @@ Partial Friend Class H5PWPla3
             ' print job starts again at row 0.
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             'Seitenzähler für mehr als 1 Seite zurückstellen für neue Pflichtfeldausdrucke
             HDruZ2 = 0
+            Fontcell_Bold.Dispose() : Fontcell.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
         Catch ex As Exception
             ' Err.Erl gives the last numeric line label passed (100, 150, 320, ...), which narrows
             ' down where the error happened. End then terminates the whole application.
