@@ -227,6 +227,7 @@ Partial Friend Class H5PWPla5
             Dim screenFontStandard As New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name,
                            Haus6Start.LblDruSchriftFontStandard.Font.Size,
                            Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3F), StiftD4 As New Pen(Color.Black, 0.4F)
 
             e.Graphics.DrawString(HAnwName1, screenFontStandard, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HAnwPLZ + " " + HAnwOrt, screenFontStandard, Brushes.Black, 110, YPos)
@@ -291,7 +292,7 @@ Partial Friend Class H5PWPla5
             ' glyphs without the default padding.
             HDruStriWeite = e.Graphics.MeasureString(HTextUebOben, screenFontBold, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4F), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
 
             XPos = XPosDatumSeite
@@ -301,7 +302,7 @@ Partial Friend Class H5PWPla5
             YPos = YPos + 2
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
             '##########################################################################################################
@@ -334,13 +335,14 @@ Partial Friend Class H5PWPla5
                     }
                     e.Graphics.DrawString(HText1, screenFontStandard, Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
 
                 XPos = XPos + HDruFeldWeite
             Next
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
 
             ' The row loop adds one row height before each row, so YPos is pulled back one row
@@ -359,6 +361,7 @@ Partial Friend Class H5PWPla5
                 If YPos > HDruBlattHoeheGes Then
                     e.HasMorePages = True
                     HDruZ2 = HDruZ1
+                    screenFontBold.Dispose() : screenFontStandard.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Exit Sub
                 End If
 
@@ -370,7 +373,7 @@ Partial Friend Class H5PWPla5
                 ' below.
                 If LVItemWPla.BackColor = Color.WhiteSmoke Or LVItemWPla.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5
                 End If
 230:
@@ -398,6 +401,7 @@ Partial Friend Class H5PWPla5
                     }
                         e.Graphics.DrawString(HText1, screenFontStandard, Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
 255:
                     XPos = XPos + HDruFeldWeite
 257:
@@ -409,7 +413,7 @@ WeiterWPla:
                 If LVItemWPla.BackColor = Color.Gainsboro Then
                     XPos = HSysDruRandLinks
                     YPos = YPos + HDruZeilenhoehe
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3F), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos - HDruZeilenhoehe
                     YPos = YPos + 0.5
                 End If
@@ -431,6 +435,7 @@ WeiterWPla:
                 YPos = YPos + HDruZeilenhoehe
                 e.Graphics.DrawString(TxtWPla5Z4.Text, screenFontStandard, Brushes.Black, XPos, YPos)
             End If
+            screenFontBold.Dispose() : screenFontStandard.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
 
 
         Catch ex As Exception

@@ -26,6 +26,7 @@ Partial Class H5PWPla5
             Dim drawFont As New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
 
             Dim StandardFont As New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
 
             e.Graphics.DrawString(HAnwName1, StandardFont, Brushes.Black, XPos, YPos) : e.Graphics.DrawString(HAnwPLZ & " " & HAnwOrt, StandardFont, Brushes.Black, 110, YPos) : YPos += HDruZeilenhoehe
 
@@ -55,7 +56,7 @@ Partial Class H5PWPla5
 
             YPos += HDruZeilenhoehe
 
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
             ' SZ is incremented on every PrintPage call, so page numbers continue from whatever
             ' value SZ holds when printing starts.
@@ -63,11 +64,11 @@ Partial Class H5PWPla5
 
             XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe * 2 : e.Graphics.DrawString("Haus Nr. " & H6ObjNr & Space(1) & HObjPLZ & Space(1) & Trim(HObjOrt) & Space(1) & Trim(HObjStr), StandardFont, Brushes.Black, XPos, YPos)
 
-            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
+            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 1
 
             XPos = HSysDruRandLinks : e.Graphics.DrawString(HWPlaLblOben1, StandardFont, Brushes.Black, XPos, YPos)
 
-            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
             YPos += 1 : HDruLVWeite = Nothing
 
@@ -100,6 +101,7 @@ Partial Class H5PWPla5
                     SF = New StringFormat With {.Alignment = StringAlignment.Near} : e.Graphics.DrawString(HText1, StandardFont, Brushes.Black, XPos, YPos, SF)
 
                 End If
+                SF.Dispose()
 
                 XPos = XPos + HDruFeldWeite
 
@@ -107,7 +109,7 @@ Partial Class H5PWPla5
 
             ' The line is drawn one row lower and YPos is then moved back. YPos is net unchanged,
             ' because the row loop adds the row height before each row.
-            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos -= HDruZeilenhoehe
+            XPos = HSysDruRandLinks : YPos += HDruZeilenhoehe : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos -= HDruZeilenhoehe
 
             YPos += 0.5
 
@@ -125,6 +127,7 @@ Partial Class H5PWPla5
 
                     HDruZ2 = HDruZ1
 
+                    drawFont.Dispose() : StandardFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Exit Sub
 
                 End If
@@ -138,7 +141,7 @@ Partial Class H5PWPla5
                 ' get one below.
                 If LVItemZus.BackColor = Color.WhiteSmoke Or LVItemZus.BackColor = Color.Gainsboro Then
 
-                    XPos = HSysDruRandLinks : e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 0.5
+                    XPos = HSysDruRandLinks : e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos) : YPos += 0.5
 
                 End If
 
@@ -162,6 +165,7 @@ Partial Class H5PWPla5
                         e.Graphics.DrawString(HText1, StandardFont, Brushes.Black, XPos, YPos, SF)
 
                     End If
+                    SF.Dispose()
 
                     XPos = XPos + HDruFeldWeite
 
@@ -177,7 +181,7 @@ Partial Class H5PWPla5
 
                     YPos += HDruZeilenhoehe
 
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
 
                     YPos -= HDruZeilenhoehe
 
@@ -187,6 +191,7 @@ Partial Class H5PWPla5
 
 358:
             Next
+            drawFont.Dispose() : StandardFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
 
         Catch ex As Exception
 
