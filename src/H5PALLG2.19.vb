@@ -29,6 +29,7 @@ Partial Module H5PALLG2
             Next Z1
             BoldFont = New Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
             NormalFont = New Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
 
             e.Graphics.DrawString(HAnwName1, NormalFont, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HAnwPLZ + " " + HAnwOrt, NormalFont, Brushes.Black, 110, YPos)
@@ -60,7 +61,7 @@ Partial Module H5PALLG2
             e.Graphics.DrawString(HTagesDatumTTMMJJJJ, NormalFont, Brushes.Black, XPos, YPos)
             HDruStriWeite = e.Graphics.MeasureString(HTextUeb1, BoldFont, 0, StringFormat.GenericTypographic).Width
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), XPos1, YPos, XPos1 + HDruStriWeite, YPos)
+            e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
 
             XPos = XPosDatumSeite
             SZ = SZ + 1
@@ -72,7 +73,7 @@ Partial Module H5PALLG2
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 1
 
 20:
@@ -94,6 +95,7 @@ Partial Module H5PALLG2
                     SF = New StringFormat : SF.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(HText1, NormalFont, Brushes.Black, XPos, YPos, SF)
                 End If
+                SF.Dispose()
                 XPos = CSng(XPos + HDruFeldWeite)
             Next Z1
 
@@ -102,7 +104,7 @@ Partial Module H5PALLG2
             XPos = HSysDruRandLinks
 
             YPos = CSng(YPos + HDruZeilenhoehe)
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)  'z.T.
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)  'z.T.
             ' The rule sits under the header text without moving the row position, because the row
             ' loop adds one row height before each row.
             YPos = YPos - HDruZeilenhoehe
@@ -118,6 +120,7 @@ Partial Module H5PALLG2
                 If (YPos > HDruBlattHoeheGes) Then
                     e.HasMorePages = WeitereSeiten
                     HDruZ2 = HDruZ1
+                    BoldFont.Dispose() : NormalFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Return
                 End If
 60:
@@ -127,7 +130,7 @@ Partial Module H5PALLG2
                 ' Rows with a WhiteSmoke background get a rule drawn above them.
                 If LVItem.BackColor = Color.WhiteSmoke Then
                     XPos = HSysDruRandLinks
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+                    e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
                     YPos = YPos + 0.5 'besserer Textabstand von der obigen Linie
                 End If
 
@@ -151,13 +154,15 @@ Partial Module H5PALLG2
                         SF = New StringFormat : SF.Alignment = StringAlignment.Near
                         e.Graphics.DrawString(HText1, NormalFont, Brushes.Black, XPos, YPos, SF)
                     End If
+                    SF.Dispose()
                     XPos = XPos + HDruFeldWeite
                 Next Z1
             Next HDruZ1
 
             XPos = HSysDruRandLinks
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
+            BoldFont.Dispose() : NormalFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
 
         Catch ex As Exception
             ' Err.Erl gives the last numeric label passed, so the message names the step that failed.
