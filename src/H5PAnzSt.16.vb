@@ -223,6 +223,7 @@ Partial Friend Class H5PAnzSt
             Next
             HDruFontBold = New System.Drawing.Font(Haus6Start.LblDruSchriftFontBold.Font.Name, Haus6Start.LblDruSchriftFontBold.Font.Size, Haus6Start.LblDruSchriftFontBold.Font.Style)
             HDruFont = New System.Drawing.Font(Haus6Start.LblDruSchriftFontStandard.Font.Name, Haus6Start.LblDruSchriftFontStandard.Font.Size, Haus6Start.LblDruSchriftFontStandard.Font.Style)
+            Dim StiftD3 As New Pen(Color.Black, 0.3), StiftD4 As New Pen(Color.Black, 0.4)
             e.Graphics.DrawString(HAnwName1, HDruFont, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HAnwPLZ & " " & HAnwOrt, HDruFont, Brushes.Black, 110, YPos)
             YPos = YPos + HDruZeilenhoehe
@@ -242,7 +243,7 @@ Partial Friend Class H5PAnzSt
             e.Graphics.DrawString(HTextUeb1, HDruFontBold, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HTagesDatumTTMMJJJJ, HDruFont, Brushes.Black, XPosDatumSeite, YPos)
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.4), CSng(XPos1), CSng(YPos), CSng(XPos1 + HDruStriWeite), CSng(YPos))
+            e.Graphics.DrawLine(StiftD4, CSng(XPos1), CSng(YPos), CSng(XPos1 + HDruStriWeite), CSng(YPos))
             SZ = SZ + 1
             e.Graphics.DrawString("Seite " & SZ, HDruFont, Brushes.Black, XPosDatumSeite, YPos)
             If TxtAnzStAnwesenheitOrtDatum.Visible Then
@@ -251,11 +252,11 @@ Partial Friend Class H5PAnzSt
             End If
 510:        XPos = HSysDruRandLinks
             YPos = YPos + 2 * HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+            e.Graphics.DrawLine(StiftD3, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
             YPos = YPos + 0.5
             SubAnzStDruZeile(e, Nothing)
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.3), CSng(HSysDruRandLinks), CSng(YPos), CSng(HSysDruRandLinks + HDruBlattWeiteGes), CSng(YPos))
+            e.Graphics.DrawLine(StiftD3, CSng(HSysDruRandLinks), CSng(YPos), CSng(HSysDruRandLinks + HDruBlattWeiteGes), CSng(YPos))
             YPos = YPos + 0.5 - HDruZeilenhoehe
 530:        For HDruZ1 = HDruZ2 To ListViewAnzeige.Items.Count - 1
                 YPos = YPos + HDruZeilenhoehe
@@ -263,11 +264,13 @@ Partial Friend Class H5PAnzSt
                 If YPos > (HDruBlattHoeheGes - HDruZeilenhoehe) Then
                     e.HasMorePages = True
                     HDruZ2 = HDruZ1
+                    HDruFontBold.Dispose() : HDruFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
                     Exit Sub
                 End If
                 SubAnzStDruZeile(e, ListViewAnzeige.Items(HDruZ1))
             Next
             HDruZ2 = 0
+            HDruFontBold.Dispose() : HDruFont.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & ".PrintDocument1PrintPage !" & vbNewLine & "Fehlerzeile = " & Err.Erl
             SubFehlermeldung()
@@ -299,6 +302,7 @@ Partial Friend Class H5PAnzSt
                 SF = New StringFormat With {.Alignment = StringAlignment.Near}
                 e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos), CSng(YPos), SF)
             End If
+            SF.Dispose()
             XPos = XPos + HDruFeldWeite
         Next
     End Sub
