@@ -178,6 +178,7 @@ Partial Module H5PALLG2
     ''' settings file; on OK they are stored back there, which SubDruVorbereitung reads.
     ''' </summary>
     Public Sub SubSeiteEinrichten(ByVal Dialog As PageSetupDialog, ByVal Dokument As System.Drawing.Printing.PrintDocument)
+        Try
         SubSys6Open()
         SubSys6GetH()
         ' Orientation stays as each print page sets it; 3.937... converts mm to hundredths of an inch.
@@ -200,6 +201,13 @@ Partial Module H5PALLG2
         End If
         ' Closed after OK and after Cancel.
         FileClose(DNr6Sys)
+        Catch ex As Exception
+            ' E.g. no printer installed: as H5PEinUeb's page setup, all files are closed and the program ends.
+            HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubSeiteEinrichten !"
+            SubFehlermeldung()
+            FileClose()
+            End
+        End Try
     End Sub
 
     ''' <summary>
