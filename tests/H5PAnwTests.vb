@@ -75,6 +75,23 @@ Public Class H5PAnwTests
     End Sub
 
     <Fact>
+    Public Sub EditTypedWithUmlautIsOfferedForSavingOnClosing()
+        Run(Sub()
+                Dim s = Start()
+                s.MnuStAnw.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAnw
+                f.TxtAnwOrt.Text = "Köln"
+                GetType(Form).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyPressEventArgs("ö"c)})
+                Answers.Enqueue(MsgBoxResult.Yes)
+                f.Close()
+                Assert.Contains("Soll der Bildschirm noch gespeichert werden ?", Messages)
+                H6AnwNr = 1
+                SubAnw6Open() : SubAnw6GetH() : CloseFiles()
+                Assert.Equal("Köln", Trim(HAnwOrt))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WrongManagerNumbersAreRefused()
         Run(Sub()
                 Dim s = Start()
@@ -92,4 +109,25 @@ Public Class H5PAnwTests
                 f.Close()
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DeleteWithoutMarkedManagerRemovesNone()
+        Run(Sub()
+                Dim s = Start()
+                s.MnuStAnw.PerformClick()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PAnw
+                f.MnuAnwErf.PerformClick()
+                f.TxtAnwNr.Text = "7"
+                f.TxtAnwName1.Text = "Sieben Verwaltung"
+                f.ButtonAnwSp.PerformClick()
+                ' a new entry is begun, which unmarks the list, and then delete is chosen
+                f.MnuAnwErf.PerformClick()
+                f.MnuAnwLoe.PerformClick()
+                Assert.DoesNotContain(Messages, Function(m) m.EndsWith("ist gelöscht !"))
+                Assert.True(File.Exists(Haus6DatenLw & "H6DANW.007"))
+                f.MnuAnwEnde.PerformClick()
+                Assert.Equal(2, s.ListViewAnwNr.Items.Count)
+            End Sub)
+    End Sub
+
 End Class

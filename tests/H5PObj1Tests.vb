@@ -59,4 +59,38 @@ Public Class H5PObj1Tests
                 Assert.Equal(0, f.ListViewObjNr.Items.Count)
             End Sub)
     End Sub
+
+    ' Opened while the start window's list has no house selected (it selects its first house
+    ' only when its menu bar is clicked): the houses are listed and one can be picked.
+    <Fact>
+    Public Sub OpensWithNoHouseSelectedInTheStartWindow()
+        Run(Sub()
+                Start()
+                NewHouse(1, "M", "Ringstraße 5", 150, 2)
+                NewHouse(2, "E", "Lindenweg 7", 90, 1)
+                Dim s = Reopen()
+                s.ListViewObjNr.Items(0).Selected = False
+                s.MnuStObj.PerformClick()
+                Application.DoEvents()
+                Dim f = Global.HAUS6Test.My.MyProject.Forms.H5PObj1
+                Assert.Equal(2, f.ListViewObjNr.Items.Count)
+                f.ListViewObjNr.Items(1).Selected = True
+                Assert.Equal("Lindenweg 7", f.TxtObj1Tab0Str.Text)
+            End Sub)
+    End Sub
+
+    ' A number beyond the Decimal range typed into a number field is taken as 0 when the field is
+    ' left, as text that is not a number is.
+    <Fact>
+    Public Sub NumberBeyondDecimalRangeBecomesZeroOnLeave()
+        Run(Sub()
+                Dim f = NeuesHaus(Start(), "Hauptstraße 1")
+                f.TabControl.SelectedIndex = 2
+                f.Activate()
+                f.TxtObj1Tab2QM.Focus()
+                f.TxtObj1Tab2QM.Text = "1E30"
+                f.TxtObj1Tab2NFl.Focus()
+                Assert.Equal(FunNumDru72(0D), f.TxtObj1Tab2QM.Text)
+            End Sub)
+    End Sub
 End Class
