@@ -243,4 +243,20 @@ Partial Module H5PALLG2
             End
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Enters a just-booked 45-character text in a form's list of earlier booking texts as the
+    ''' forms' loaders do: a text already listed is not entered again, and the hidden second
+    ''' column gets the descending sort key of the text. The sorter is removed first, so the
+    ''' entry is appended as it is; the caller sorts the list afterwards.
+    ''' </summary>
+    Public Sub SubBuTextEintragen(ByVal LV As ListView, ByVal BuText As String)
+        For Each Eintrag As ListViewItem In LV.Items
+            If Eintrag.Text = BuText Then Exit Sub
+        Next
+        LV.ListViewItemSorter = Nothing
+        HSortAlphaFeldAbVorgabe = BuText
+        SubSortAlphaFeldAb()
+        LV.Items.Add(BuText).SubItems.Add(HSortAlphaFeldAbAusgabe)
+    End Sub
 End Module

@@ -310,19 +310,7 @@ Partial Friend Class H5PSollO
             HZwString1 = HZwString1 & TxtSollOText3.Text
             If VB.Len(HZwString1) < 45 Then HZwString1 = HZwString1 & Space(45 - VB.Len(HZwString1))
             ' As in SubListViewBuTexteFuellen, a text already in the list is not entered again.
-            HBuTextSp = True
-            For Each LVItemBuTexte In ListViewBuTexte.Items
-                If LVItemBuTexte.SubItems(0).Text = HZwString1 Then HBuTextSp = False
-            Next
-            If HBuTextSp = True Then
-                ' The sorter is removed before adding, so the new entry is appended as it is and
-                ' sorted once below.
-                ListViewBuTexte.ListViewItemSorter = Nothing
-450:            LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)
-460:            HSortAlphaFeldAbVorgabe = HZwString1
-                SubSortAlphaFeldAb()
-790:            LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
-            End If
+450:        SubBuTextEintragen(ListViewBuTexte, HZwString1)
             '
             '-------------------------------------------
             HMarkierteSpalte = 0

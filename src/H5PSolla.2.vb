@@ -161,19 +161,7 @@ Partial Class H5PSolla
 					HZwString1 = HZwString1 & Space(45 - Len(HZwString1))
 				End If
         ' As when the list is filled, a text already in the list is not entered again.
-        H5PKonst.HBuTextSp = True
-        For Each LVItemBuTexte In ListViewBuTexte.Items
-            If LVItemBuTexte.SubItems(0).Text = HZwString1 Then H5PKonst.HBuTextSp = False
-        Next
-        If H5PKonst.HBuTextSp = True Then
-            ' Without a sorter the new row is not re-sorted on Add while its second column is
-            ' still empty.
-            ListViewBuTexte.ListViewItemSorter = Nothing
-            LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)
-            H5PKonst.HSortAlphaFeldAbVorgabe = HZwString1
-            H5PALLG2.SubSortAlphaFeldAb()
-            LVItemBuTexte.SubItems.Add(H5PKonst.HSortAlphaFeldAbAusgabe)
-        End If
+        H5PALLG2.SubBuTextEintragen(ListViewBuTexte, HZwString1)
 
         HMarkierteSpalte = 0
         SubListViewBuTexteSORT()
