@@ -180,11 +180,7 @@ Partial Friend Class H5PSollKaut
             If Len(HZwString1) < 30 Then HZwString1 = HZwString1 & Space(30 - Len(HZwString1))
             HZwString1 = HZwString1 & TxtSollKautText3.Text
             If Len(HZwString1) < 45 Then HZwString1 = HZwString1 & Space(45 - Len(HZwString1))
-            ListViewBuTexte.ListViewItemSorter = Nothing
-            LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)
-            HSortAlphaFeldAbVorgabe = Trim(HZwString1)
-            SubSortAlphaFeldAb()
-            LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            SubBuTextEintragen(ListViewBuTexte, HZwString1)
             HMarkierteSpalte = 0
             SubListViewBuTexteSORT()
             HNumD = 0

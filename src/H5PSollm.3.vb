@@ -217,13 +217,9 @@ Partial Friend Class H5PSollm
             If Len(HZwString1) < 45 Then                        '014
                 HZwString1 = HZwString1 & Space(45 - (Len(HZwString1)))
             End If
-            ListViewBuTexte.ListViewItemSorter = Nothing        'V5.09
-356:        LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1)   '014
-            ' The sort key is built from the trimmed combined text, so the trailing padding plays
-            ' no part in it.
-            HSortAlphaFeldAbVorgabe = Trim(HZwString1)
-            Call SubSortAlphaFeldAb()
-            LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            ' As when the list is filled, a text already in the list is not entered again, and
+            ' the sort key is built from the whole padded text.
+356:        SubBuTextEintragen(ListViewBuTexte, HZwString1)   '014
             ' The list is re-sorted on the first column, with the new text row already included.
             HMarkierteSpalte = 0         'V5.09
             SubListViewBuTexteSORT()                                'V5.09

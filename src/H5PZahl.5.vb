@@ -497,14 +497,8 @@ Partial Friend Class H5PZahl
                 HZwString1 = HZwString1 & Space(45 - Len(HZwString1))
             End If
             'ZahlText immer gleich BuchungsText
-            ListViewBuTexte.ListViewItemSorter = Nothing
 475:
-            ' Bei Listview mit Bildern erst LVItem und danach die Bild-Nr. bilden !!!!
-            LVItemBuTexte = ListViewBuTexte.Items.Add(HZwString1) ' Text in die 1. Spalte
-478:
-            HSortAlphaFeldAbVorgabe = HZwString1
-            SubSortAlphaFeldAb()
-            LVItemBuTexte.SubItems.Add(HSortAlphaFeldAbAusgabe)
+            SubBuTextEintragen(ListViewBuTexte, HZwString1)
             HMarkierteSpalte = 0
             SubListViewBuTexteSORT()
             'Datum lfd. Zahlung in die Haus-Initialisierung übertragen
