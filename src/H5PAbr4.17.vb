@@ -300,19 +300,7 @@ Partial Friend Class H5PAbr4
             ' Abr-Nr. eingegeben ?
 
             If RadioAbr4RechNrJ.Checked = True Then
-                ' A decimal entry passes IsNumeric, and CLng rounds it to even, so 12.5 becomes
-                ' 12.
-                If IsNumeric(TxtAbr4RechNr.Text) Then
-                    Try
-                        HRechNr = CLng(TxtAbr4RechNr.Text)
-                    Catch exOv As OverflowException
-                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                        Exit Sub
-                    End Try
-                Else
-                    MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                    Exit Sub
-                End If
+                If Not FunRechNrLesen() Then Exit Sub
             End If
 
             PrintPreviewDialog1.SetBounds(10, 10, HW900, HH540)

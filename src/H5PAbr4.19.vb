@@ -297,25 +297,30 @@ Partial Class H5PAbr4
         Help.ShowPopup(Me, Hilfe, TxtAbr4Z1.PointToScreen(New System.Drawing.Point(400, 20)))
     End Sub
 
+    ''' <summary>
+    ''' Reads the invoice number field into HRechNr for the three print entries. IsNumeric also
+    ''' accepts decimals, and CLng rounds them to the nearest even number, so "7.5" gives 8. A
+    ''' text that is not numeric, or a number beyond the Long range (IsNumeric passes it, CLng
+    ''' cannot convert it), is reported as a wrong number, and False is returned.
+    ''' </summary>
+    Private Function FunRechNrLesen() As Boolean
+        If IsNumeric(TxtAbr4RechNr.Text) Then
+            Try
+                HRechNr = CLng(TxtAbr4RechNr.Text)
+                Return True
+            Catch exOv As OverflowException
+            End Try
+        End If
+        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
+        Return False
+    End Function
+
     Private Sub DruckenAbr1_Click(sender As Object, e As EventArgs) Handles DruckenAbr1.Click
 122:
         Try
             ' Without running numbers, HRechNr keeps its earlier value.
             If RadioAbr4RechNrJ.Checked Then
-                If IsNumeric(TxtAbr4RechNr.Text) Then
-                    ' IsNumeric also accepts decimals, and CLng rounds them to the nearest even
-                    ' number, so "7.5" gives 8. A number outside the Long range passes IsNumeric,
-                    ' and CLng then throws, which is reported as a wrong number.
-                    Try
-                        HRechNr = CLng(TxtAbr4RechNr.Text)
-                    Catch exOv As OverflowException
-                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                        Return
-                    End Try
-                Else
-                    MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                    Return
-                End If
+                If Not FunRechNrLesen() Then Return
             End If
 
             PrintDialog1.AllowSelection = True
@@ -350,20 +355,10 @@ Partial Class H5PAbr4
 23:
         Try
             If RadioAbr4RechNrJ.Checked Then
-                If IsNumeric(TxtAbr4RechNr.Text) Then
-                    Try
-                        HRechNr = CLng(TxtAbr4RechNr.Text)
-                    Catch exOv As OverflowException
-                        MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                        Return
-                    End Try
-                    ' One is taken off here because the loop adds one before each print. Entering
-                    ' 100 with three units gives the numbers 100, 101 and 102.
-                    HRechNr = HRechNr - 1
-                Else
-                    MsgBox("Rechnungs-Nr. falsch !", MsgBoxStyle.Information, HProgBez)
-                    Return
-                End If
+                If Not FunRechNrLesen() Then Return
+                ' One is taken off here because the loop adds one before each print. Entering
+                ' 100 with three units gives the numbers 100, 101 and 102.
+                HRechNr = HRechNr - 1
             End If
 
             PrintDialog1.AllowSelection = True
