@@ -20,17 +20,16 @@ Partial Friend Class H5PWPla3
 
             For Each LVItemEhtNr In ListViewEhtNr.SelectedItems()
                 HNumD = HWPla3Betr
-                LVItemEhtNr.SubItems(5).Text = FunNumDru72(HNumD)     'neuer Anteil an EhtNr zuweisen
                 HText1 = LVItemEhtNr.SubItems(ListViewEhtNr.Columns.Count - 1).Text
                 ' The last column holds the record number of the unit. If it is not numeric the
-                ' sub leaves at once: later selected units are not handled and the totals are not
-                ' recomputed, though column 5 already shows the new amount.
+                ' row is skipped and keeps its amount; the other selected units are still handled.
                 If IsNumeric(HText1) = False Then
                     HEhtSatzNr = 0
-                    Exit Sub
+                    Continue For
                 Else
                     HEhtSatzNr = CInt(HText1)
                 End If
+                LVItemEhtNr.SubItems(5).Text = FunNumDru72(HNumD)     'neuer Anteil an EhtNr zuweisen
 
                 ' Read, change and write back must stay in this order on record HEhtSatzNr. The
                 ' file is opened and closed again for every selected unit.
@@ -87,12 +86,14 @@ Partial Friend Class H5PWPla3
             If HObjEM = "E" Then 'Eigentümerplan
                 FileClose()
                 Close()
+                If Visible Then Exit Sub
                 H5PWPla4.Show()
                 Exit Sub
             End If
             If HObjEM = "M" Then 'Miteigentümeriste
                 FileClose()
                 Close()
+                If Visible Then Exit Sub
                 H5PWPla5.Show()
                 Exit Sub
             End If
@@ -110,6 +111,7 @@ Partial Friend Class H5PWPla3
 25:
             FileClose()
             Close()
+            If Visible Then Exit Sub
             H5PWPla1.Show()
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine " & Me.Name & _

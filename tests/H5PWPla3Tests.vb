@@ -41,7 +41,15 @@ Public Class H5PWPla3Tests
                 H5PALLG2.SubEht6Open() : H5PALLG2.SubEht6GetH() : FileClose()
                 Assert.Equal(400D, HEhtManAWPla15)
 
+                ' an unsaved edit and Cancel at the save prompt keep this step open and the next one closed
+                GetType(Form).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w3, {New KeyPressEventArgs("1"c)})
+                Answers.Enqueue(MsgBoxResult.Cancel)
                 w3.ButtonWPla3Vor.PerformClick()
+                Assert.True(w3.Visible)
+                Assert.False(Application.OpenForms.OfType(Of H5PWPla5)().Any())
+                Answers.Enqueue(MsgBoxResult.No)
+                w3.ButtonWPla3Vor.PerformClick()
+                Assert.False(w3.Visible)
                 Dim w5 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla5
                 w5.ListViewEhtNr.Items(0).Selected = True
                 Application.DoEvents()
