@@ -19,7 +19,7 @@ Partial Friend Class H5PWPla3
             'Kontonummer prüfen
             '-----------------------------------------------------------------------------------
 
-            If HVKtoNr < 0 Or HVKtoNr > 99 Then
+            If HVKtoNr < 1 Or HVKtoNr > 99 Then
                 MsgBox("HAUS6-Konto-Nr. von 1 - 99 !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, HProgBez)
                 Exit Sub
             End If
