@@ -229,6 +229,7 @@ Partial Friend Class H5PWPla4
 			End If
 			'Prüfroutinen aufrufen
 			SubWPla4PruefRueck2()
+			If HFehlKz = False Then Exit Sub
 			'Tabelle vergleichen und ausgeben
 			SubWPla4TVerArtVergleich()
 			If HFehlKz = False Then

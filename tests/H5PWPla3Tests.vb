@@ -4,8 +4,8 @@ Public Class H5PWPla3Tests
 
     ' The tenants' house of H5PAbr4Tests with a heating account (15) split by hand (kind 27),
     ' its planned amount 1000 kept in the account record; opens H5PWPla3 as the menu does.
-    Private Shared Function OeffneWPla3() As H5PWPla3
-        H5PAbr4Tests.StartMitHaus("M")
+    Private Shared Function OeffneWPla3(Optional em As String = "M") As H5PWPla3
+        H5PAbr4Tests.StartMitHaus(em)
         HVKtoSatzNr = 15
         H5PALLG2.SubVKto6Open() : H5PALLG2.SubVKto6GetH()
         HVKtoSKZ = "KTO61" : HVKtoKurz = "Heizung" : HVKtoVer = 27 : HVKtoE1M2 = 2 : HVKtoWPla = 1000
@@ -71,6 +71,19 @@ Public Class H5PWPla3Tests
                 w3.ButtonWPla3Sp.PerformClick()
                 Assert.Contains("neuer Anteil EUR prüfen !", Messages)
                 Assert.Equal("0,00", Trim(w3.ListViewEhtNr.Items(0).SubItems(5).Text))
+            End Sub)
+    End Sub
+
+    ' Owners' plan: a reserve amount that is not a number stops the step before the flats' plans.
+    <Fact>
+    Public Sub NichtNumerischeRuecklageHaeltDenEigentuemerplanAn()
+        Run(Sub()
+                OeffneWPla3("E").ButtonWPla3Vor.PerformClick()
+                Dim w4 = Global.HAUS6Test.My.MyProject.Forms.H5PWPla4
+                w4.TxtWPla4R2Betr.Text = "abc"
+                w4.ButtonWPla4Vor.PerformClick()
+                Assert.Contains(w4.LblWPla4R2Name.Text & " prüfen !", Messages)
+                Assert.False(Application.OpenForms.OfType(Of H5PWPla5)().Any())
             End Sub)
     End Sub
 End Class
