@@ -159,6 +159,7 @@ Partial Friend Class H5PWPla5
             ' Err.Erl reports the last numeric line label passed, so the labels 100, 120 and 220
             ' locate the failing step.
             H5PKonst.HSubFehlerText1 = "Fehler in der Routine " + Me.Name + ".SubListViewEhtNrFuellen!" + vbCrLf + "Fehlerzeile = " + CStr(Err.Erl)
+            Cursor = Cursors.Default
             H5PALLG2.SubFehlermeldung() : FileClose()
         End Try
     End Sub
