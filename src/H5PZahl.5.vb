@@ -84,6 +84,7 @@ Partial Friend Class H5PZahl
 			End Select
 50:
 			' Bankkontonummer von 1 - 6 lesen
+			HBK = 0
 			For	Each LVItemBanken In ListViewBanken.SelectedItems
 				HZwAlphaFeld = LVItemBanken.SubItems(2).Text
 				If FunAlphaFeldPruefen(HZwAlphaFeld) = False Then
@@ -175,6 +176,10 @@ Partial Friend Class H5PZahl
 			End If
 100:
 			If HZahlOW = "W" Or HZahlOW = "K" Or HZahlOW = "A" Then
+				If ListViewEhtNr.SelectedItems.Count = 0 Then
+					MsgBox("Hier fehlt die Markierung für die Wohnung !", MsgBoxStyle.Critical, HProgBez)
+					Exit Sub
+				End If
 				For	Each LVItemEhtNr In ListViewEhtNr.SelectedItems
 					' The flat's record number sits in the last column. If several flats are
 					' selected, each record is read in turn, and the last one read supplies

@@ -109,6 +109,17 @@ Public Class H5PZahlTests
                 z.TxtZahlMKMiete.Focus() : z.TxtZahlText1.Focus()
                 z.ButtonZahlSp.PerformClick()
                 Assert.Equal({500D}, Buchungen(1, "ZAL62"))
+                ' with no flat or no bank marked, nothing is booked to the last booking's flat or bank
+                z.ListViewEhtNr.SelectedItems.Clear()
+                z.TxtZahlBetr.Text = "500" : z.TxtZahlMKMiete.Text = "500"
+                z.ButtonZahlSp.PerformClick()
+                Assert.Contains("Hier fehlt die Markierung für die Wohnung !", Messages)
+                z.ListViewEhtNr.Items(0).Selected = True
+                z.ListViewBanken.SelectedItems.Clear()
+                z.TxtZahlBetr.Text = "500" : z.TxtZahlMKMiete.Text = "500"
+                z.ButtonZahlSp.PerformClick()
+                Assert.Contains(Messages, Function(m) m.StartsWith("Die Stammdaten für die Banken fehlen!"))
+                Assert.Equal({500D}, Buchungen(1, "ZAL62"))
             End Sub)
     End Sub
 
