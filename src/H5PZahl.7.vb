@@ -430,7 +430,7 @@ Partial Friend Class H5PZahl
             LblZahlMNK.BackColor = Haus6Start.LblFarbeGainsboro.BackColor
             TxtZahlMNK.Left = DTPZahlDatum.Left
             TxtZahlMNK.Top = LblZahlMNK.Top
-            TxtZahlMNK.Height = LblZahlDatum.Top
+            TxtZahlMNK.Height = LblZahlDatum.Height
             TxtZahlMNK.Width = DTPZahlDatum.Width
 
             LblZahlMNKHilfe.Left = LblZahlMKMieteHilfe.Left
@@ -475,7 +475,7 @@ Partial Friend Class H5PZahl
             LblZahlKESt.BackColor = Haus6Start.LblFarbeGainsboro.BackColor
             TxtZahlKESt.Left = DTPZahlDatum.Left
             TxtZahlKESt.Top = LblZahlKESt.Top
-            TxtZahlKESt.Height = LblZahlKEStHilfe.Height
+            TxtZahlKESt.Height = LblZahlDatum.Height
             TxtZahlKESt.Width = DTPZahlDatum.Width
 
             LblZahlKEStHilfe.Left = TxtZahlKESt.Left + TxtZahlKESt.Width
@@ -578,7 +578,7 @@ Partial Friend Class H5PZahl
             ButtonListViewEhtNr.Left = LblZahlArbeit24.Left
             ButtonListViewEhtNr.Top = TxtZahlArbeit2.Top + TxtZahlArbeit2.Height + HH6
             ButtonListViewEhtNr.Height = HH24
-            ButtonListViewEhtNr.Width = AutoSize
+            ButtonListViewEhtNr.AutoSize = True
             ButtonListViewEhtNr.Text = "Wohnung wählen"
 
             ' Only the small Top and Height are applied. The full Top (the date row) and full
