@@ -288,9 +288,8 @@ Partial Friend Class H5PZahl
             Hilfe = Hilfe & vbCrLf & "Die Veränderungen bei abweichender Zahlung beziehen sich nur auf diesen"
             Hilfe = Hilfe & vbCrLf & "Zahlungsvorgang und lassen die Stammdaten unberührt."
             ' This popup is shown only when HEhtEM is "E".
-            Help.ShowPopup(Me, Hilfe, LblZahlENKHilfe.PointToScreen(New Point(100, 20)))
+            Help.ShowPopup(Me, Hilfe, TxtZahlERueck1.PointToScreen(New Point(100, 20)))
         End If
-        Help.ShowPopup(Me, Hilfe, TxtZahlERueck1.PointToScreen(New Point(100, 20)))
     End Sub
 
     Private Sub SubListViewBuTexteSORT()
