@@ -83,9 +83,9 @@ Partial Friend Class Haus6Start
 
             'Systemdatum muss TT.MM.YYYY sein !!!!!
             HStartText1 = VB.Left(Now, 10)
-            ' IsDate only checks that the text parses, so other ten-character date forms also
-            ' pass.
-            If IsDate(HStartText1) Then
+            ' IsDate checks that the text parses; the parsed date must also give back the same
+            ' text in TT.MM.JJJJ form.
+            If IsDate(HStartText1) AndAlso HStartText1 = CDate(HStartText1).ToString("dd.MM.yyyy") Then
                 HTagesDatumTTMMJJJJ = HStartText1
             Else
                 MsgBox("Das Programm kann nicht gestartet werden !" & vbNewLine &
