@@ -306,8 +306,13 @@ Partial Friend Class H5PAbr4
                 Next H5PKonst.HDruZ1
                 ' The four free-text lines follow this table only when the first box does not
                 ' begin with "evtl. 4 Zeilen". Text shorter than 14 characters never matches and
-                ' is printed. These lines are not tested against HDruBlattHoeheGes.
+                ' is printed. Four lines that do not fit below the rows go to a page of their own.
                 If Microsoft.VisualBasic.Left(TxtAbr4Z1.Text, 14) <> "evtl. 4 Zeilen" Then
+                    If H5PKonst.YPos + 4 * H5PKonst.HDruZeilenhoehe > H5PKonst.HDruBlattHoeheGes Then
+                        e.HasMorePages = True
+                        HDruZZHausgeld = ListViewHausgeld.Items.Count
+                        Exit Sub
+                    End If
                     H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                     H5PKonst.YPos += H5PKonst.HDruZeilenhoehe
                     e.Graphics.DrawString(TxtAbr4Z1.Text, DruBriefFontStandard, Brushes.Black, H5PKonst.XPos, H5PKonst.YPos)
@@ -437,6 +442,11 @@ Partial Friend Class H5PAbr4
                 ' HObjEM.
                 If H5PKonst.HObjEM = "M" Then
                     If Microsoft.VisualBasic.Left(TxtAbr4Z1.Text, 14) <> "evtl. 4 Zeilen" Then
+                        If H5PKonst.YPos + 5 * H5PKonst.HDruZeilenhoehe > H5PKonst.HDruBlattHoeheGes Then
+                            e.HasMorePages = True
+                            HDruZZNKAbr = ListViewNKAbr.Items.Count
+                            Exit Sub
+                        End If
                         H5PKonst.XPos = H5PKonst.HSysDruRandLinks
                         H5PKonst.YPos += 2 * H5PKonst.HDruZeilenhoehe
 

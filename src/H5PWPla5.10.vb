@@ -425,6 +425,13 @@ WeiterWPla:
             If Strings.Left(TxtWPla5Z1.Text, 14) <> "evtl. 4 Zeilen" Then
                 ' The four extra lines print only once the first box no longer starts with its
                 ' prompt text. Only Z1 is checked, so Z2 to Z4 print even if they are empty.
+                ' Four lines that do not fit below the rows go to a page of their own.
+                If YPos + 4 * HDruZeilenhoehe > HDruBlattHoeheGes Then
+                    e.HasMorePages = True
+                    HDruZ2 = ListViewWPla.Items.Count
+                    screenFontBold.Dispose() : screenFontStandard.Dispose() : StiftD3.Dispose() : StiftD4.Dispose()
+                    Exit Sub
+                End If
                 XPos = HSysDruRandLinks
                 YPos = YPos + HDruZeilenhoehe
                 e.Graphics.DrawString(TxtWPla5Z1.Text, screenFontStandard, Brushes.Black, XPos, YPos)
