@@ -124,6 +124,7 @@ Partial Friend Class H5PWordgO
             End If
 
             ' treat Eht-Records
+            Dim AnzahlUebergeben As Integer = 0
 660:        For Z2 = 0 To ListViewAnzeige.Items.Count - 1
                 LVItemAnzeige = ListViewAnzeige.Items(Z2)
                 ' Column 3 holds the unit record number. A non-numeric value ends the whole
@@ -152,10 +153,11 @@ Partial Friend Class H5PWordgO
                 End If
 
                 SubWordUebergabeSchreiben()
+                AnzahlUebergeben += 1
 
             Next Z2
 
-            MsgBox(ListViewAnzeige.Items.Count & " Anschriften an die Datei " & vbCrLf & _
+            MsgBox(AnzahlUebergeben & " Anschriften an die Datei " & vbCrLf & _
                 H5PWordFileAus & vbCrLf & _
                 "übergeben !", _
                 MsgBoxStyle.Information, HProgBez)
@@ -200,6 +202,7 @@ Partial Friend Class H5PWordgO
             Cursor = System.Windows.Forms.Cursors.WaitCursor
 
             ' treat Eht-Records
+            Dim AnzahlUebergeben As Integer = 0
             For Each LVItemAnzeige In ListViewAnzeige.SelectedItems
                 HText1 = LVItemAnzeige.SubItems(3).Text   ' Eht-Satz Nr
                 If IsNumeric(HText1) = False Then
@@ -224,9 +227,10 @@ Partial Friend Class H5PWordgO
                 End If
 
                 SubWordUebergabeSchreiben()
+                AnzahlUebergeben += 1
             Next
 
-            MsgBox(ListViewAnzeige.SelectedItems.Count & " Anschriften an die Datei " & vbCrLf & _
+            MsgBox(AnzahlUebergeben & " Anschriften an die Datei " & vbCrLf & _
                 H5PWordFileAus & vbCrLf & _
                 "übergeben !", _
                 MsgBoxStyle.Information, HProgBez)
