@@ -161,6 +161,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObj1.Show()
     End Sub
 
@@ -172,6 +173,7 @@ Partial Friend Class H5PAnw
         Else
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PVKto1.Show()
         End If
     End Sub
@@ -182,6 +184,7 @@ Partial Friend Class H5PAnw
         Else
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PEht1.Show()
         End If
     End Sub
@@ -197,6 +200,7 @@ Partial Friend Class H5PAnw
         Else
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PAnzSt.Show()
         End If
     End Sub
@@ -224,6 +228,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSolla.Show()
     End Sub
 
@@ -231,6 +236,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollO.Show()
     End Sub
 
@@ -238,6 +244,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollm.Show()
     End Sub
 
@@ -245,12 +252,14 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PZahl.Show()
     End Sub
 
     Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchLoe.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PBuLoe.Show()
     End Sub
 
@@ -275,6 +284,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PJour.Show()
     End Sub
 
@@ -282,12 +292,14 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinzM.Show()
     End Sub
     Public Sub MnuAusAusl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusAusl.Click
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAusl.Show()
     End Sub
 
@@ -295,12 +307,14 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKaut.Show()
     End Sub
 
     Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusObjAu.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObjAu.Show()
 
     End Sub
@@ -308,24 +322,28 @@ Partial Friend Class H5PAnw
     Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinUeb.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinUeb.Show()
     End Sub
 
     Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusVorSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVorSt.Show()
     End Sub
 
     Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMWSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMwSt.Show()
     End Sub
 
     Public Sub MnuAusKonto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusKonto.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKonto.Show()
 
     End Sub
@@ -333,6 +351,7 @@ Partial Friend Class H5PAnw
     Public Sub MnuAusSaldogO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusSaldogO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldogO.Show()
 
     End Sub
@@ -340,6 +359,7 @@ Partial Friend Class H5PAnw
     Public Sub MnuAusSaldoaO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusSaldoaO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldoaO.Show()
 
     End Sub
@@ -348,6 +368,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMahn.Show()
     End Sub
 
@@ -363,6 +384,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PManA.Show()
     End Sub
     Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
@@ -373,6 +395,7 @@ Partial Friend Class H5PAnw
 
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PAbr1.Show()
         End If
     End Sub
@@ -380,6 +403,7 @@ Partial Friend Class H5PAnw
         'Musss immer vorhanden sein
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PWPla1.Show()
     End Sub
     Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
@@ -390,6 +414,7 @@ Partial Friend Class H5PAnw
 
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PSich1.Show()
         End If
     End Sub
@@ -398,6 +423,7 @@ Partial Friend Class H5PAnw
         'Musss immer vorhanden sein
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSich2.Show()
     End Sub
 
@@ -423,6 +449,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollKaut.Show()
     End Sub
 
@@ -430,6 +457,7 @@ Partial Friend Class H5PAnw
         FileClose()
 
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinzE.Show()
     End Sub
 
@@ -439,6 +467,7 @@ Partial Friend Class H5PAnw
         Else
             FileClose()
             Me.Close()
+            If Me.Visible Then Exit Sub
             H5PWordgO.Show()
         End If
 

@@ -77,6 +77,7 @@ Partial Class H5PAnw
         ' screen starts with no file handles open.
         FileClose()
         Close()
+        If Visible Then Exit Sub
 
         H5PTermigO.Show()
     End Sub
@@ -381,6 +382,7 @@ Partial Class H5PAnw
         ' target screen.
         FileClose()
         Close()
+        If Visible Then Exit Sub
         H5PVermo.Show()
     End Sub
 

@@ -105,6 +105,7 @@ Public Sub MnuStObj_Click(ByVal eventSender As System.Object, ByVal eventArgs As
 		' before this form closes and the next module opens.
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PObj1.Show()
 	End Sub
 	
@@ -117,6 +118,7 @@ Public Sub MnuStVKto_Click(ByVal eventSender As System.Object, ByVal eventArgs A
 		End If
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PVKto1.Show()
 	End Sub
 	
@@ -129,6 +131,7 @@ Private Sub MnuStEht_Click(ByVal sender As System.Object, ByVal e As System.Even
 Public Sub MnuStAnw_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuStAnw.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PAnw.Show()
 	End Sub
 	
@@ -139,6 +142,7 @@ Public Sub MnuStAnz_Click(ByVal eventSender As System.Object, ByVal eventArgs As
 		End If
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PAnzSt.Show()
 	End Sub
 	
@@ -149,120 +153,140 @@ Public Sub MnuStWordgO_Click(ByVal eventSender As System.Object, ByVal eventArgs
 		End If
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PWordgO.Show()
 	End Sub
 	
 Private Sub MnuBuchSolla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchSolla.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSolla.Show()
 	End Sub
 	
 Private Sub MnuBuchSollO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchSollO.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSollO.Show()
 	End Sub
 	
 Public Sub MnuBuchSollm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchSollm.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSollm.Show()
 	End Sub
 	
 Public Sub MnuBuchZahl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchZahl.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PZahl.Show()
 	End Sub
 	
 Public Sub MnuBuchLoe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBuchLoe.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PBuLoe.Show()
 	End Sub
 	
 Public Sub MnuAusJour_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusJour.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PJour.Show()
 	End Sub
 	
 Public Sub MnuAusObjAu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusObjAu.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PObjAu.Show()
 	End Sub
 	
 Public Sub MnuAusEinUeb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusEinUeb.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PEinUeb.Show()
 	End Sub
 	
 Public Sub MnuAusVorSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusVorSt.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PVorSt.Show()
 	End Sub
 	
 Public Sub MnuAusMWSt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMWSt.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PMwSt.Show()
 	End Sub
 	
 Public Sub MnuAusKonto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusKonto.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PKonto.Show()
 	End Sub
 	
 Public Sub MnuAusSaldogO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusSaldogO.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSaldogO.Show()
 	End Sub
 	
 Public Sub MnuAusSaldoaO_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusSaldoaO.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSaldoaO.Show()
 	End Sub
 	
 Public Sub MnuAusMahn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAusMahn.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PMahn.Show()
 	End Sub
 	
 Public Sub MnuAbrManA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrManA.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PManA.Show()
 	End Sub
 	
 Public Sub MnuAbrAbr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrAbr.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PAbr1.Show()
 	End Sub
 	
 Public Sub MnuAbrWPla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuAbrWPla.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PWPla1.Show()
 	End Sub
 	
 Public Sub MnuSichSich1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich1.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSich1.Show()
 	End Sub
 	
 Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSich2.Show()
 	End Sub
 	

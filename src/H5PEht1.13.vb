@@ -212,6 +212,7 @@ Partial Friend Class H5PEht1
         ' stays open.
         FileClose()
         Close()
+        If Visible Then Exit Sub
         ' The target screen is shown only after this one has been closed. The same order is used
         ' in all menu handlers in this file.
         H5PSollKaut.Show()
@@ -222,6 +223,7 @@ Partial Friend Class H5PEht1
 
         FileClose()
         Close()
+        If Visible Then Exit Sub
         H5PKaut.Show()
 
     End Sub
@@ -230,6 +232,7 @@ Partial Friend Class H5PEht1
 
         FileClose()
         Close()
+        If Visible Then Exit Sub
         H5PEinzM.Show()
 
     End Sub
@@ -238,6 +241,7 @@ Partial Friend Class H5PEht1
 
         FileClose()
         Close()
+        If Visible Then Exit Sub
         H5PAusl.Show()
 
     End Sub
@@ -403,6 +407,7 @@ Partial Friend Class H5PEht1
         ' other menu handlers.
         FileClose()
         Close()
+        If Visible Then Exit Sub
         H5PEinzE.Show()
 
     End Sub

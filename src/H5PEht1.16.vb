@@ -229,8 +229,9 @@ Partial Friend Class H5PEht1
     Private Sub MnuStTermigO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStTermigO.Click
         ' All files opened with FileOpen are closed before leaving this form.
         FileClose()
-        ' Close raises FormClosing, which can cancel. H5PTermigO is shown in either case.
+        ' Close raises FormClosing, which can cancel. H5PTermigO is shown only when this form closed.
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PTermigO.Show()
     End Sub
 

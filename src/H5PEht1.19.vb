@@ -421,6 +421,7 @@ Partial Class H5PEht1
     FileClose()
     ' This form is closed, not hidden, so reopening it starts it afresh.
     Me.Close()
+    If Me.Visible Then Exit Sub
     H5PVermo.Show()
   End Sub
 

@@ -158,6 +158,7 @@ Partial Friend Class H5PEht1
         FileClose()
         ' Close does not end this handler, so the next line still runs after the form is closed.
         Close()
+        If Visible Then Exit Sub
         ' Opens the delete window modelessly through its default instance. This form is closed
         ' first, so only one of the two windows is shown at a time.
         H5PAltDatLoe.Show()

@@ -193,6 +193,7 @@ Partial Class H5PObj1
         ' settings file. It runs before this form closes and the appointments form is shown.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         ' Shows the default instance of H5PTermigO after this form has been closed.
         H5PTermigO.Show()
 

@@ -414,6 +414,7 @@ Partial Friend Class H5PObj1
         ' Files are closed before this form closes. The assets screen is then opened through its
         ' default instance.
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVermo.Show()
     End Sub
 

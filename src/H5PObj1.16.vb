@@ -67,6 +67,7 @@ Partial Class H5PObj1
         ' opens.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAltDatLoe.Show()
     End Sub
 

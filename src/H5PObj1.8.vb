@@ -552,6 +552,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -581,6 +582,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PEht1.Show()
@@ -597,6 +599,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PAnw.Show()
@@ -624,6 +627,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PAnzSt.Show()
@@ -652,6 +656,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PWordgO.Show()
@@ -704,6 +709,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PSolla.Show()
@@ -720,6 +726,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PSollO.Show()
@@ -736,6 +743,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PSollm.Show()
@@ -753,6 +761,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -770,6 +779,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PBuLoe.Show()
@@ -822,6 +832,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -839,6 +850,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -857,6 +869,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -874,6 +887,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -892,6 +906,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -910,6 +925,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -928,6 +944,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -946,6 +963,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -964,6 +982,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         '-----------------------------Programmstart
         H5PKonto.Show()
@@ -980,6 +999,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -997,6 +1017,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -1014,6 +1035,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -1050,6 +1072,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -1080,6 +1103,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart
@@ -1097,6 +1121,7 @@ Partial Friend Class H5PObj1
 
         '-----------------------------aktuelles Fenster schließen
         Me.Close()
+        If Me.Visible Then Exit Sub
 
 
         '-----------------------------Programmstart

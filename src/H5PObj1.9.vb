@@ -13,12 +13,14 @@ Partial Friend Class H5PObj1
 			' screen closes and the next one opens.
 			FileClose()
 			Me.Close()
+			If Me.Visible Then Exit Sub
 			H5PSich1.Show()
 		End If
 	End Sub
 	Public Sub MnuSichSich2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuSichSich2.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSich2.Show()
 	End Sub
 #End Region
@@ -210,6 +212,7 @@ Partial Friend Class H5PObj1
 	Private Sub MnuBuchSollKaut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuBuchSollKaut.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PSollKaut.Show()
 	End Sub
 	Private Sub MnuAnzEhtSuAbr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAnzEhtSuAbr.Click
@@ -240,6 +243,7 @@ ErrorHandler:
 	Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
 		FileClose()
 		Me.Close()
+		If Me.Visible Then Exit Sub
 		H5PEinzE.Show()
 	End Sub
 #End Region

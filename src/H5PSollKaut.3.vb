@@ -386,6 +386,7 @@ Partial Class H5PSollKaut
         ' All open files are closed before this form closes and the asset screen opens.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVermo.Show()
     End Sub
 
@@ -450,6 +451,7 @@ Partial Class H5PSollKaut
         ' the old-data screen.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAltDatLoe.Show()
     End Sub
 End Class

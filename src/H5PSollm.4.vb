@@ -184,6 +184,7 @@ FehlerZeile:
         ' Close all open files before leaving this form for another.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollKaut.Show()
     End Sub
 
@@ -194,6 +195,7 @@ FehlerZeile:
     Private Sub MnuAusEinzE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAusEinzE.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinzE.Show()
     End Sub
 
@@ -230,6 +232,7 @@ FehlerZeile:
     Private Sub MnuStTermigO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStTermigO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PTermigO.Show()
     End Sub
 

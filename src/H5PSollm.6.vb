@@ -509,6 +509,7 @@ Partial Friend Class H5PSollm
         FileClose()
         ' This form is closed before H5PVermo is shown, so only one of the two is open.
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVermo.Show()
 
     End Sub
@@ -654,6 +655,7 @@ Partial Friend Class H5PSollm
 
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAltDatLoe.Show()
 
     End Sub

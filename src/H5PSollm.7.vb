@@ -252,48 +252,56 @@ Partial Friend Class H5PSollm
     Private Sub MnuStObj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStObj.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObj1.Show()
     End Sub
 
     Private Sub MnuStVKto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStVKto.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVKto1.Show()
     End Sub
 
     Private Sub MnuStEht_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStEht.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEht1.Show()
     End Sub
 
     Private Sub MnuStAnw_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStAnw.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAnw.Show()
     End Sub
 
     Private Sub MnuStAnz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStAnz.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAnzSt.Show()
     End Sub
 
     Private Sub MnuStWordgO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStWordgO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PWordgO.Show()
     End Sub
 
     Private Sub MnuBuchSolla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchSolla.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSolla.Show()
     End Sub
 
     Private Sub MnuBuchSollO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchSollO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollO.Show()
     End Sub
 
@@ -304,90 +312,105 @@ Partial Friend Class H5PSollm
     Private Sub MnuBuchZahl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchZahl.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PZahl.Show()
     End Sub
 
     Private Sub MnuBuchLoe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuBuchLoe.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PBuLoe.Show()
     End Sub
 
     Private Sub MnuAusJour_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusJour.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PJour.Show()
     End Sub
 
     Private Sub MnuAusEinzM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusEinzM.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinzM.Show()
     End Sub
 
     Private Sub MnuAusAusl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusAusl.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAusl.Show()
     End Sub
 
     Private Sub MnuAusKaut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusKaut.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKaut.Show()
     End Sub
 
     Private Sub MnuAusObjAu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusObjAu.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObjAu.Show()
     End Sub
 
     Private Sub MnuAusEinUeb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusEinUeb.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinUeb.Show()
     End Sub
 
     Private Sub MnuAusVorSt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusVorSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVorSt.Show()
     End Sub
 
     Private Sub MnuAusMWSt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusMWSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMwSt.Show()
     End Sub
 
     Private Sub MnuAusKonto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusKonto.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKonto.Show()
     End Sub
 
     Private Sub MnuAusSaldogO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusSaldogO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldogO.Show()
     End Sub
 
     Private Sub MnuAusSaldoaO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusSaldoaO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldoaO.Show()
     End Sub
 
     Private Sub MnuAusMahn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAusMahn.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMahn.Show()
     End Sub
 
     Private Sub MnuAbrManA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuAbrManA.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PManA.Show()
     End Sub
 

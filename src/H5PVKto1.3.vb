@@ -412,6 +412,7 @@ Partial Friend Class H5PVKto1
         ' shown.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PTermigO.Show()
     End Sub
 

@@ -429,6 +429,7 @@ Partial Friend Class H5PVKto1
         ' shown.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVermo.Show()
     End Sub
 
@@ -444,6 +445,7 @@ Partial Friend Class H5PVKto1
         ' next screen opened.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAltDatLoe.Show()
 
     End Sub

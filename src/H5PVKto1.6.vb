@@ -444,30 +444,35 @@ Partial Friend Class H5PVKto1
     Private Sub MnuStObj_Click(sender As Object, e As EventArgs) Handles MnuStObj.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObj1.Show()
     End Sub
 
     Private Sub MnuStEht_Click(sender As Object, e As EventArgs) Handles MnuStEht.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEht1.Show()
     End Sub
 
     Private Sub MnuStAnw_Click(sender As Object, e As EventArgs) Handles MnuStAnw.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAnw.Show()
     End Sub
 
     Private Sub MnuStAnz_Click(sender As Object, e As EventArgs) Handles MnuStAnz.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAnzSt.Show()
     End Sub
 
     Private Sub MnuStWordgO_Click(sender As Object, e As EventArgs) Handles MnuStWordgO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PWordgO.Show()
     End Sub
 
@@ -481,120 +486,140 @@ Partial Friend Class H5PVKto1
     Private Sub MnuBuchSolla_Click(sender As Object, e As EventArgs) Handles MnuBuchSolla.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSolla.Show()
     End Sub
 
     Private Sub MnuBuchSollO_Click(sender As Object, e As EventArgs) Handles MnuBuchSollO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollO.Show()
     End Sub
 
     Private Sub MnuBuchSollm_Click(sender As Object, e As EventArgs) Handles MnuBuchSollm.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSollm.Show()
     End Sub
 
     Private Sub MnuBuchZahl_Click(sender As Object, e As EventArgs) Handles MnuBuchZahl.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PZahl.Show()
     End Sub
 
     Private Sub MnuBuchLoe_Click(sender As Object, e As EventArgs) Handles MnuBuchLoe.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PBuLoe.Show()
     End Sub
 
     Private Sub MnuAusJour_Click(sender As Object, e As EventArgs) Handles MnuAusJour.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PJour.Show()
     End Sub
 
     Private Sub MnuAusEinzM_Click(sender As Object, e As EventArgs) Handles MnuAusEinzM.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinzM.Show()
     End Sub
 
     Private Sub MnuAusAusl_Click(sender As Object, e As EventArgs) Handles MnuAusAusl.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAusl.Show()
     End Sub
 
     Private Sub MnuAusKaut_Click(sender As Object, e As EventArgs) Handles MnuAusKaut.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKaut.Show()
     End Sub
 
     Private Sub MnuAusObjAu_Click(sender As Object, e As EventArgs) Handles MnuAusObjAu.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PObjAu.Show()
     End Sub
 
     Private Sub MnuAusEinUeb_Click(sender As Object, e As EventArgs) Handles MnuAusEinUeb.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PEinUeb.Show()
     End Sub
 
     Private Sub MnuAusVorSt_Click(sender As Object, e As EventArgs) Handles MnuAusVorSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PVorSt.Show()
     End Sub
 
     Private Sub MnuAusMWSt_Click(sender As Object, e As EventArgs) Handles MnuAusMWSt.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMwSt.Show()
     End Sub
 
     Private Sub MnuAusKonto_Click(sender As Object, e As EventArgs) Handles MnuAusKonto.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PKonto.Show()
     End Sub
 
     Private Sub MnuAusSaldogO_Click(sender As Object, e As EventArgs) Handles MnuAusSaldogO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldogO.Show()
     End Sub
 
     Private Sub MnuAusSaldoaO_Click(sender As Object, e As EventArgs) Handles MnuAusSaldoaO.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PSaldoaO.Show()
     End Sub
 
     Private Sub MnuAusMahn_Click(sender As Object, e As EventArgs) Handles MnuAusMahn.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PMahn.Show()
     End Sub
 
     Private Sub MnuAbrManA_Click(sender As Object, e As EventArgs) Handles MnuAbrManA.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PManA.Show()
     End Sub
 
     Private Sub MnuAbrAbr_Click(sender As Object, e As EventArgs) Handles MnuAbrAbr.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PAbr1.Show()
     End Sub
 
     Private Sub MnuAbrWPla_Click(sender As Object, e As EventArgs) Handles MnuAbrWPla.Click
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
         H5PWPla1.Show()
     End Sub
 

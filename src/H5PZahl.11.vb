@@ -566,6 +566,7 @@ Partial Friend Class H5PZahl
         ' All open files are closed before this screen closes and the next one is shown.
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         H5PVermo.Show()
 
@@ -654,6 +655,7 @@ Partial Friend Class H5PZahl
 
         FileClose()
         Me.Close()
+        If Me.Visible Then Exit Sub
 
         H5PAltDatLoe.Show()
 

@@ -436,59 +436,59 @@ Partial Friend Class H5PZahl
     End Sub
 
     Private Sub MnuStObj_Click(sender As Object, e As EventArgs) Handles MnuStObj.Click
-        FileClose() : Me.Close() : H5PObj1.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PObj1.Show()
     End Sub
     Private Sub MnuStVKto_Click(sender As Object, e As EventArgs) Handles MnuStVKto.Click
-        FileClose() : Me.Close() : H5PVKto1.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PVKto1.Show()
     End Sub
     Private Sub MnuStEht_Click(sender As Object, e As EventArgs) Handles MnuStEht.Click
-        FileClose() : Me.Close() : H5PEht1.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PEht1.Show()
     End Sub
     Private Sub MnuStAnw_Click(sender As Object, e As EventArgs) Handles MnuStAnw.Click
-        FileClose() : Me.Close() : H5PAnw.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PAnw.Show()
     End Sub
     Private Sub MnuStAnz_Click(sender As Object, e As EventArgs) Handles MnuStAnz.Click
-        FileClose() : Me.Close() : H5PAnzSt.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PAnzSt.Show()
     End Sub
     Private Sub MnuStWordgO_Click(sender As Object, e As EventArgs) Handles MnuStWordgO.Click
-        FileClose() : Me.Close() : H5PWordgO.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PWordgO.Show()
     End Sub
     Private Sub MnuStTermigO_Click(sender As Object, e As EventArgs) Handles MnuStTermigO.Click
-        FileClose() : Me.Close() : H5PTermigO.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PTermigO.Show()
     End Sub
     Private Sub MnuBuchSolla_Click(sender As Object, e As EventArgs) Handles MnuBuchSolla.Click
-        FileClose() : Me.Close() : H5PSolla.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PSolla.Show()
     End Sub
     Private Sub MnuBuchSollO_Click(sender As Object, e As EventArgs) Handles MnuBuchSollO.Click
-        FileClose() : Me.Close() : H5PSollO.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PSollO.Show()
     End Sub
     Private Sub MnuBuchSollm_Click(sender As Object, e As EventArgs) Handles MnuBuchSollm.Click
-        FileClose() : Me.Close() : H5PSollm.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PSollm.Show()
     End Sub
     Private Sub MnuBuchZahl_Click(sender As Object, e As EventArgs) Handles MnuBuchZahl.Click
         ' This screen is already open; the entry fields are cleared as by "Abbruch".
         ButtonZahlAbbruch_Click(sender, e)
     End Sub
     Private Sub MnuBuchLoe_Click(sender As Object, e As EventArgs) Handles MnuBuchLoe.Click
-        FileClose() : Me.Close() : H5PBuLoe.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PBuLoe.Show()
     End Sub
     Private Sub MnuAusJour_Click(sender As Object, e As EventArgs) Handles MnuAusJour.Click
-        FileClose() : Me.Close() : H5PJour.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PJour.Show()
     End Sub
     Private Sub MnuAusEinzM_Click(sender As Object, e As EventArgs) Handles MnuAusEinzM.Click
-        FileClose() : Me.Close() : H5PEinzM.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PEinzM.Show()
     End Sub
     Private Sub MnuAusAusl_Click(sender As Object, e As EventArgs) Handles MnuAusAusl.Click
-        FileClose() : Me.Close() : H5PAusl.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PAusl.Show()
     End Sub
     Private Sub MnuAusKaut_Click(sender As Object, e As EventArgs) Handles MnuAusKaut.Click
-        FileClose() : Me.Close() : H5PKaut.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PKaut.Show()
     End Sub
     Private Sub MnuAusObjAu_Click(sender As Object, e As EventArgs) Handles MnuAusObjAu.Click
-        FileClose() : Me.Close() : H5PObjAu.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PObjAu.Show()
     End Sub
     Private Sub MnuAusEinUeb_Click(sender As Object, e As EventArgs) Handles MnuAusEinUeb.Click
-        FileClose() : Me.Close() : H5PEinUeb.Show()
+        FileClose() : Me.Close() : If Not Me.Visible Then H5PEinUeb.Show()
     End Sub
 
 End Class
