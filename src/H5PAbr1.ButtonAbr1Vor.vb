@@ -16,7 +16,7 @@ Partial Friend Class H5PAbr1
             SubEht6Open()
             ' The EHT file has fixed 10000-byte records. Int drops a trailing partial record, so a
             ' file shorter than one record counts as 0.
-            HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000), Int32)
+            HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen), Int32)
             FileClose(DNr6Eht)
 
             ' A building without apartment records stops the run before any totals are built.
@@ -134,7 +134,7 @@ Partial Friend Class H5PAbr1
             SubZal6Open()
             ' The ZAL file has fixed 500-byte records, and IndZalEnd is the number of the last
             ' whole record.
-            IndZalEnd = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500), Int32)
+            IndZalEnd = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen), Int32)
             FileClose(DNr6Zal)
 
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

@@ -95,7 +95,7 @@ Partial Friend Class H5PAbr4
             ' Records are 10000 bytes long, and the count is the whole number of records. For
             ' example, 250000 bytes give 25. A trailing partial record is not read.
             HEhtSatzAnz =
-                CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+                CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
             ' With no records, the list keeps only its columns and all totals stay zero. None of
             ' the warnings below are raised.
@@ -526,7 +526,7 @@ Partial Friend Class H5PAbr4
             H5PALLG2.SubZal6Open()
             ' Payment records are 500 bytes long. For example, a 60000-byte file holds 120
             ' records.
-            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
             FileClose(DNr6Zal)
             For IndZalAnf = 1 To IndZalEnd
                 HZalSatzNr = IndZalAnf

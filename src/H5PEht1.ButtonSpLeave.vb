@@ -72,7 +72,7 @@ Partial Friend Class H5PEht1
 
                 ' The new record number is derived from the file size. Example: a 30000-byte file
                 ' gives 30000 / 10000 + 1 = 4, so the record goes after the third block.
-                HEhtSatzNr = (FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000) + 1
+                HEhtSatzNr = (FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen) + 1
 
                 HEhtSKZ = "EHT61"
                 SubEht6PutH()

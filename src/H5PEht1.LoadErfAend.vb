@@ -256,7 +256,7 @@ Partial Friend Class H5PEht1
             ListViewEhtNr.ListViewItemSorter = Nothing
 
             SubEht6Open()
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
 
             Me.Cursor = Cursors.WaitCursor
@@ -414,7 +414,7 @@ Partial Friend Class H5PEht1
 10:     Try
             If HEhtErfAend <> "E" Then Exit Sub
             SubEht6Open()
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             For IndEhtAnf = 1 To HEhtSatzAnz
                 HEhtSatzNr = IndEhtAnf

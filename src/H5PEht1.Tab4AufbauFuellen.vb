@@ -87,7 +87,7 @@ Partial Friend Class H5PEht1
             If HFileInfoDaten.Exists Then
                 ' The record count assumes fixed records of 500 bytes; a 25,000-byte file gives 50
                 ' records. An empty file gives zero, and the loop body never runs.
-                H5PKonst.IndZalEnd = CInt(HFileInfoDaten.Length / 500)
+                H5PKonst.IndZalEnd = CInt(HFileInfoDaten.Length / H5PKonst.HZal6SatzLen)
                 ' The loop counter is the shared field IndZalAnf, and records are numbered from 1,
                 ' so any other code using IndZalAnf or IndZalEnd sees them changed after this
                 ' call.

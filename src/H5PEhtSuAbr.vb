@@ -62,7 +62,7 @@ Friend Class H5PEhtSuAbr
             Dim HEhtNrGezaehlt As New List(Of Short)
 
             SubEht6Open()
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             For IndEhtAnf = 1 To HEhtSatzAnz
                 HEhtSatzNr = IndEhtAnf
                 SubEht6GetH()
