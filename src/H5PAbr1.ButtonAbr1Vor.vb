@@ -78,7 +78,7 @@ Partial Friend Class H5PAbr1
 
             'Arrays löschen
             ReDim TVKtoAbr2(99, 2)
-            ReDim TVerArt(63)
+            ReDim TVerArt(KVerMax)
             'Rückstellungs- und Soll-Kto-Felder löschen
             HEinzRueckSu1VorJ = 0
             HEinzRueckSu2VorJ = 0

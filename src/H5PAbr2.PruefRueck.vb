@@ -252,9 +252,9 @@ Partial Friend Class H5PAbr2
 
 			' ReDim clears all flags, indices 0 to 63, on each press; flags set for one refund
 			' stay set during the checks of the following ones.
-			ReDim TVerArt(63)
+			ReDim TVerArt(KVerMax)
 
-			For Z1 = 1 To 63
+			For Z1 = 1 To KVerMax
 				TVerArt(Z1) = 0
 			Next Z1
 			' Refunds are checked in the order 1 to 4, and the first one whose key lacks house
