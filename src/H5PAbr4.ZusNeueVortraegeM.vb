@@ -51,7 +51,7 @@ Partial Class H5PAbr4
 120:        For IndEhtAnf = 0 To CShort(ListViewEhtNr.Items.Count - 1)
                 SZeile = 0
                 '-------------------
-122:            LVItemEhtNr = CType(ListViewEhtNr.Items.Item(CInt(IndEhtAnf)), ListViewItem)
+122:            LVItemEhtNr = ListViewEhtNr.Items.Item(IndEhtAnf)
 
                 HText1 = LVItemEhtNr.SubItems.Item(0).Text
 

@@ -131,14 +131,14 @@ Partial Friend Class H5PEht1
 
 
         '--------------------------------------------------------
-        HEhtZ1Nr = CStr(TxtEht1Tab2Z1Nr.Text)
+        HEhtZ1Nr = TxtEht1Tab2Z1Nr.Text
         ' Meter numbers are taken as typed text with no check, so an empty box is accepted. They
         ' are stored before the readings below are checked, so they are kept even if a reading
         ' later fails.
-        HEhtZ2Nr = CStr(TxtEht1Tab2Z2Nr.Text)
-        HEhtZ3Nr = CStr(TxtEht1Tab2Z3Nr.Text)
-        HEhtZ4Nr = CStr(TxtEht1Tab2Z4Nr.Text)
-        HEhtZ5Nr = CStr(TxtEht1Tab2Z5Nr.Text)
+        HEhtZ2Nr = TxtEht1Tab2Z2Nr.Text
+        HEhtZ3Nr = TxtEht1Tab2Z3Nr.Text
+        HEhtZ4Nr = TxtEht1Tab2Z4Nr.Text
+        HEhtZ5Nr = TxtEht1Tab2Z5Nr.Text
         '--------------------------------------------------------
         If IsNumeric(TxtEht1Tab2Z1Anf.Text) AndAlso FunDecOk(TxtEht1Tab2Z1Anf.Text) Then
             ' For meter readings the message uses the meter's label, not the reading's own label.
