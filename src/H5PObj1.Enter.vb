@@ -429,18 +429,10 @@ Partial Class H5PObj1
         LblObj1Tab0UStIdNrHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    ''' <summary>
-    ''' This handler serves LblObj1Tab1Ueb3BevBkHilfe. The Handles clause, not the method name,
-    ''' decides which label it reacts to.
-    ''' </summary>
-    Private Sub LblObj1Tab1Ueb2BevBkHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.MouseEnter
+    Private Sub LblObj1Tab1Ueb3BevBkHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.MouseEnter
         LblObj1Tab1Ueb3BevBkHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
-    ''' <summary>
-    ''' This handler serves LblObj1Tab1Ueb3KtoAnfHilfe. The Handles clause decides which label it
-    ''' reacts to.
-    ''' </summary>
-    Private Sub LblObj1Tab1Ueb2KtoAnfHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3KtoAnfHilfe.MouseEnter
+    Private Sub LblObj1Tab1Ueb3KtoAnfHilfe_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3KtoAnfHilfe.MouseEnter
         LblObj1Tab1Ueb3KtoAnfHilfe.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 

@@ -214,36 +214,32 @@ Partial Friend Class H5PObj1
         TxtObj1Tab0UStIdNr.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause ties this method to TxtObj1Tab1BkKtoInh1, not the method name. The same
-    ''' holds for the five handlers below.
-    ''' </summary>
-    Private Sub TxtObj1Tab1Bk1KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh1.Enter
+    Private Sub TxtObj1Tab1BkKtoInh1_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh1.Enter
         TxtObj1Tab1BkKtoInh1.Text = Trim(TxtObj1Tab1BkKtoInh1.Text)
         TxtObj1Tab1BkKtoInh1.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtObj1Tab1Bk2KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh2.Enter
+    Private Sub TxtObj1Tab1BkKtoInh2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh2.Enter
         TxtObj1Tab1BkKtoInh2.Text = Trim(TxtObj1Tab1BkKtoInh2.Text)
         TxtObj1Tab1BkKtoInh2.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtObj1Tab1Bk3KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh3.Enter
+    Private Sub TxtObj1Tab1BkKtoInh3_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh3.Enter
         TxtObj1Tab1BkKtoInh3.Text = Trim(TxtObj1Tab1BkKtoInh3.Text)
         TxtObj1Tab1BkKtoInh3.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtObj1Tab1Bk4KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh4.Enter
+    Private Sub TxtObj1Tab1BkKtoInh4_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh4.Enter
         TxtObj1Tab1BkKtoInh4.Text = Trim(TxtObj1Tab1BkKtoInh4.Text)
         TxtObj1Tab1BkKtoInh4.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtObj1Tab1Bk5KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh5.Enter
+    Private Sub TxtObj1Tab1BkKtoInh5_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh5.Enter
         TxtObj1Tab1BkKtoInh5.Text = Trim(TxtObj1Tab1BkKtoInh5.Text)
         TxtObj1Tab1BkKtoInh5.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub
 
-    Private Sub TxtObj1Tab1Bk6KtoInh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh6.Enter
+    Private Sub TxtObj1Tab1BkKtoInh6_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtObj1Tab1BkKtoInh6.Enter
         TxtObj1Tab1BkKtoInh6.Text = Trim(TxtObj1Tab1BkKtoInh6.Text)
         TxtObj1Tab1BkKtoInh6.BackColor = Haus6Start.LblColorEnter.BackColor
     End Sub

@@ -49,7 +49,7 @@ Partial Friend Class H5PObj1
 		' Anchored at the text box, not at the help label.
 		Help.ShowPopup(Me, H5PKonst.Hilfe, TxtObj1Tab0UStIdNr.PointToScreen(New Point(100, 20)))
 	End Sub
-	Private Sub LblObj1Tab1Ueb2BevBkHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.Click
+	Private Sub LblObj1Tab1Ueb3BevBkHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.Click
 		H5PKonst.Hilfe = "Die 6 Bankkonten gelten nur für dieses Haus."
 		H5PKonst.Hilfe = H5PKonst.Hilfe & vbNewLine & "Ein einziges Bankkonto für das Haus wird als 'bevorzugt' markiert."
 		H5PKonst.Hilfe = H5PKonst.Hilfe & vbNewLine & "Das bevorzugte Bankkonto wird in verschiedenen Bildschirmen immer zuerst angezeigt."
@@ -94,7 +94,7 @@ Partial Friend Class H5PObj1
 		H5PKonst.Hilfe = "Die Anzahl der Stellplätze des Hauses als Verteilerschlüssel, sofern Ausgaben nach Stellplätzen verteilt werden. "
 		Help.ShowPopup(Me, H5PKonst.Hilfe, TxtObj1Tab2StpAnz.PointToScreen(New Point(100, 20)))
 	End Sub
-	Private Sub LblObj1Tab2Z15BezHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblObj1Tab2Ueb2KBezZ15Hilfe.Click
+	Private Sub LblObj1Tab2Ueb2KBezZ15Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblObj1Tab2Ueb2KBezZ15Hilfe.Click
 		H5PKonst.Hilfe = "Sie können hier für die Zähler und Zusammenfassung der Zähler die gültigen Bezeichnungen vergeben."
 		H5PKonst.Hilfe = H5PKonst.Hilfe & vbNewLine & "Die vorgegebene Zählerbezeichnung, z.B. Zähler 1, wird hier geändert, z.B. Wasser."
 		H5PKonst.Hilfe = H5PKonst.Hilfe & vbNewLine & "Die neue Bezeichnung der Zähler erscheint in allen Auswertungen. "

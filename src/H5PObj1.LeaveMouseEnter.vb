@@ -1,24 +1,14 @@
 Partial Friend Class H5PObj1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The Handles clause, not the method name, decides which control this runs for. Here it is
-    ''' wired to LblObj1Tab1Ueb3BevBkHilfe and recolours that same label. Renaming the method
-    ''' changes nothing; renaming the label means editing both the Handles clause and the
-    ''' assignment.
-    ''' </summary>
-    Private Sub LblObj1Tab1Ueb2BevBkHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.MouseLeave
+    Private Sub LblObj1Tab1Ueb3BevBkHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3BevBkHilfe.MouseLeave
         ' A help label cannot take focus, so its reset is tied to the pointer leaving instead of
         ' to Leave. The colour is read from the start form on each call, so a colour changed there
         ' shows from the next pointer exit on.
         LblObj1Tab1Ueb3BevBkHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
-    ''' <summary>
-    ''' As above, the Handles clause and the assignment both name LblObj1Tab1Ueb3KtoAnfHilfe, so
-    ''' those two must change together. The method name plays no part in the wiring.
-    ''' </summary>
-    Private Sub LblObj1Tab1Ueb2KtoAnfHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3KtoAnfHilfe.MouseLeave
+    Private Sub LblObj1Tab1Ueb3KtoAnfHilfe_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblObj1Tab1Ueb3KtoAnfHilfe.MouseLeave
         LblObj1Tab1Ueb3KtoAnfHilfe.BackColor = Haus6Start.LblColorLeave.BackColor
     End Sub
 
