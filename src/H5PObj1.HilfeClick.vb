@@ -366,7 +366,6 @@ ErrorHandler:
 		End
 	End Sub
 	Private Sub ButtonObj1Abbruch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonObj1Abbruch.Click
-		Dim S As Short
 		On Error GoTo ErrorHandler
 360:	H5PKonst.ZKeyPress = 0
 		' Verhindern des Enter-Schlüssels, der sonst zum OK-Button ausgeführt wird
@@ -385,8 +384,7 @@ ErrorHandler:
 		End If
 380:	For Each LVItemObjNr In ListViewObjNr.SelectedItems
 			' The house number is read from column 1, the same column the selection handler uses.
-			S = CShort(LVItemObjNr.SubItems(1).Text)
-			H5PKonst.H6ObjNr = S
+			H5PKonst.H6ObjNr = CShort(LVItemObjNr.SubItems(1).Text)
 400:		If H5PKonst.H6ObjNr < 1 Or H5PKonst.H6ObjNr > 999 Then
 430:			MsgBox("Haus Nr. von 1 - 999 !", MsgBoxStyle.Critical, H5PKonst.HProgBez)
 				Exit Sub
