@@ -243,7 +243,7 @@ Partial Friend Class H5PAnzSt
             e.Graphics.DrawString(HTextUeb1, HDruFontBold, Brushes.Black, XPos, YPos)
             e.Graphics.DrawString(HTagesDatumTTMMJJJJ, HDruFont, Brushes.Black, XPosDatumSeite, YPos)
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(StiftD4, CSng(XPos1), CSng(YPos), CSng(XPos1 + HDruStriWeite), CSng(YPos))
+            e.Graphics.DrawLine(StiftD4, XPos1, YPos, XPos1 + HDruStriWeite, YPos)
             SZ = SZ + 1
             e.Graphics.DrawString("Seite " & SZ, HDruFont, Brushes.Black, XPosDatumSeite, YPos)
             If TxtAnzStAnwesenheitOrtDatum.Visible Then
@@ -252,11 +252,11 @@ Partial Friend Class H5PAnzSt
             End If
 510:        XPos = HSysDruRandLinks
             YPos = YPos + 2 * HDruZeilenhoehe
-            e.Graphics.DrawLine(StiftD3, CSng(XPos), CSng(YPos), CSng(XPos + HDruBlattWeiteGes), CSng(YPos))
+            e.Graphics.DrawLine(StiftD3, XPos, YPos, XPos + HDruBlattWeiteGes, YPos)
             YPos = YPos + 0.5
             SubAnzStDruZeile(e, Nothing)
             YPos = YPos + HDruZeilenhoehe
-            e.Graphics.DrawLine(StiftD3, CSng(HSysDruRandLinks), CSng(YPos), CSng(HSysDruRandLinks + HDruBlattWeiteGes), CSng(YPos))
+            e.Graphics.DrawLine(StiftD3, HSysDruRandLinks, YPos, HSysDruRandLinks + HDruBlattWeiteGes, YPos)
             YPos = YPos + 0.5 - HDruZeilenhoehe
 530:        For HDruZ1 = HDruZ2 To ListViewAnzeige.Items.Count - 1
                 YPos = YPos + HDruZeilenhoehe
@@ -297,10 +297,10 @@ Partial Friend Class H5PAnzSt
             HDruFeldWeite = ListViewAnzeige.Columns(Z1).Width * HDruBlattWeiteGes / HDruLVWeite
             If ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right Then
                 SF = New StringFormat With {.Alignment = StringAlignment.Far}
-                e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos + HDruFeldWeite), CSng(YPos), SF)
+                e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, XPos + HDruFeldWeite, YPos, SF)
             Else
                 SF = New StringFormat With {.Alignment = StringAlignment.Near}
-                e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos), CSng(YPos), SF)
+                e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, XPos, YPos, SF)
             End If
             SF.Dispose()
             XPos = XPos + HDruFeldWeite
