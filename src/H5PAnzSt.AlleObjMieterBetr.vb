@@ -173,7 +173,7 @@ Partial Friend Class H5PAnzSt
 
                 ' Records are fixed at 10000 bytes and numbered from 1. A file of 250000 bytes
                 ' gives 25 records, and a partial trailing record is dropped by Int.
-                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
                 FileClose(DNr6Eht)
 
                 Dim LoopAnzahl As Int16 = 0

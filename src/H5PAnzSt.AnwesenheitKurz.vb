@@ -126,7 +126,7 @@ Partial Class H5PAnzSt
                 SubEht6Open()
                 ' Each record is 10000 bytes, so the record count is the file length divided by
                 ' 10000. Int drops a partial record at the end, so 250000 bytes gives 25 records.
-                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
                 FileClose(DNr6Eht)
                 Cursor = Cursors.WaitCursor
 

@@ -125,7 +125,7 @@ Partial Friend Class H5PAnzSt
                 ' Owner records are fixed blocks of 10000 bytes, so the record count is the file
                 ' length divided by 10000. Int drops a partial trailing block: 250000 bytes give
                 ' 25 records, and 254999 bytes also give 25.
-                HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000), Int32)
+                HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen), Int32)
                 FileClose(DNr6Eht)
 
                 Cursor = Cursors.WaitCursor

@@ -92,7 +92,7 @@ Partial Class H5PAnzSt
 
                 ' Each record is 10000 bytes, and Int drops any incomplete record at the end: a
                 ' file of 250000 bytes holds 25 records.
-                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw + HDatei36 + "EHT") / 10000))
+                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw + HDatei36 + "EHT") / HEht6SatzLen))
                 FileClose(DNr6Eht)
 
                 Me.Cursor = Cursors.WaitCursor

@@ -62,7 +62,7 @@ Partial Class H5PAnzSt
                 ' Records are fixed at 10000 bytes, and Int drops a partial trailing record. For
                 ' example, a 25,005-byte file gives 2 records, read as numbers 1 and 2.
                 H5PKonst.HEhtSatzAnz = Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & _
-                                      "EHT") / 10000)
+                                      "EHT") / HEht6SatzLen)
                 ' The file is closed before the zero check so that Exit Sub leaves no file number
                 ' open.
                 FileClose(H5PKonst.DNr6Eht)

@@ -113,7 +113,7 @@ Partial Friend Class H5PAnzSt
                 'Sätze
                 SubEht6Open()
                 'Satzanzahl ermitteln
-                HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000), Int32)
+                HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen), Int32)
 
                 ' The record count assumes fixed 10000-byte records. A 250000-byte file gives 25
                 ' records, and Int drops any trailing partial record.

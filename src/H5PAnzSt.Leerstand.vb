@@ -83,7 +83,7 @@ Partial Friend Class H5PAnzSt
                 'Schleife über alle Einheiten Beginn
                 '---------------------------------------------------
                 'Anzahl Einheiten ermitteln APR 22
-                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
                 ' The unit file was only opened for the record count. Each record below opens and
                 ' closes it on its own.
                 FileClose(DNr6Eht)

@@ -103,7 +103,7 @@ Partial Friend Class H5PAnzSt
 100:			SubEht6Open()
 				' Records are fixed at 10000 bytes and numbered from 1. Int drops a trailing
 				' partial record, so 250000 bytes gives 25 records.
-				H5PKonst.HEhtSatzAnz = VB.Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / 10000)
+				H5PKonst.HEhtSatzAnz = VB.Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / H5PKonst.HEht6SatzLen)
 				FileClose(H5PKonst.DNr6Eht)
 				Cursor = Cursors.WaitCursor
 				HStaEhtAlpha = 0

@@ -98,7 +98,7 @@ Partial Friend Class H5PAnzSt
                 ' 250000 bytes give 25 records, and 255000 bytes also give 25, so a trailing
                 ' partial block is never read. A file under 10000 bytes gives 0, and the loop
                 ' below does not run.
-                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+                HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
 
                 FileClose(DNr6Eht)
 

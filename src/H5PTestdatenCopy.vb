@@ -49,7 +49,7 @@ Partial Friend Class H5PTestdatenCopy
                     ' The test file is opened here with the explicit test path, in Random mode
                     ' with records of 6000 bytes, instead of through SubObj6Open as on the live
                     ' side.
-                    FileOpen(DNr6Obj, Haus6DatenTestLw & HDatei36 & "OBT", OpenMode.Random, OpenAccess.ReadWrite, , 6000)
+                    FileOpen(DNr6Obj, Haus6DatenTestLw & HDatei36 & "OBT", OpenMode.Random, OpenAccess.ReadWrite, , HObj6SatzLen)
                     SubObj6GetH()
 220:
                     ' Closed inside the loop, so each of up to 999 houses takes and frees one file

@@ -322,7 +322,7 @@ Partial Friend Class H5PVKto1
             HVKtoNr = CShort(ListViewVKtoNr.SelectedItems.Item(0).SubItems.Item(1).Text)
             HVKto1BuAnz = 0
 310:        SubZal6Open()
-            For HZalSatzNr = 1 To Int(LOF(DNr6Zal) / 500)
+            For HZalSatzNr = 1 To Int(LOF(DNr6Zal) / HZal6SatzLen)
                 SubZal6GetH()
                 If HZalVKtoNr = HVKtoNr And VB.Left(HZalSKZ, 3) = "ZAL" Then HVKto1BuAnz = HVKto1BuAnz + 1
             Next
