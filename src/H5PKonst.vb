@@ -908,16 +908,16 @@ Module H5PKonst
     Public HTVKtoGeladen As Boolean
     ''' <summary>
     ''' Equals the upper bound of TVerText, TVerTK8 and TVerArt, whose indices run 0 to 63. The
-    ''' processing codes below reach 63 with KZaehl345. A code above 63 needs this constant and
-    ''' those three array bounds raised together.
+    ''' processing codes below reach 63 with KZaehl345. A code above 63 needs this constant
+    ''' raised; the three arrays take their bound from it.
     ''' </summary>
     Public Const KVerMax As Short = 63 'Anzahl möglicher Verarbeitungsarten (VerMner+1 in Excel)
     Public HTVKtoMwStProz As Decimal
     Public HTVKtoBem As String
     ' Tabellen der Verarbeitungsarten und Ehten-Konten
-    Public TVerText(63) As String
-    Public TVerTK8(63) As String
-    Public TVerArt(63) As Short
+    Public TVerText(KVerMax) As String
+    Public TVerTK8(KVerMax) As String
+    Public TVerArt(KVerMax) As Short
     ''' <summary>
     ''' With an upper bound of 99, indices run 0 to 99: one slot for each account number 1 to 99,
     ''' plus index 0.

@@ -360,7 +360,7 @@ Partial Friend Class H5PVKto1
     Private Sub CboVKto1Ver_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboVKto1Ver.SelectedIndexChanged
         HVKto1EinVer = 0
         If CboVKto1Ver.SelectedIndex < 0 Then Exit Sub
-        For Z1 = 1 To 63
+        For Z1 = 1 To KVerMax
             If CboVKto1Ver.Items.Item(CboVKto1Ver.SelectedIndex) = TVerText(Z1) Then HVKto1EinVer = Z1
         Next Z1
         If HVKto1EinVer <> HVKto1AltVer Then ZKeyPress = ZKeyPress + 1

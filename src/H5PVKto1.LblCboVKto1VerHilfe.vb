@@ -45,7 +45,7 @@ Partial Friend Class H5PVKto1
         ' Every help text number from 1 to 63 is checked against the selected entry. The loop does
         ' not stop at a match, so if two entries in TVerText have the same text, the higher number
         ' decides.
-        Do Until Z1 > 63
+        Do Until Z1 > KVerMax
             If CboVKto1Ver.Items.Item(CboVKto1Ver.SelectedIndex) = TVerText(Z1) Then
                 ' The number of the matching text is kept in HVKto1VerArt and selects the help
                 ' text below.
