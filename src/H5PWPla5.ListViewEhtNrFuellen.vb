@@ -71,12 +71,7 @@ Partial Friend Class H5PWPla5
                 LVItemEhtNr = ListViewEhtNr.Items.Add(CStr(Nothing)) '07.11.05
 
                 H5PKonst.HFunAnz1 = H5PKonst.HEhtNr1 : H5PKonst.HFunAnz2 = H5PKonst.HEhtNr2
-                Dim HFunAnz11 As Short = CShort(H5PKonst.HFunAnz1) : Dim HFunAnz22 As Short = CShort(H5PKonst.HFunAnz2)
-                Dim FunAnzEhtNr1 As String = H5PALLG2.FunAnzEhtNr12(HFunAnz11, HFunAnz22)
-                ' The locals are copied back after the call, so the shared fields end up holding
-                ' whatever the call left in them.
-                H5PKonst.HFunAnz2 = HFunAnz22 : H5PKonst.HFunAnz1 = HFunAnz11
-                H5PKonst.HText1 = FunAnzEhtNr1
+                H5PKonst.HText1 = H5PALLG2.FunAnzEhtNr12(H5PKonst.HFunAnz1, H5PKonst.HFunAnz2)
                 LVItemEhtNr.SubItems.Add(H5PKonst.HText1) 'Int1 08.11.05
                 LVItemEhtNr.SubItems.Add(H5PKonst.HEhtNr1.ToString) 'Int2 02.06.06
                 LVItemEhtNr.SubItems.Add(H5PKonst.HEhtNr2.ToString) 'Int3 02.06.06
@@ -121,10 +116,7 @@ Partial Friend Class H5PWPla5
                 ' The complement to 100 goes into hidden column 16, so a higher unit number gives
                 ' a lower value. For example, unit 3 in section 1 yields 97 and 99.
                 H5PKonst.HFunAnz1 = 100 - H5PKonst.HEhtNr1 : H5PKonst.HFunAnz2 = 100 - H5PKonst.HEhtNr2
-                Dim HFunAnz111 As Short = CShort(H5PKonst.HFunAnz1) : Dim HFunAnz222 As Short = CShort(H5PKonst.HFunAnz2)
-                Dim FunAnzEhtNr11 As String = H5PALLG2.FunAnzEhtNr12(HFunAnz111, HFunAnz222)
-                H5PKonst.HFunAnz2 = HFunAnz222 : H5PKonst.HFunAnz1 = HFunAnz111
-                H5PKonst.HText1 = FunAnzEhtNr11
+                H5PKonst.HText1 = H5PALLG2.FunAnzEhtNr12(H5PKonst.HFunAnz1, H5PKonst.HFunAnz2)
                 LVItemEhtNr.SubItems.Add(H5PKonst.HText1)
                 ' Normalised copies of alpha code, name and location go into hidden columns 17 to
                 ' 19, next to the shown texts.
