@@ -55,7 +55,7 @@ Partial Module H5PALLG2
             'Menus
 350:
             Dim TmpBsMenu As Font
-            TmpBsMenu = New Font(Trim(HSysBsFontNameMenus), CSng(HSysBsFontSizeMenus))
+            TmpBsMenu = New Font(Trim(HSysBsFontNameMenus), HSysBsFontSizeMenus)
             Haus6Start.LblBsFontMenus.Font = TmpBsMenu
             If (HSysBsFontBoldMenus = True And HSysBsFontItalicMenus = True) Then
                 Haus6Start.LblBsFontMenus.Font = New Font(Haus6Start.LblBsFontMenus.Font, FontStyle.Bold Or FontStyle.Italic)

@@ -221,7 +221,7 @@ Errortrap:
                 ' A height equal to the full value marks the list as expanded; Esc collapses only
                 ' the first expanded list per press.
                 If ListViewObjNr.Height = HListViewObjNrHoeheVoll Then  'ListView angezeigt ?
-                    ListViewObjNr.Height = CInt(HListViewObjNrHoeheKlein)
+                    ListViewObjNr.Height = HListViewObjNrHoeheKlein
                     ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
                     If ListViewObjNr.SelectedItems.Count > 0 Then
 310:                    HListViewObjNrIndex = ListViewObjNr.SelectedIndices(0)
@@ -232,7 +232,7 @@ Errortrap:
                     Exit Sub
                 End If                                                  'ListView angezeigt ?
                 If ListViewAnzeige.Height = HListViewAnzeigeHoeheVoll Then  'ListView angezeigt ?
-                    ListViewAnzeige.Height = CInt(HListViewAnzeigeHoeheKlein)
+                    ListViewAnzeige.Height = HListViewAnzeigeHoeheKlein
                     ListViewAnzeige.BackColor = Haus6Start.LblColorLeave.BackColor
                     If ListViewAnzeige.SelectedItems.Count > 0 Then
 410:                    HListViewAnzeigeIndex = ListViewAnzeige.SelectedIndices(0)

@@ -206,13 +206,13 @@ Partial Class H5PWPla1
             ' HAbr2RueckSu and HRueckAuft values from earlier remain as they were.
             If H5PKonst.HObjEM = "E" Then
                 H5PKonst.HAbr2RueckSu1 = H5PKonst.HObjR1AltBetr
-                H5PKonst.HRueckAuft1 = CType(H5PKonst.HObjR1AltVer, Decimal)
+                H5PKonst.HRueckAuft1 = H5PKonst.HObjR1AltVer
                 H5PKonst.HAbr2RueckSu2 = H5PKonst.HObjR2AltBetr
-                H5PKonst.HRueckAuft2 = CType(H5PKonst.HObjR2AltVer, Decimal)
+                H5PKonst.HRueckAuft2 = H5PKonst.HObjR2AltVer
                 H5PKonst.HAbr2RueckSu3 = H5PKonst.HObjR3AltBetr
-                H5PKonst.HRueckAuft3 = CType(H5PKonst.HObjR3AltVer, Decimal)
+                H5PKonst.HRueckAuft3 = H5PKonst.HObjR3AltVer
                 H5PKonst.HAbr2RueckSu4 = H5PKonst.HObjR4AltBetr
-                H5PKonst.HRueckAuft4 = CType(H5PKonst.HObjR4AltVer, Decimal)
+                H5PKonst.HRueckAuft4 = H5PKonst.HObjR4AltVer
             End If
 
         Catch ex As Exception

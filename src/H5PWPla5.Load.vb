@@ -279,9 +279,9 @@ Partial Friend Class H5PWPla5
 400:
         SubWPla5TabLoe()
         ' The three person sums start at zero on every load, before the unit list is filled.
-        HSuPers1 = CDec(0)
-        HSuPers2 = CDec(0)
-        HSuPers3 = CDec(0)
+        HSuPers1 = 0
+        HSuPers2 = 0
+        HSuPers3 = 0
         SubListViewEhtNrFuellen()
         If ListViewEhtNr.Items.Count > 0 Then
             ListViewEhtNr.Items(0).Selected = True

@@ -65,7 +65,7 @@ Partial Friend Class H5PWPla5
             For IndEhtAnf = 0 To CType(ListViewEhtNr.Items.Count - 1, Short)   '** ListViewEhtNr
 
 122:
-                LVItemEhtNr = CType(ListViewEhtNr.Items(IndEhtAnf), ListViewItem)     '** ListViewEhtNr
+                LVItemEhtNr = ListViewEhtNr.Items(IndEhtAnf)     '** ListViewEhtNr
                 HText1 = LVItemEhtNr.SubItems(0).Text      '** Wohnung
                 LVItemZus = ListViewZus.Items.Add(HText1)  '** die Wohnung in die 1.Spalte der ListViewZus einsetzen
 
@@ -213,7 +213,7 @@ Partial Friend Class H5PWPla5
                 Dim HSuZeile As Decimal = 0   '*** Summe in der Zeile
 
 122:
-                LVItemEhtNr = CType(ListViewEhtNr.Items(IndEhtAnf), ListViewItem)     '** ListViewEhtNr
+                LVItemEhtNr = ListViewEhtNr.Items(IndEhtAnf)     '** ListViewEhtNr
                 HText1 = LVItemEhtNr.SubItems(0).Text      '** Wohnung
                 LVItemZus = ListViewZus.Items.Add(HText1)  '** die Wohnung in die 1.Spalte der ListViewZus einsetzen
 
