@@ -67,7 +67,7 @@ Partial Module H5PALLG2
 			
 			' Random access with 1024-byte records; the extension is characters 4 to 6 of the name
 			' from FunDatei6Name.
-			FileOpen(DNr6Anw, Haus6DatenLw & "H6DANW." & Mid(HDatei36, 4, 3), OpenMode.Random, OpenAccess.ReadWrite, , 1024)
+			FileOpen(DNr6Anw, Haus6DatenLw & "H6DANW." & Mid(HDatei36, 4, 3), OpenMode.Random, OpenAccess.ReadWrite, , H6AnwSatzLen)
 			
 		Catch ex As Exception
 			HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubAnw6Open !" & vbNewLine & "Fehlerzeile = " & Err.Erl
@@ -160,7 +160,7 @@ Partial Module H5PALLG2
 			
 			' This assumes 500-byte payment records; Int drops a partial trailing record. For
 			' example, 1250 bytes gives 2 records.
-			IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+			IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
 			FileClose(DNr6Zal)
 			
 			For IndZalAnf = 1 To IndZalEnd

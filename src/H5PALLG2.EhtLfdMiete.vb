@@ -114,7 +114,7 @@ Partial Module H5PALLG2
 70:         HDatei1 = H6ObjNr
             HDatei36 = FunDatei6Name(HDatei1)
             DNr6Eht = FreeFile()
-            FileOpen(DNr6Eht, Haus6DatenLw & HDatei36 & "EHT", OpenMode.Random, OpenAccess.ReadWrite, , 10000)
+            FileOpen(DNr6Eht, Haus6DatenLw & HDatei36 & "EHT", OpenMode.Random, OpenAccess.ReadWrite, , HEht6SatzLen)
 
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubEht6Open !" & ControlChars.CrLf & "Fehlerzeile = " & Err.Erl

@@ -31,7 +31,7 @@ Partial Module H5PALLG2
             ' The record length 10000 must match the divisor used to count the records of the EHT
             ' file. A trailing partial record there is not counted.
             FileOpen(DNr6DEhtNeu, H5PKonst.Haus6DatenLw & "H6ZwEht.TMP", OpenMode.Random, _
-                     OpenAccess.ReadWrite, OpenShare.Default, 10000)
+                     OpenAccess.ReadWrite, OpenShare.Default, H5PKonst.HEht6SatzLen)
 
             ' Starts at 0 and is raised before each FilePut, so the first kept record becomes
             ' record 1 of the random file.
@@ -44,7 +44,7 @@ Partial Module H5PALLG2
             '-------------------------------------------------
 
             'Anfang SubEhtMitZaehler Schleife 3
-            Dim HZwDORAnzahl As Integer = CInt(Int(FileSystem.FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / 10000))
+            Dim HZwDORAnzahl As Integer = CInt(Int(FileSystem.FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / H5PKonst.HEht6SatzLen))
 
             'H6DEhtSatz als Datei H6DEHT.. schreiben, die H6EHtSatz ist bereits gespeichert
             For H5PKonst.HEhtSatzNr = 1 To HZwDORAnzahl

@@ -44,7 +44,7 @@ Partial Module H5PALLG2
             ' The record count assumes fixed 10000-byte records, and Int drops a partial tail. For
             ' example, 25000 bytes gives 2 records. An empty file gives 0, so the loop does not
             ' run, all sums stay 0 and each nonzero house total is reported as a mismatch.
-            HEhtSatzAnz = Int(FileLen(HAUS6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(HAUS6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
 
             'EHT-Datei schließen
             FileClose(DNr6Eht)

@@ -25,7 +25,7 @@ Partial Module H5PALLG2
             ' fit in 6000 bytes, or the write raises an error. Random mode also creates the file
             ' if it does not exist yet.
             FileOpen(DNr6Obj, Haus6DatenLw & HDatei36 & "OBT", OpenMode.Random, _
-            OpenAccess.ReadWrite, OpenShare.Default, 6000)
+            OpenAccess.ReadWrite, OpenShare.Default, HObj6SatzLen)
 
         Catch ex As Exception    'Fehlerbehandlung ==========================
             ' Err.Erl reports a numeric line label; 50 is the label in this routine, so the

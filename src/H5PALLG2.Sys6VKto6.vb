@@ -161,7 +161,7 @@ Partial Module H5PALLG2
         Try
 
 20:         DNr6Sys = FreeFile()
-25:         FileOpen(DNr6Sys, Haus6DatenLw & "H6DSYS", OpenMode.Random, OpenAccess.ReadWrite, , 4096)
+25:         FileOpen(DNr6Sys, Haus6DatenLw & "H6DSYS", OpenMode.Random, OpenAccess.ReadWrite, , HSys6SatzLen)
 
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubSys6Open !" & vbCrLf _
@@ -316,7 +316,7 @@ Partial Module H5PALLG2
             ' Erstellen einer temporaeren H6DZAL-Datei
             Dim DNr4 As Short
             DNr4 = FreeFile()
-            FileOpen(DNr4, Haus6DatenLw & "H6ZwZal.TMP", OpenMode.Random, OpenAccess.ReadWrite, , 500)
+            FileOpen(DNr4, Haus6DatenLw & "H6ZwZal.TMP", OpenMode.Random, OpenAccess.ReadWrite, , HZal6SatzLen)
 
             ' Lesen und Weiterfuehren der alten H6DZAL-Datei in die neue
             Dim ZZal As Integer
@@ -325,7 +325,7 @@ Partial Module H5PALLG2
             Dim ZEnde As Integer
             ' Only whole 500-byte records are counted, and a partial record at the end is dropped.
             ' For example, 2750 bytes gives Int(5.5) = 5 records.
-            ZEnde = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+            ZEnde = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
             For HZalSatzNr = 1 To ZEnde
                 SubZal6GetH()
                 ' Only records marked ZAL61 to ZAL64 are kept. They are renumbered from 1 with no
@@ -511,7 +511,7 @@ Partial Module H5PALLG2
             HDatei1 = H6ObjNr
             HDatei36 = FunDatei6Name(HDatei1)
             DNr6VKto = FreeFile()
-            FileOpen(DNr6VKto, Haus6DatenLw & HDatei36 & "KTO", OpenMode.Random, OpenAccess.ReadWrite, , 500)
+            FileOpen(DNr6VKto, Haus6DatenLw & HDatei36 & "KTO", OpenMode.Random, OpenAccess.ReadWrite, , HVKto6SatzLen)
 
         Catch ex As Exception
             HSubFehlerText1 = "Fehler in der Routine H5PAllg2.SubVKto6Open !" & vbCrLf _

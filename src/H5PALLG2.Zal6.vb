@@ -305,7 +305,7 @@ FehlerSubZal6GetH:
         ' HDatei36 must already hold the file name of the current house, because it is used here
         ' before SubZal6Open sets it. The result is the count of 500-byte records, e.g. 5000 bytes
         ' gives 10.
-        FAktSatzNr = Int(FileLen(Haus6DatenLw + HDatei36 + "ZAL")) / 500 ' 500 = Recordlaenge
+        FAktSatzNr = Int(FileLen(Haus6DatenLw + HDatei36 + "ZAL")) / HZal6SatzLen ' 500 = Recordlaenge
         ' A record number outside 1 to the record count leaves the file, balances and references
         ' unchanged.
         If HZalSatzNr < 1 Or HZalSatzNr > FAktSatzNr Then Exit Sub
@@ -419,7 +419,7 @@ FehlerSubZAL61626364Loeschen:
         DNr6Zal = FreeFile()
         ' The record length of 500 must match the 500 used to count records in
         ' SubZAL61626364Loeschen.
-        FileOpen(DNr6Zal, Haus6DatenLw + HDatei36 + "ZAL", OpenMode.Random, OpenAccess.ReadWrite, , 500)
+        FileOpen(DNr6Zal, Haus6DatenLw + HDatei36 + "ZAL", OpenMode.Random, OpenAccess.ReadWrite, , HZal6SatzLen)
 
         Exit Sub
 

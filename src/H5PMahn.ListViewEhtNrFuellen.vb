@@ -26,7 +26,7 @@ Partial Friend Class H5PMahn
             ' Each EHT record takes 10000 bytes, so the count is the file length divided by 10000
             ' with the remainder dropped. For example, 125000 bytes give 12 records, and a
             ' trailing partial record is never read.
-            HEhtSatzAnz = VB.Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = VB.Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             For IndEhtAnf = 1 To HEhtSatzAnz
                 HEhtSatzNr = IndEhtAnf

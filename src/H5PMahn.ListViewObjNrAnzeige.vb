@@ -204,7 +204,7 @@ Partial Friend Class H5PMahn
                 ' ZAL6 records are 500 bytes long, so the record count is file length / 500. For
                 ' example, 50,000 bytes give records 1 to 100. CInt rounds to the nearest whole
                 ' number and does not truncate.
-                IndZalEnd = CInt((FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+                IndZalEnd = CInt((FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
                 FileClose(DNr6Zal)
                 For IndZalAnf = 1 To IndZalEnd
                     ' IndZalAnf enthält hier die gesuchte ZalSatzNr

@@ -73,7 +73,7 @@ Partial Friend Class H5PWPla1
 
             'Ehtdatei öffnen und Satzanzahl feststellen
             SubEht6Open()
-            HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000), Int32)
+            HEhtSatzAnz = CType(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen), Int32)
             FileClose(DNr6Eht)
             If HEhtSatzAnz = 0 Then
                 MsgBox("Die Stammdaten für Wohnungen fehlen in diesem Haus !" & vbNewLine &

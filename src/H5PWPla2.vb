@@ -54,7 +54,7 @@ Partial Friend Class H5PWPla2
             TVKtoAlt(Z1) = 0
         Next
         SubZal6Open()
-        IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+        IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
         FileClose(DNr6Zal)
         For IndZalAnf = 1 To IndZalEnd
             HZalSatzNr = IndZalAnf

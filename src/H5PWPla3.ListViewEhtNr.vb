@@ -85,7 +85,7 @@ Partial Friend Class H5PWPla3
 
             ' Each record is taken as 10000 bytes long, and Int drops a partial record at the end.
             ' A 25,000-byte file gives 2 records.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
 
             FileClose(DNr6Eht)
 

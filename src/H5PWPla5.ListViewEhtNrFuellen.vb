@@ -50,7 +50,7 @@ Partial Friend Class H5PWPla5
             ' The unit file holds fixed 10000-byte records, so the count is the file length
             ' divided by 10000, with any partial tail dropped. For example, 250000 bytes gives 25
             ' records and 9999 bytes gives 0.
-            H5PKonst.HEhtSatzAnz = Int(FileLen(H5PKonst.Haus6DatenLw + H5PKonst.HDatei36 + "EHT") / 10000)
+            H5PKonst.HEhtSatzAnz = Int(FileLen(H5PKonst.Haus6DatenLw + H5PKonst.HDatei36 + "EHT") / H5PKonst.HEht6SatzLen)
             FileClose(H5PKonst.DNr6Eht)
             ' With no records, the method returns before the wait cursor is set, leaving the
             ' columns built and the list empty.

@@ -472,7 +472,7 @@ Partial Friend Class H5PZahl
             ' Payment records are 500 bytes long, so the next record number comes from the file
             ' length. A 25,000-byte file holds 50 records, so the new payment becomes record 51.
             ' This must follow SubZal6Open and come before SubZal6PutH.
-            HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500 + 1)
+            HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen + 1)
 	        SubZal6PutH()
 	        FileClose(DNr6Zal)
 

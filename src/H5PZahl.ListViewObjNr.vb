@@ -134,7 +134,7 @@ Partial Friend Class H5PZahl
 300:            Call SubZal6Open()
                 ' The payment file holds fixed 500-byte records and Int drops any partial tail, so
                 ' 1250 bytes gives records 1 and 2 only.
-                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
                 FileClose(DNr6Zal)
 320:            For IndZalAnf = 1 To IndZalEnd
                     HZalSatzNr = IndZalAnf
@@ -364,7 +364,7 @@ Partial Friend Class H5PZahl
             Call SubEht6Open()
             ' Flat records are 10000 bytes long, so a file shorter than one record gives 0 and the
             ' list stays empty.
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
 
             If HEhtSatzAnz = 0 Then
