@@ -461,7 +461,7 @@ Partial Module H5PALLG2
                 End If
 
                 ' pruefen, ob HVKtoVer im Bereich von 1 bis 63 (Bitstellung)
-                If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                     HVKtoVer = 1
                     VKtoKorSet = True
                 End If

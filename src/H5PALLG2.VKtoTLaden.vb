@@ -42,12 +42,12 @@ FehlerSubVKto6PutH:
         On Error GoTo FehlerSubVKtoTLaden
 
         ' ReDim discards the previous contents. Index 0 is never used.
-        ReDim TVerText(63)
-        ReDim TVerTK8(63)
+        ReDim TVerText(KVerMax)
+        ReDim TVerTK8(KVerMax)
 
         ' Preset every slot with blanks so keys that get no text (29, 34 to 39, 47, 50, 57 to 60,
         ' and the variant-specific ones) still have the fixed width.
-        For ZVKto1 = 1 To 63
+        For ZVKto1 = 1 To KVerMax
             TVerText(ZVKto1) = Space(34)
             TVerTK8(ZVKto1) = Space(8)
         Next ZVKto1
@@ -156,7 +156,7 @@ FehlerSubVKto6PutH:
         ' Pads or cuts every entry to its fixed width. For example, "Kautionen" (9 characters)
         ' gets 25 blanks. With the 16-character prefix, names longer than 18 characters are cut
         ' off.
-        For ZVKto1 = 1 To 63
+        For ZVKto1 = 1 To KVerMax
 
             HText1 = TVerText(ZVKto1)
             If Len(HText1) < 34 Then

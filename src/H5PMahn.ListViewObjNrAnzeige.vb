@@ -235,7 +235,7 @@ Partial Friend Class H5PMahn
                             Exit Sub '<<- - - - - - -
                         End If
                         HVKtoVer = TVKtoVer(HZalVKtoNr)                                 ' Kontoart aus TVKto holen
-                        If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                        If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                             MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & HZalVKtoNr & vbCrLf & _
                                    "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & _
                                    "keine weitere verarbeitung möglich !", MsgBoxStyle.Exclamation, HProgBez)

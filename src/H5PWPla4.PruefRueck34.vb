@@ -213,7 +213,7 @@ Partial Friend Class H5PWPla4
 			HText1 = "," & vbCrLf & "jedoch fehlt die Angabe im Haus !"
 			' Clears every flag before checking. Flags build up from line to line, so each
 			' comparison also re-checks the types picked on earlier lines.
-			ReDim TVerArt(63)
+			ReDim TVerArt(KVerMax)
 			H3FormAbr = Space(2)
 			'Prüfroutinen aufrufen
 			SubWPla4PruefRueck1()
