@@ -119,7 +119,7 @@ Partial Friend Class H5PAusl
 250:            SubZal6Open()
                 ' The record count is the file length divided by 500, truncated. For example,
                 ' 12,750 bytes give 25 records, and a trailing partial record is skipped.
-                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
                 FileClose(DNr6Zal)
 
                 ' ****** Loop über die Zahlungsdatei ******

@@ -75,7 +75,7 @@ Partial Friend Class H5PAusl
 			' 25,000 bytes gives 2 records, and the trailing partial record is never read.
 			SubEht6Open()
 			' ** Satzanzahl ermitteln
-			HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+			HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
 			
 			FileClose(DNr6Eht)
 			

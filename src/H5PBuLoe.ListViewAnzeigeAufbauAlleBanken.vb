@@ -15,7 +15,7 @@ Partial Class H5PBuLoe
 200:        H5PALLG2.SubZal6Open()
             ' The record count assumes fixed 500-byte records. Int drops a partial trailing
             ' record, so 250,300 bytes give 500 records.
-            H5PKonst.IndZalEnd = CInt(Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500))
+            H5PKonst.IndZalEnd = CInt(Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen))
             FileClose(H5PKonst.DNr6Zal)
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 220:        For H5PKonst.IndZalAnf = 1 To H5PKonst.IndZalEnd

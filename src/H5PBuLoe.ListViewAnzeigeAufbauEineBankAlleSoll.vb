@@ -70,7 +70,7 @@ Partial Friend Class H5PBuLoe
             ' bytes both give 100 records, so a trailing partial record is never read. Records are
             ' numbered from 1.
             IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & _
-                                         "ZAL") / 500))
+                                         "ZAL") / HZal6SatzLen))
             FileClose(DNr6Zal)
             '***********************************************************************
             Me.Cursor = Cursors.WaitCursor
@@ -365,7 +365,7 @@ Partial Friend Class H5PBuLoe
 
             SubZal6Open()
             IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & _
-                                         "ZAL") / 500))
+                                         "ZAL") / HZal6SatzLen))
             FileClose(DNr6Zal)
             '*** Schleife über alle Zahlungssätze:
             For IndZalAnf = 1 To IndZalEnd

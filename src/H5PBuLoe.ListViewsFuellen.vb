@@ -242,7 +242,7 @@ Partial Friend Class H5PBuLoe
             ' Each record is taken as 10000 bytes, so the count is the file length divided by
             ' 10000 and cut down by Int. For example, 25000 bytes gives 2 records, and a partial
             ' tail is never read.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             ' For an empty file the list keeps its headers only, with no sorter and no arrow.
             If HEhtSatzAnz = 0 Then

@@ -70,7 +70,7 @@ Partial Friend Class H5PEinUeb
 
             'Sätze ZAL mit Hausverwaltung und Typzuordnung lesen
 
-30:         IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500
+30:         IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen
             ' Records are 500 bytes and numbered from 1; an empty file gives a count of zero and
             ' the loop body never runs.
             For IndZalAnf = 1 To IndZalEnd

@@ -34,7 +34,7 @@ Partial Class H5PEinUeb
             SubEht6Open()
             ' Records are 10000 bytes each, and Int drops a partial trailing record, so a
             ' 250000-byte file gives 25 records. An empty file gives 0 and leaves the list empty.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             If HEhtSatzAnz = 0 Then
                 Exit Sub

@@ -216,7 +216,7 @@ Partial Friend Class H5PEinzE
                 SubZal6Open()
                 ' Records are 500 bytes long, and Int drops a trailing partial record, so a file
                 ' of 250,300 bytes gives 500 records.
-                H5PKonst.IndZalEnd = Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500)
+                H5PKonst.IndZalEnd = Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen)
                 FileClose(H5PKonst.DNr6Zal)
                 For H5PKonst.IndZalAnf = 1 To H5PKonst.IndZalEnd
                     ' The loop index becomes HZalSatzNr, and this number is what the table stores.

@@ -153,7 +153,7 @@ Partial Friend Class H5PEinzM
                 SubZal6Open()
                 ' Records are 500 bytes long and Int drops any trailing partial record, so a file
                 ' of 12,750 bytes gives records 1 to 25; record numbers start at 1.
-                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500) 'letzter DSatz
+                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen) 'letzter DSatz
                 FileClose(DNr6Zal)
                 ' The file is opened and closed again for every record, so each read of HZalSatzNr
                 ' starts fresh.

@@ -367,7 +367,7 @@ Partial Class H5PKonto
 
 200:            SubZal6Open()      ' ZAL-Datei öffnen
                 ' die Größe der Zal-Datei ermitteln
-210:            IndZalEnd = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)   ' Achtung da dieses Datei bereits existieren muss !
+210:            IndZalEnd = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)   ' Achtung da dieses Datei bereits existieren muss !
                 ' The file is taken as fixed 500-byte records. For example, 25,000 bytes give 50
                 ' records. CInt rounds a partial tail, so 25,300 bytes give 51.
                 FileClose(DNr6Zal)

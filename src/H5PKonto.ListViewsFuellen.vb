@@ -46,7 +46,7 @@ Partial Friend Class H5PKonto
 
             ' Each record takes 10000 bytes, so a 35000-byte file counts as 3 records; Int drops a
             ' partial record at the end.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             ' With no records the list keeps only its headers and the cursor is reset before
             ' returning.

@@ -172,7 +172,7 @@ ERR_H5PKontoAnz_KeyPress:
 		' The record count is the file length divided by the 500-byte record length. CInt rounds
 		' rather than truncates: 10 250 bytes give 20 (20.5 rounds to even), but 10 300 bytes give
 		' 21, which counts a partial trailing record.
-		H5PKonst.IndZalEnd = CInt(VB.FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500)   'IndZalEnd = Größe ZAL-Datei / Satzlänge
+		H5PKonst.IndZalEnd = CInt(VB.FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen)   'IndZalEnd = Größe ZAL-Datei / Satzlänge
 		Call VB.FileClose(H5PKonst.DNr6Zal)
 		' The ZAL file is opened and closed once per record, with HZalSatzNr selecting records 1
 		' to IndZalEnd.

@@ -54,7 +54,7 @@ Partial Friend Class H5PManA
 110:
 			' Record count from file length at 500 bytes per record, e.g. 50,000 bytes give 100
 			' records.
-			IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500
+			IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen
 			FileClose(DNr6Zal)
 			For IndZalAnf = 1 To IndZalEnd
 				HZalSatzNr = IndZalAnf
@@ -116,7 +116,7 @@ NaechsterZal:
 			HSu21 = 0
 			SubEht6Open()
 			' 10,000 bytes per apartment record; Int drops any partial trailing record.
-			HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+			HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
 			FileClose(DNr6Eht)
 			
 			For IndEhtAnf = 1 To HEhtSatzAnz

@@ -93,14 +93,14 @@ Partial Friend Class H5PSaldoaO
                 HEingabeAbMoBisDate = CDate(Mid(If(RadioSaldoaONurVortraegeBis.Checked, DTPSaldoaONurVortraegeBis.Value, DTPSaldoaOAlleBis.Value), 4, 7))
                 HEingabeAbMoDate = CDate(Mid(DTPSaldoaONurMonat.Value, 4, 7))
 30:             ReDim TWohZalSatzNr(500, 1002)
-                SubEht6Open() : HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000) : FileClose(DNr6Eht)
+                SubEht6Open() : HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen) : FileClose(DNr6Eht)
                 Z2 = 0
                 For IndEhtAnf = 1 To HEhtSatzAnz
                     HEhtSatzNr = IndEhtAnf : SubEht6Open() : SubEht6GetH() : FileClose(DNr6Eht)
                     If HEhtSKZ <> "EHT61" Or Z2 >= 500 Then Continue For
                     Z2 += 1 : TWohZalSatzNr(Z2, 1001) = HEhtNr1 : TWohZalSatzNr(Z2, 1002) = HEhtNr2
                 Next
-40:             SubZal6Open() : IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)) : FileClose(DNr6Zal)
+40:             SubZal6Open() : IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)) : FileClose(DNr6Zal)
                 For IndZalAnf = 1 To IndZalEnd
                     HZalSatzNr = IndZalAnf : SubZal6Open() : SubZal6GetH() : FileClose(DNr6Zal)
                     If HZalSKZ <> "ZAL62" And HZalSKZ <> "ZAL63" Then Continue For

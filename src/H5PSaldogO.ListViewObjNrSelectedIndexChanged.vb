@@ -194,7 +194,7 @@ Partial Friend Class H5PSaldogO
 220:            SubZal6Open()
                 ' The ZAL file is read as fixed 500-byte records numbered from 1. Int drops a
                 ' trailing partial record, so a file of 125,100 bytes gives 250 records.
-                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 + "ZAL") / 500))
+                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 + "ZAL") / HZal6SatzLen))
                 ' Sequentialdatei schliessen
                 FileClose(DNr6Zal)
 
