@@ -404,7 +404,7 @@ Partial Class H5PKonto
                                 HVKtoVer = TVKtoVer(HZalVKtoNr)
                                 ' Types outside 1 to 63 get their own message. Types inside that
                                 ' range but not 30 to 32 are skipped without a message.
-                                If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                                If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                                     MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & HZalVKtoNr & vbCrLf & _
                                            "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & _
                                            "kein Kontoauszug für diese Wohnung möglich !", _
@@ -415,15 +415,15 @@ Partial Class H5PKonto
                                 ' es ist zu prüfen, ob das Konto eine brauchbare Verarbeitungsart enthält
                                 Select Case HVKtoVer
 
-                                    Case 30
+                                    Case KAusl
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 
-                                    Case 31
+                                    Case KEinV
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 
-                                    Case 32
+                                    Case KEinA
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 

@@ -195,7 +195,7 @@ ERR_H5PKontoAnz_KeyPress:
 						GoTo LDoLoopAnf 
 					End If
 					H5PKonst.HVKtoVer = H5PKonst.TVKtoVer(CInt(H5PKonst.HZalVKtoNr))
-					If ((H5PKonst.HVKtoVer < 1) Or (H5PKonst.HVKtoVer > 63)) Then
+					If ((H5PKonst.HVKtoVer < 1) Or (H5PKonst.HVKtoVer > H5PKonst.KVerMax)) Then
 						Call Microsoft.VisualBasic.Interaction.MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & H5PKonst.HZalVKtoNr & vbCrLf & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbCrLf & "kein Kontoauszug für diesen Mieter möglich !", MsgBoxStyle.Exclamation, H5PKonst.HProgBez)
 						GoTo LDoLoopAnf 
 					End If

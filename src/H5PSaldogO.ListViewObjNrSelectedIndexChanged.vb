@@ -231,7 +231,7 @@ Partial Friend Class H5PSaldogO
 
                             ' HVKtoVer aus der Konten-Tabelle holen
                             HVKtoVer = TVKtoVer(CInt(HZalVKtoNr))
-                            If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                            If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                                 MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & CStr(HZalVKtoNr) + vbNewLine + "siehe Stammdaten/HAUS6-Konten bearbeiten!" + vbNewLine +
                                        "keine Anzeige für diesen Mieter möglich !", vbExclamation, HProgBez)
                                 Me.Cursor = Cursors.Default
@@ -244,9 +244,9 @@ Partial Friend Class H5PSaldogO
                                 ' and reach the apartment lookup. Every other type skips to the
                                 ' next ZAL record. ZAL63 records bypass this account check
                                 ' entirely.
-                                Case 30
-                                Case 31
-                                Case 32
+                                Case KAusl
+                                Case KEinV
+                                Case KEinA
                                 Case Else
                                     ' springe zum Schleifenende
                                     ' Zal-Datei weiterlesen
