@@ -157,9 +157,9 @@ Partial Friend Class H5PEinzE
                 ' The range starts on the day after HObjlNKAbr, so the last day of a month gives
                 ' the first day of the next.
                 H5PKonst.HDateHilfTTMMJJJJ = DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(H5PKonst.HObjlNKAbr))
-                DTPEinzEDatumVon.Value = CDate(H5PKonst.HDateHilfTTMMJJJJ)
+                DTPEinzEDatumVon.Value = H5PKonst.HDateHilfTTMMJJJJ
                 DTPEinzEDatumBis.Value = CDate(H5PKonst.HTagesDatumTTMMJJJJ)
-                DTPEinzEAbMoVon.Value = CDate(H5PKonst.HDateHilfTTMMJJJJ)
+                DTPEinzEAbMoVon.Value = H5PKonst.HDateHilfTTMMJJJJ
                 ' The last seven characters of a TT.MM.JJJJ date are MM.JJJJ, so the day is
                 ' dropped.
                 DTPEinzEAbMoBis.Value = CDate(VB.Right(H5PKonst.HTagesDatumTTMMJJJJ, 7))
@@ -286,7 +286,7 @@ Nxt_Satz:
         H5PKonst.Hilfe = "Alle Einzahlungen der Woh.-Eigentümer für das Vorjahr und das Abrechnungsjahr."
         ' The popup is placed 100 pixels right of and 20 below the radio button's top-left corner,
         ' in screen coordinates.
-        Help.ShowPopup(CType(Me, System.Windows.Forms.Control), H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(Me, H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     Private Sub SubEinzLoe()

@@ -257,7 +257,7 @@ Partial Friend Class H5PEinzM
                         LVItemEhtNr = ListViewEhtNr.Items.Item(H5PKonst.Z5)
 380:
                         If H5PKonst.HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then
-                            H5PKonst.HZwAlphaCode = CStr(LVItemEhtNr.SubItems(2).Text)
+                            H5PKonst.HZwAlphaCode = LVItemEhtNr.SubItems(2).Text
                             Exit For
                         End If
                     Next

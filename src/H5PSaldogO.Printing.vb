@@ -384,14 +384,14 @@ FehlerBehandlung:
 		' Only columns 1 to 7 are printed. With fewer than eight columns this raises an error, and
 		' the handler then ends the whole program.
 		For Z1 = 1 To 7
-			HText1 = ListViewAnzeige.Columns(CInt(Z1)).Text 
+			HText1 = ListViewAnzeige.Columns(Z1).Text 
             ' A column's printed width is its share of the whole ListView width. For example, a
             ' 100 px column in an 800 px list on 180 mm of page gives 12.5 % of 180 = 22.5 mm, and
             ' after the 0.8 factor 18 mm.
-            HDruFeldWeite = (ListViewAnzeige.Columns(CInt(Z1)).Width * 100 / HDruLVWeite) * (HDruBlattWeiteGes / 100)
+            HDruFeldWeite = (ListViewAnzeige.Columns(Z1).Width * 100 / HDruLVWeite) * (HDruBlattWeiteGes / 100)
             HDruFeldWeite = HDruFeldWeite * 0.8
 
-			If ListViewAnzeige.Columns(CInt(Z1)).TextAlign = HorizontalAlignment.Right Then 
+			If ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right Then 
 				' Right-aligned text is drawn with Far alignment at the right edge of its field,
 				' so amounts line up on their last digit.
 				SF = New StringFormat With {.Alignment = StringAlignment.Far}
@@ -445,8 +445,8 @@ FehlerBehandlung:
 230:
 			
 			For Z1 = 1 To 7
-                HText1 = LVItemAnzeige.SubItems(CInt(Z1)).Text
-                HDruFeldWeite = (ListViewAnzeige.Columns(CInt(Z1)).Width * 100 / HDruLVWeite) * (HDruBlattWeiteGes / 100)
+                HText1 = LVItemAnzeige.SubItems(Z1).Text
+                HDruFeldWeite = (ListViewAnzeige.Columns(Z1).Width * 100 / HDruLVWeite) * (HDruBlattWeiteGes / 100)
 
                 ' Columns of width 0 are skipped without moving XPos, so hidden columns take no
                 ' room on paper.
@@ -458,7 +458,7 @@ FehlerBehandlung:
 
 250:
 				
-                If ListViewAnzeige.Columns(CInt(Z1)).TextAlign = HorizontalAlignment.Right Then 
+                If ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right Then 
 					SF = New StringFormat With {.Alignment = StringAlignment.Far}
                     XPos1 = XPos + HDruFeldWeite
                     e.Graphics.DrawString(HText1, Font10, System.Drawing.Brushes.Black, XPos1, YPos, SF)
