@@ -157,9 +157,9 @@ Partial Friend Class H5PEinzE
                 ' The range starts on the day after HObjlNKAbr, so the last day of a month gives
                 ' the first day of the next.
                 H5PKonst.HDateHilfTTMMJJJJ = DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(H5PKonst.HObjlNKAbr))
-                DTPEinzEDatumVon.Value = CDate(H5PKonst.HDateHilfTTMMJJJJ)
+                DTPEinzEDatumVon.Value = H5PKonst.HDateHilfTTMMJJJJ
                 DTPEinzEDatumBis.Value = CDate(H5PKonst.HTagesDatumTTMMJJJJ)
-                DTPEinzEAbMoVon.Value = CDate(H5PKonst.HDateHilfTTMMJJJJ)
+                DTPEinzEAbMoVon.Value = H5PKonst.HDateHilfTTMMJJJJ
                 ' The last seven characters of a TT.MM.JJJJ date are MM.JJJJ, so the day is
                 ' dropped.
                 DTPEinzEAbMoBis.Value = CDate(VB.Right(H5PKonst.HTagesDatumTTMMJJJJ, 7))
@@ -216,7 +216,7 @@ Partial Friend Class H5PEinzE
                 SubZal6Open()
                 ' Records are 500 bytes long, and Int drops a trailing partial record, so a file
                 ' of 250,300 bytes gives 500 records.
-                H5PKonst.IndZalEnd = Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500)
+                H5PKonst.IndZalEnd = Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen)
                 FileClose(H5PKonst.DNr6Zal)
                 For H5PKonst.IndZalAnf = 1 To H5PKonst.IndZalEnd
                     ' The loop index becomes HZalSatzNr, and this number is what the table stores.
@@ -237,7 +237,7 @@ Partial Friend Class H5PEinzE
                     H5PKonst.HVKtoVer = H5PKonst.TVKtoVer(H5PKonst.HZalVKtoNr)
                     ' Only accounts with HVKtoVer 31 or 32 are collected, matching the note on the
                     ' table above.
-                    If H5PKonst.HVKtoVer <> 32 And H5PKonst.HVKtoVer <> 31 Then GoTo Nxt_Satz
+                    If H5PKonst.HVKtoVer <> H5PKonst.KEinA And H5PKonst.HVKtoVer <> H5PKonst.KEinV Then GoTo Nxt_Satz
                     For H5PKonst.IndWoh1 = 1 To 500
                         ' A record goes to the first row whose two flat numbers both match it.
                         ' Records of flats not in the table are skipped.
@@ -286,7 +286,7 @@ Nxt_Satz:
         H5PKonst.Hilfe = "Alle Einzahlungen der Woh.-Eigentümer für das Vorjahr und das Abrechnungsjahr."
         ' The popup is placed 100 pixels right of and 20 below the radio button's top-left corner,
         ' in screen coordinates.
-        Help.ShowPopup(CType(Me, System.Windows.Forms.Control), H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
+        Help.ShowPopup(Me, H5PKonst.Hilfe, RadioEinzEAbrjVorj.PointToScreen(New System.Drawing.Point(100, 20)))
     End Sub
 
     Private Sub SubEinzLoe()

@@ -198,8 +198,8 @@ Partial Friend Class H5PEinzM
                     ' The current-year option accepts only account version 32 and the
                     ' previous-year option only 31. The combined option lets every version
                     ' through.
-                    If RadioEinzMAbrj.Checked = True And H5PKonst.HVKtoVer <> 32 Then Continue For
-                    If RadioEinzMVorj.Checked = True And H5PKonst.HVKtoVer <> 31 Then Continue For
+                    If RadioEinzMAbrj.Checked = True And H5PKonst.HVKtoVer <> H5PKonst.KEinA Then Continue For
+                    If RadioEinzMVorj.Checked = True And H5PKonst.HVKtoVer <> H5PKonst.KEinV Then Continue For
                     If RadioEinzMDatum.Checked = True Then
                         ' Both bounds are inclusive, so a payment on the from or to date is
                         ' listed.
@@ -257,7 +257,7 @@ Partial Friend Class H5PEinzM
                         LVItemEhtNr = ListViewEhtNr.Items.Item(H5PKonst.Z5)
 380:
                         If H5PKonst.HZwZalEhtNr12SortAuf = LVItemEhtNr.SubItems(1).Text Then
-                            H5PKonst.HZwAlphaCode = CStr(LVItemEhtNr.SubItems(2).Text)
+                            H5PKonst.HZwAlphaCode = LVItemEhtNr.SubItems(2).Text
                             Exit For
                         End If
                     Next
