@@ -1,4 +1,0 @@
-Partial Class H5PObjAu
-    Inherits System.Windows.Forms.Form
-
-End Class
