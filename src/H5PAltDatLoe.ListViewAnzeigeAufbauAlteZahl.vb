@@ -49,7 +49,7 @@ Partial Friend Class H5PAltDatLoe
 
             ' The record count assumes fixed 500-byte records, so a 25000-byte file gives 50
             ' records, numbered from 1; Int drops any partial record at the end.
-            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw + HDatei36 + "ZAL") / 500))
+            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw + HDatei36 + "ZAL") / HZal6SatzLen))
             FileClose(DNr6Zal)
 
             Me.Cursor = Cursors.WaitCursor
@@ -301,7 +301,7 @@ Partial Friend Class H5PAltDatLoe
 
             If HFileInfoDaten.Exists = True Then
 
-                IndZalEnd = CInt(HFileInfoDaten.Length / 500)
+                IndZalEnd = CInt(HFileInfoDaten.Length / HZal6SatzLen)
 
                 For IndZalAnf = 1 To IndZalEnd
 

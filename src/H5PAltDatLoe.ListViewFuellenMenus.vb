@@ -242,7 +242,7 @@ Partial Friend Class H5PAltDatLoe
             ' Each record is taken as 10000 bytes, so the count is the file length divided by
             ' 10000 and cut down by Int. For example, 25000 bytes gives 2 records, and a partial
             ' tail is never read.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             ' For an empty file the list keeps its headers only, with no sorter and no arrow.
             If HEhtSatzAnz = 0 Then
@@ -489,7 +489,7 @@ Partial Friend Class H5PAltDatLoe
             If ListViewObjNr.SelectedItems.Count = 0 Then Exit Sub
             HEingabeAbMoDate = CDate(Mid(DTPAlteSoll.Value, 4, 7))
             SubZal6Open()
-            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+            IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
             FileClose(DNr6Zal)
             Me.Cursor = Cursors.WaitCursor
 100:        For IndZalAnf = 1 To IndZalEnd

@@ -300,7 +300,7 @@ Partial Class H5PJour
             SubEht6Open()
             ' The record count is the file length divided by 10000, with the remainder dropped.
             ' For example, 250000 bytes give 25 records and 25500 bytes give 2.
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
             ' An empty file exits before the wait cursor is set, so no cursor reset is needed on
             ' this path.

@@ -157,7 +157,7 @@ Partial Friend Class H5PJour
 
             ' Records are 500 bytes each. The count is taken once, so records added during the
             ' loop are not read.
-            IndZalEnd = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+            IndZalEnd = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
 
             FileClose(DNr6Zal)
 

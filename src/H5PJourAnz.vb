@@ -378,7 +378,7 @@ ErrorHandler:
 30:     SubZal6Open()
         ' Records are 500 bytes long. For example, a 50,000-byte file holds 100 records, numbered
         ' from 1.
-        IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500 'Dateiende der Zahlungsdatei
+        IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen 'Dateiende der Zahlungsdatei
         FileClose(DNr6Zal)
         For IndZalAnf = 1 To IndZalEnd
             HZalSatzNr = IndZalAnf

@@ -655,7 +655,7 @@ Fehler_ExitAus:
             ' Each unit record takes 10000 bytes, so the count is the file length divided by
             ' 10000, cut down to a whole number. For example, 35000 bytes gives 3 records, and a
             ' partial record at the end is ignored.
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & H5PKonst.HDatei36 & "EHT") / H5PKonst.HEht6SatzLen))
             FileClose(H5PKonst.DNr6Eht)
 
             If HEhtSatzAnz = 0 Then

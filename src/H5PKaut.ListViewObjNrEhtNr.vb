@@ -252,7 +252,7 @@ Partial Class H5PKaut
                     SubZal6Open()
                     ' The payment file is treated as fixed records of 500 bytes. For example,
                     ' 1,250,000 bytes gives 2500 records. Int drops a partial record at the end.
-                    IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+                    IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
                     VB.FileSystem.FileClose(DNr6Zal)
                     '
                     For IndZalAnf = 1 To IndZalEnd

@@ -363,7 +363,7 @@ Partial Public Class H5PObjAu
                 SubZal6Open()
                 'Index-Ende
                 IndZalEnd = Int(FileLen(Haus6DatenLw & _
-                                        HDatei36 & "ZAL") / 500)
+                                        HDatei36 & "ZAL") / HZal6SatzLen)
                 FileClose(DNr6Zal)
                 'Alle Zahlungen einlesen und TVKtoZALSatzNr() füllen
                 For IndZalAnf = 1 To IndZalEnd

@@ -90,7 +90,7 @@ Public Class H5PObjAuAnz
             Call SubZal6Open()
             ' Records are 500 bytes long, so the file length divided by 500 gives the number of
             ' records.
-            IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500
+            IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen
             FileClose(DNr6Zal)
             ' ----------------
             For IndZalAnf = 1 To IndZalEnd

@@ -50,7 +50,7 @@ Partial Friend Class H5PSollO
             ' The payments file is made of fixed 500-byte records, so its length divided by 500
             ' gives the record count. For example, 25000 bytes gives records 1 to 50. Int drops
             ' any partial record at the end.
-            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500L) 'Teilen durch die Satzlänge !
+            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen) 'Teilen durch die Satzlänge !
             FileClose(DNr6Zal)
             '
             '-- alle Texte einlesen
@@ -260,7 +260,7 @@ Partial Friend Class H5PSollO
                     SubZal6Open()
                     ' The new record is appended right after the last one. For example, a
                     ' 25000-byte file gives record number 51.
-                    HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500L + 1) 'Teilen durch die Satzlänge !
+                    HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen + 1) 'Teilen durch die Satzlänge !
                     '
                     SubZal6PutH()
                     FileClose(DNr6Zal)

@@ -66,7 +66,7 @@ Partial Friend Class H5PSollO
                 LVItemAnzeigeEhtNr.SubItems.Add(vbNullString)
 
                 SubEht6Open()
-                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+                HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
                 FileClose(DNr6Eht)
 120:            For IndEhtAnf = 1 To CShort(HEhtSatzAnz)
                     HEhtSatzNr = IndEhtAnf

@@ -134,7 +134,7 @@ Partial Class H5PSolla
 					H5PALLG2.SubZal6Open()
 					' Records are 500 bytes, so the new one goes after the last. A file of 1500
 					' bytes gives record 4.
-					H5PKonst.HZalSatzNr = CInt(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500 + 1)
+					H5PKonst.HZalSatzNr = CInt(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen + 1)
 
 					H5PALLG2.SubZal6PutH()
 					HSoAnz += 1

@@ -515,7 +515,7 @@ ERRORHandler:
             ' The ZAL file is read as fixed 500-byte records numbered from 1, and Int drops a
             ' trailing partial record, so a file of 12,345 bytes gives 24 records (24 × 500 =
             ' 12,000).
-            H5PKonst.IndZalEnd = CInt(Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / 500))
+            H5PKonst.IndZalEnd = CInt(Int(FileLen(H5PKonst.Haus6DatenLw & H5PKonst.HDatei36 & "ZAL") / H5PKonst.HZal6SatzLen))
 
             FileClose(H5PKonst.DNr6Zal)
 

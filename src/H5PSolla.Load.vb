@@ -149,7 +149,7 @@ Partial Friend Class H5PSolla
             HEingabeDatumDate = CDate(Microsoft.VisualBasic.Left(DTPSollaDatum.Value, 10))
             HAbMoLfdMieteMMJJJJ = Mid(DTPSollaAbMo.Value, 4, 7)
             SubEht6Open()
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
 
 120:        For IndEhtAnf = 1 To CShort(HEhtSatzAnz)

@@ -151,7 +151,7 @@ Partial Friend Class H5PSollm
             ' Records are taken to be 500 bytes long, so the next record number is the file length
             ' divided by 500, plus one. For example, a 2500-byte file holds 5 records and the new
             ' entry is written as record 6.
-            HZalSatzNr = ((FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500) + 1)
+            HZalSatzNr = ((FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen) + 1)
             Call SubZal6PutH()
             ' The file is closed straight after the write, so closing the form does not find it
             ' still open.

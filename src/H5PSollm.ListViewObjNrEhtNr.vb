@@ -76,7 +76,7 @@ Partial Friend Class H5PSollm
 300:            Call SubZal6Open()
                 ' Records are 500 bytes each, so the count is file length / 500 with the fraction
                 ' cut off. 25,250 bytes gives 50 records, and a partial tail is never read.
-                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
                 FileClose(DNr6Zal)
 320:            For IndZalAnf = 1 To IndZalEnd
                     ' Record numbers start at 1.

@@ -180,7 +180,7 @@ Partial Friend Class H5PSollm
             ListViewEhtNr.Items.Clear()
             ListViewEhtNr.ListViewItemSorter = Nothing
             SubEht6Open()
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
             For IndEhtAnf = 1 To CShort(HEhtSatzAnz)
                 HEhtSatzNr = IndEhtAnf

@@ -53,7 +53,7 @@ Partial Friend Class H5PVermo
             ListViewEhtNr.Items.Clear()
             ListViewEhtNr.ListViewItemSorter = Nothing
             SubEht6Open()
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             For IndEhtAnf = 1 To HEhtSatzAnz
                 HEhtSatzNr = IndEhtAnf

@@ -329,7 +329,7 @@ Partial Friend Class H5PVermo
 220:            SubZal6Open()
                 ' Records are 500 bytes and numbered from 1, and Int drops a trailing partial
                 ' record. Example: 25,250 bytes give 50 records.
-                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
                 FileClose(DNr6Zal)
                 For IndZalAnf = 1 To IndZalEnd
                     HZalSatzNr = IndZalAnf

@@ -20,7 +20,7 @@ Partial Friend Class H5PVermo
             ListViewBanken.Columns.Add(vbNullString, 0) : ListViewBanken.Columns.Add(vbNullString, 0)
             MSaldo = {0, HObjBkAnf1, HObjBkAnf2, HObjBkAnf3, HObjBkAnf4, HObjBkAnf5, HObjBkAnf6}
 20:         SubZal6Open()
-            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
             FileClose(DNr6Zal)
             For IndZalAnf = 1 To IndZalEnd
                 HZalSatzNr = IndZalAnf

@@ -112,7 +112,7 @@ Partial Friend Class H5PVorSt
             ' This is the record count of the ZAL file at 500 bytes per record. A trailing partial
             ' record is dropped: 250,300 bytes give Int(500.6) = 500 records. An empty file gives
             ' 0, the loop is skipped, and only the total row with zero sums appears.
-            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+            IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
 			'UPGRADE_WARNING: Das Schließen von Datei wurde aktualisiert. Klicken Sie hier, um weitere Informationen zu erhalten: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6BA9B8D2-2A32-4B6E-8D36-44949974A5B4"'
 			FileClose(DNr6Zal)
 			
