@@ -242,20 +242,20 @@ Partial Friend Class H5PAltDatLoe
 200:
                 ' The checks run from slot 1 to 10 and each free slot overwrites the last, so the
                 ' highest-numbered slot with flag "0" wins. If slots 3 and 7 are free, slot 7 is
-                ' used. If no flag is "0", H6EC stays 0, no case matches, and the record is
+                ' used. If no flag is "0", HKautAltNr stays 0, no case matches, and the record is
                 ' written back unchanged.
-                Dim H6EC As Short = 0
-                If H5PKonst.HEhtKautAlt01KZ = "0" Then H6EC = 1
-                If H5PKonst.HEhtKautAlt02KZ = "0" Then H6EC = 2
-                If H5PKonst.HEhtKautAlt03KZ = "0" Then H6EC = 3
-                If H5PKonst.HEhtKautAlt04KZ = "0" Then H6EC = 4
-                If H5PKonst.HEhtKautAlt05KZ = "0" Then H6EC = 5
-                If H5PKonst.HEhtKautAlt06KZ = "0" Then H6EC = 6
-                If H5PKonst.HEhtKautAlt07KZ = "0" Then H6EC = 7
-                If H5PKonst.HEhtKautAlt08KZ = "0" Then H6EC = 8
-                If H5PKonst.HEhtKautAlt09KZ = "0" Then H6EC = 9
-                If H5PKonst.HEhtKautAlt10KZ = "0" Then H6EC = 10
-                Select Case H6EC
+                Dim HKautAltNr As Short = 0
+                If H5PKonst.HEhtKautAlt01KZ = "0" Then HKautAltNr = 1
+                If H5PKonst.HEhtKautAlt02KZ = "0" Then HKautAltNr = 2
+                If H5PKonst.HEhtKautAlt03KZ = "0" Then HKautAltNr = 3
+                If H5PKonst.HEhtKautAlt04KZ = "0" Then HKautAltNr = 4
+                If H5PKonst.HEhtKautAlt05KZ = "0" Then HKautAltNr = 5
+                If H5PKonst.HEhtKautAlt06KZ = "0" Then HKautAltNr = 6
+                If H5PKonst.HEhtKautAlt07KZ = "0" Then HKautAltNr = 7
+                If H5PKonst.HEhtKautAlt08KZ = "0" Then HKautAltNr = 8
+                If H5PKonst.HEhtKautAlt09KZ = "0" Then HKautAltNr = 9
+                If H5PKonst.HEhtKautAlt10KZ = "0" Then HKautAltNr = 10
+                Select Case HKautAltNr
                     Case 1
                         ' Flag "1" marks the slot as used, so the next call fills a different free
                         ' slot.

@@ -35,7 +35,7 @@ Partial Friend Class H5PJour
         End Try
     End Sub
     Private Sub ListViewBanken_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListViewBanken.ColumnClick
-        Const NI As Int32 = 1
+        Const LenSortPfeil As Int32 = 1
         Try
             ' Column 0 never sorts.
             If e.Column = 0 Then Exit Sub
@@ -44,7 +44,7 @@ Partial Friend Class H5PJour
 7:
             ' The header text must not be empty. Len - 1 would then be -1, Left would throw and
             ' the program would end.
-            HColTextOhneSortPfeil = Microsoft.VisualBasic.Left(HColTextGes, Len(HColTextGes) - NI)
+            HColTextOhneSortPfeil = Microsoft.VisualBasic.Left(HColTextGes, Len(HColTextGes) - LenSortPfeil)
 8:
             HColZeichenRechts = Microsoft.VisualBasic.Right(HColTextGes, 1)
 10:
@@ -119,7 +119,7 @@ Partial Friend Class H5PJour
                 HSortSpalte1 = ListViewBanken.Columns(Z1).Text
                 HSortSpalte2 = Microsoft.VisualBasic.Right(HSortSpalte1, 1)
                 If HSortSpalte2 = HPfeilSortAuf Or HSortSpalte2 = HPfeilSortAb Then
-                    HSortSpalte1 = Microsoft.VisualBasic.Left(HSortSpalte1, Len(HSortSpalte1) - NI)
+                    HSortSpalte1 = Microsoft.VisualBasic.Left(HSortSpalte1, Len(HSortSpalte1) - LenSortPfeil)
                     ListViewBanken.Columns(Z1).Text = HSortSpalte1
                 End If
             Next

@@ -377,7 +377,7 @@ Partial Public Class H5PObjAu
                     'In die TVKtoZALSatzNr()-Tabelle für jede VKto.Nr. die entsprechende Buchung aufnehmen
                     '1. Prüfen, ob die VKto-Nr. in der ListViwVKtoNr vorhanden ist.
                     'Wenn nicht, Tabelle ünterspringen.
-                    Dim check11 As Boolean = False
+                    Dim HVKtoNrGefunden As Boolean = False
 300:                For Z1 = 0 To ListViewVKtoNr.Items.Count - 1
                         'Der Eintrag in der ersten Spalte ist ein Pfeil (wird zur Kennzeichnung des 
                         'angeklickten Verwalters verwendet.
@@ -386,11 +386,11 @@ Partial Public Class H5PObjAu
                         ' program through the Catch. Bookings for accounts not in the list are not
                         ' collected.
                         If CShort(LVItemVKtoNr.SubItems(1).Text) = HZalVKtoNr Then
-                            check11 = True
+                            HVKtoNrGefunden = True
                             Exit For
                         End If
                     Next
-                    If check11 = False Then
+                    If HVKtoNrGefunden = False Then
                         Continue For
                     End If
                     '2.VKto-Nr ist in der Tabelle. Jetzt ist die Buchung gesucht
