@@ -553,14 +553,11 @@ Partial Friend Class H5PVorSt
     Friend Class CompareByColumnA
         Implements IComparer
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-            Dim result As Integer
 22:
             Try
                 ' This compares the texts with the current culture, so numbers sort by their
                 ' characters: "10" comes before "9".
-                result = String.Compare(DirectCast(x, ListViewItem).SubItems(HSortSpalte).Text, DirectCast(y, ListViewItem).SubItems(HSortSpalte).Text)
-
-                Return result
+                Return String.Compare(DirectCast(x, ListViewItem).SubItems(HSortSpalte).Text, DirectCast(y, ListViewItem).SubItems(HSortSpalte).Text)
             Catch ex As Exception
                 HSubFehlerText1 = "Fehler in der Routine H5PVorSt.Sortierung Function Compare() !" &
                                         vbCrLf & "Fehlerzeile = " & CStr(Err.Erl)
