@@ -351,7 +351,7 @@ Partial Friend Class H5PVermo
                                 Exit Sub
                             End If
                             HVKtoVer = TVKtoVer(HZalVKtoNr)
-                            If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                            If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                                 MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & HZalVKtoNr & vbNewLine _
                                     & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbNewLine _
                                     & "keine Anzeige für dieses Konto möglich !", MsgBoxStyle.Exclamation, HProgBez)
@@ -361,7 +361,7 @@ Partial Friend Class H5PVermo
                             ' Of the valid processing types only 30, 31 and 32 are kept. Continue
                             ' For moves on to the next record.
                             Select Case HVKtoVer
-                                Case 30, 31, 32
+                                Case KAusl, KEinV, KEinA
                                 Case Else
                                     Continue For
                             End Select
