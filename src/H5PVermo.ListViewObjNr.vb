@@ -329,7 +329,7 @@ Partial Friend Class H5PVermo
 220:            SubZal6Open()
                 ' Records are 500 bytes and numbered from 1, and Int drops a trailing partial
                 ' record. Example: 25,250 bytes give 50 records.
-                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+                IndZalEnd = Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
                 FileClose(DNr6Zal)
                 For IndZalAnf = 1 To IndZalEnd
                     HZalSatzNr = IndZalAnf
@@ -351,7 +351,7 @@ Partial Friend Class H5PVermo
                                 Exit Sub
                             End If
                             HVKtoVer = TVKtoVer(HZalVKtoNr)
-                            If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                            If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                                 MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & HZalVKtoNr & vbNewLine _
                                     & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & vbNewLine _
                                     & "keine Anzeige für dieses Konto möglich !", MsgBoxStyle.Exclamation, HProgBez)
@@ -361,7 +361,7 @@ Partial Friend Class H5PVermo
                             ' Of the valid processing types only 30, 31 and 32 are kept. Continue
                             ' For moves on to the next record.
                             Select Case HVKtoVer
-                                Case 30, 31, 32
+                                Case KAusl, KEinV, KEinA
                                 Case Else
                                     Continue For
                             End Select
