@@ -80,7 +80,7 @@ Partial Class H5PMwSt
             SubZal6Open()
             ' The record count comes from the file length divided by the fixed record length of
             ' 500 bytes.
-            IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500
+            IndZalEnd = FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen
             FileClose(DNr6Zal)
 
 30:         For IndZalAnf = 1 To IndZalEnd

@@ -53,7 +53,7 @@ Friend Class H5PSich2
                         ' after reading so that no number stays open during the scan.
                         DNrSi2 = FreeFile()
 216:
-                        FileOpen(DNrSi2, HSich2Text1 & "\" & HDatei36 & "OBT", OpenMode.Random, OpenAccess.Read, , 6000)
+                        FileOpen(DNrSi2, HSich2Text1 & "\" & HDatei36 & "OBT", OpenMode.Random, OpenAccess.Read, , HObj6SatzLen)
 
 218:
                         ' Only record 1 is read, with a record length of 6000. Street and date for

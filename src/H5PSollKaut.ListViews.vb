@@ -211,7 +211,7 @@ Partial Class H5PSollKaut
                 ' The file is read in fixed records of 500 bytes, so the record count is the
                 ' length divided by 500, with any trailing partial record dropped. For example,
                 ' 25,200 bytes give 50 records.
-                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500))
+                IndZalEnd = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen))
                 FileClose(DNr6Zal)
 320:
                 ' Each record opens and closes the file on its own, so the file is never held open

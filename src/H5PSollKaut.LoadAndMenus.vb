@@ -158,7 +158,7 @@ Partial Friend Class H5PSollKaut
             HZalDat = Strings.Left(DTPSollKautDatum.Value, 10)
             HZalAbMo = Mid(DTPSollKautDatum.Value, 4, 7)
 30:         SubZal6Open()
-            HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500 + 1)
+            HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen + 1)
             SubZal6PutH()
             FileClose(DNr6Zal)
             LblSollKautSpEnde.Visible = True
@@ -225,7 +225,7 @@ Partial Friend Class H5PSollKaut
             ListViewEhtNr.Items.Clear()
             ListViewEhtNr.ListViewItemSorter = Nothing
             SubEht6Open()
-            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000))
+            HEhtSatzAnz = CInt(Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen))
             FileClose(DNr6Eht)
             For IndEhtAnf = 1 To CShort(HEhtSatzAnz)
                 HEhtSatzNr = IndEhtAnf

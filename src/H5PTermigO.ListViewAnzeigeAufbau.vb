@@ -28,8 +28,7 @@ Partial Class H5PTermigO
             SubTermiZeile(HObjTermi15, vbNullString, vbNullString, HObjBem15)
             SubTermiZeile(HObjTermi16, vbNullString, vbNullString, HObjBem16)
 20:         SubEht6Open()
-            ' Flat records are 10000 bytes long.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
 30:         For IndEhtAnf = 1 To HEhtSatzAnz
                 HEhtSatzNr = IndEhtAnf

@@ -174,8 +174,7 @@ Partial Friend Class H5PWordgO
             SubObj6GetH()
             FileClose(DNr6Obj)
             SubEht6Open()
-            ' Flat records are 10000 bytes long.
-            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / 10000)
+            HEhtSatzAnz = Int(FileLen(Haus6DatenLw & HDatei36 & "EHT") / HEht6SatzLen)
             FileClose(DNr6Eht)
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 30:         For IndEhtAnf = 1 To HEhtSatzAnz

@@ -15,7 +15,7 @@ Public Class H5PBuLoeTests
     ' A booking of flat 9, which the flat list does not hold (e.g. one deleted since).
     Private Sub BuchungFremdeWohnung(skz As String, text As String)
         NeueBuchung(1, skz, "20.01.2024", -50D, text)
-        HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+        HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
         SubZal6Open() : SubZal6GetH() : HZalEhtNr1 = 9 : SubZal6PutH() : CloseFiles()
     End Sub
 

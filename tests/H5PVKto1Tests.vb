@@ -13,7 +13,7 @@ Public Class H5PVKto1Tests
     ' Record n of the house's account file, read as text (the program's own file numbers belong to its assembly).
     Private Shared Function Satz(n As Integer) As String
         Dim b = File.ReadAllBytes(Haus6DatenLw & FunDatei6Name(1S) & "KTO")
-        Return Text.Encoding.Default.GetString(b, (n - 1) * 500, 500).Replace(ChrW(0), "").Replace(ChrW(5), "").Replace(ChrW(15), "")
+        Return Text.Encoding.Default.GetString(b, (n - 1) * HVKto6SatzLen, HVKto6SatzLen).Replace(ChrW(0), "").Replace(ChrW(5), "").Replace(ChrW(15), "")
     End Function
 
     <Fact>

@@ -28,7 +28,7 @@ Friend Module ZahlDaten
     Public Sub NeueBuchung(nr As Short, skz As String, datum As String, betrag As Decimal, text As String, Optional bank As Short = 1)
         H6ObjNr = nr
         SubZal6Open()
-        HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500 + 1)
+        HZalSatzNr = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen + 1)
         SubZal6Form()
         HZalSKZ = skz : HZalDat = datum : HZalAbMo = Mid(datum, 4, 7) : HZalBk = bank : HZalText1 = text
         If skz = "ZAL61" Then HZalVKtoNr = 1 : HZalAus = betrag Else HZalVKtoNr = 2 : HZalEhtNr1 = 1 : HZalMKMiete = betrag
@@ -42,7 +42,7 @@ Friend Module ZahlDaten
         Dim l As New List(Of Decimal)
         H6ObjNr = nr
         SubZal6Open()
-        Dim n = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / 500)
+        Dim n = CInt(FileLen(Haus6DatenLw & HDatei36 & "ZAL") / HZal6SatzLen)
         CloseFiles()
         For i = 1 To n
             HZalSatzNr = i
