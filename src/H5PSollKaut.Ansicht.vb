@@ -79,7 +79,7 @@ Partial Class H5PSollKaut
             ' Err.Erl reports the last numbered line label passed before the error, so the message
             ' points into the routine. FileClose() then closes every file opened with FileOpen,
             ' and End stops the whole program at once without the usual form closing events.
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                                "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -103,7 +103,7 @@ Partial Class H5PSollKaut
             SubListViewBuTexteSORT()
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -123,7 +123,7 @@ Partial Class H5PSollKaut
             BackColor = Haus6Start.BackColor
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -143,7 +143,7 @@ Partial Class H5PSollKaut
             SubBsFelderAkt()
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -162,7 +162,7 @@ Partial Class H5PSollKaut
             MenuStrip2.Font = Haus6Start.LblBsFontMenus.Font
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -213,7 +213,7 @@ Partial Class H5PSollKaut
             End If
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -252,7 +252,7 @@ Partial Class H5PSollKaut
             ListViewObjNr.BackColor = Haus6Start.LblColorLeave.BackColor
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -284,7 +284,7 @@ Partial Class H5PSollKaut
             End If
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -314,7 +314,7 @@ Partial Class H5PSollKaut
             ListViewEhtNr.BackColor = Haus6Start.LblColorLeave.BackColor
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -374,7 +374,7 @@ Partial Class H5PSollKaut
             Next
 
         Catch ex As Exception
-            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & CStr(RoutineName) & " !" & vbCrLf &
+            HSubFehlerText1 = "Fehler in der Routine " & Me.Name & "." & RoutineName & " !" & vbCrLf &
                               "Fehlerzeile = " & CStr(Err.Erl)
             SubFehlermeldung()
 
@@ -412,7 +412,7 @@ Partial Class H5PSollKaut
                                       CType(y, ListViewItem).SubItems(H5PKonst.HSortSpalte).Text)
 
             Catch ex As Exception
-                HSubFehlerText1 = "Fehler in der Routine " & "H5PSollKaut" & "." & CStr(RoutineName) & " !" & vbCrLf &
+                HSubFehlerText1 = "Fehler in der Routine " & "H5PSollKaut" & "." & RoutineName & " !" & vbCrLf &
                                   "Fehlerzeile = " & CStr(Err.Erl)
                 SubFehlermeldung()
 

@@ -535,10 +535,10 @@ Partial Friend Class H5PSollKaut
                     HDruFeldWeite = ListViewAnzeige.Columns(Z1).Width * HDruBlattWeiteGes / HDruLVWeite
                     If ListViewAnzeige.Columns(Z1).TextAlign = HorizontalAlignment.Right Then
                         Using HDruSF As New StringFormat With {.Alignment = StringAlignment.Far}
-                            e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos + HDruFeldWeite), CSng(YPos), HDruSF)
+                            e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, XPos + HDruFeldWeite, YPos, HDruSF)
                         End Using
                     Else
-                        e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, CSng(XPos), CSng(YPos))
+                        e.Graphics.DrawString(HText1, HDruFont, Brushes.Black, XPos, YPos)
                     End If
                     XPos = XPos + HDruFeldWeite
                 Next
