@@ -729,7 +729,7 @@ Friend Class H5PSich2
 
     End Sub
     Private Sub SubSich2Obj1()
-        Dim x1 As String
+        Dim SichDir As String
 
 20:
         Try
@@ -743,36 +743,36 @@ Friend Class H5PSich2
             ' houses are done.
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-            'X1 Ordner Eingabe
-            x1 = Nothing
+            'Ordner Eingabe
+            SichDir = Nothing
 
             ' Source folder is the selected backup folder, with a trailing backslash so file names
             ' can be appended directly.
             For Each Me.LVItemSichDir In ListViewSichDir.SelectedItems
-                x1 = LVItemSichDir.SubItems(1).Text & "\"
+                SichDir = LVItemSichDir.SubItems(1).Text & "\"
             Next
 
 100:
             ' The OBT file is copied without an existence check and always overwrites. Only houses
             ' whose OBT file was found in the backup folder are listed, so the source should be
             ' there.
-            System.IO.File.Copy(x1 & HDatei36 & "OBT", Haus6DatenLw & HDatei36 & "OBT", True)
+            System.IO.File.Copy(SichDir & HDatei36 & "OBT", Haus6DatenLw & HDatei36 & "OBT", True)
 
             ' EHT, KTO and ZAL are copied only when the backup holds them. If one is missing in
             ' the backup, the current file of that type in the data folder is left as it is.
-            HFileInfo = New FileInfo(x1 & HDatei36 & "EHT")
+            HFileInfo = New FileInfo(SichDir & HDatei36 & "EHT")
             If HFileInfo.Exists = True Then
-                System.IO.File.Copy(x1 & HDatei36 & "EHT", Haus6DatenLw & HDatei36 & "EHT", True)
+                System.IO.File.Copy(SichDir & HDatei36 & "EHT", Haus6DatenLw & HDatei36 & "EHT", True)
             End If
 
-            HFileInfo = New FileInfo(x1 & HDatei36 & "KTO")
+            HFileInfo = New FileInfo(SichDir & HDatei36 & "KTO")
             If HFileInfo.Exists = True Then
-                System.IO.File.Copy(x1 & HDatei36 & "KTO", Haus6DatenLw & HDatei36 & "KTO", True)
+                System.IO.File.Copy(SichDir & HDatei36 & "KTO", Haus6DatenLw & HDatei36 & "KTO", True)
             End If
 
-            HFileInfo = New FileInfo(x1 & HDatei36 & "ZAL")
+            HFileInfo = New FileInfo(SichDir & HDatei36 & "ZAL")
             If HFileInfo.Exists = True Then
-                System.IO.File.Copy(x1 & HDatei36 & "ZAL", Haus6DatenLw & HDatei36 & "ZAL", True)
+                System.IO.File.Copy(SichDir & HDatei36 & "ZAL", Haus6DatenLw & HDatei36 & "ZAL", True)
             End If
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
