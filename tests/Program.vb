@@ -49,7 +49,7 @@ Friend Module Program
 
     Public Sub Run(body As Action)
         If Worker Is Nothing Then
-            Worker = New Thread(AddressOf Loop1)
+            Worker = New Thread(AddressOf WorkLoop)
             Worker.SetApartmentState(ApartmentState.STA)
             Worker.IsBackground = True
             Worker.Start()
@@ -70,7 +70,7 @@ Friend Module Program
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
-    Private Sub Loop1()
+    Private Sub WorkLoop()
         Watch = New System.Windows.Forms.Timer With {.Interval = 50}
         Watch.Start()
         For Each a In Work.GetConsumingEnumerable()
