@@ -574,7 +574,7 @@ Partial Friend Class H5PAbr4
                             Exit Sub
                         End If
                         HVKtoVer = TVKtoVer(HZalVKtoNr)
-                        If HVKtoVer < 1 Or HVKtoVer > 63 Then
+                        If HVKtoVer < 1 Or HVKtoVer > KVerMax Then
                             MsgBox("Falsche Verarbeitungsart im HAUS6-Konto Nr. " & CInt(HZalVKtoNr) & ControlChars.CrLf _
                                    & "siehe Stammdaten/HAUS6-Konten bearbeiten!" & ControlChars.CrLf _
                                    & "keine weitere Verarbeitung möglich !", MsgBoxStyle.Exclamation, HProgBez)

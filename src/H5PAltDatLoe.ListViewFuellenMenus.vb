@@ -593,7 +593,7 @@ Partial Friend Class H5PAltDatLoe
                 SubZal6Open()
                 SubZal6GetH()
                 FileClose(DNr6Zal)
-                If HZalSKZ = "ZAL62" AndAlso TVKtoVer(HZalVKtoNr) = KKaut Then SubAltDatLoeKautionen()
+                If HZalSKZ = "ZAL62" AndAlso TVKtoVer(HZalVKtoNr) = 33 Then SubAltDatLoeKautionen()
                 If HZalSKZ = "ZAL64" Then
                     HZalKaut = HZalKaut * -1
                     SubAltDatLoeKautionen()

@@ -143,7 +143,7 @@ Partial Friend Class H5PAusl
                             HVKtoVer = TVKtoVer(HZalVKtoNr)
                         End If
                         'Nur Mieterkonto
-                        If HVKtoVer = KAusl Then
+                        If HVKtoVer = 30 Then
                             For IndWoh1 = 1 To 500
                                 ' A payment is linked to the unit whose two number parts both
                                 ' match. With no match it is dropped.

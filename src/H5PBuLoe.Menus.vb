@@ -71,7 +71,7 @@ Partial Friend Class H5PBuLoe
                             '---- löschen Kautionskonto!
                             If HZalSKZ = "ZAL62" Then
                                 '....Kautionsobjekt VK
-                                If TVKtoVer(HZalVKtoNr) = KKaut Then
+                                If TVKtoVer(HZalVKtoNr) = 33 Then
                                     ' ZAL62 records adjust the deposit account only when TVKtoVer
                                     ' for the record's account is 33. Other ZAL62 records are
                                     ' deleted without any deposit change.

@@ -126,7 +126,7 @@ Partial Friend Class H5PEinUeb
                                     ' A positive HZalAus here gives a negative expense and raises
                                     ' the balance.
                                     TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + HZalAus * -1
-                                Case KAusl
+                                Case 30
                                     ' A zero amount goes to the expense column and adds nothing;
                                     ' rows are listed only when a column is non-zero, so it never
                                     ' produces a row.
@@ -138,7 +138,7 @@ Partial Friend Class H5PEinUeb
                                 ' Groups 31 and 32 are split into up to seven column pairs from
                                 ' one record; 31 is listed below with "Vorjahr" labels and 32 with
                                 ' "Abr-Jahr" labels.
-                                Case KEinV, KEinA
+                                Case 31, 32
                                     ' ENK and EHz are netted the same way before the sign test.
                                     If HZalENK + HZalEHz > 0 Then
                                         TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + HZalENK + HZalEHz
@@ -193,7 +193,7 @@ Partial Friend Class H5PEinUeb
 
                                 ' Group 33 uses only HZalKaut and is listed after the subtotal
                                 ' together with group 49.
-                                Case KKaut
+                                Case 33
                                     If HZalKaut > 0 Then
                                         TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + HZalKaut
                                     Else
@@ -201,7 +201,7 @@ Partial Friend Class H5PEinUeb
                                     End If
                                 ' Group 40 takes HZalAus negated into column 1 without a sign
                                 ' split, and is listed among the expenses without division.
-                                Case KOhne
+                                Case 40
                                     'steuervertragspflichtige Auslagenverdienste
                                     TAus(HZalVKtoNr, 1) = TAus(HZalVKtoNr, 1) + HZalAus * -1
                                 ' Groups 41 to 56 split by sign, so a positive HZalAus counts as
@@ -286,7 +286,7 @@ Partial Friend Class H5PEinUeb
                 'Vortrag Vorjahr
                 'Einnahmen
                 HVKtoVer = TVKtoVer(Z1)
-                If HVKtoVer = KEinV Then
+                If HVKtoVer = 31 Then
 
                     ' The first and last blocks of this group share the label HTextBkOderNkVoll;
                     ' the first holds ENK plus EHz, the last MNK plus MHz, so two rows may carry
@@ -514,7 +514,7 @@ Partial Friend Class H5PEinUeb
                 'Vortrag Abr.-Jahr
                 'Einnahmen
                 HVKtoVer = TVKtoVer(Z1)
-                If HVKtoVer = KEinA Then
+                If HVKtoVer = 32 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HTextBkOderNkVoll & " Abr-Jahr"
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -736,7 +736,7 @@ Partial Friend Class H5PEinUeb
                 'Abrechungsergebnisse+-
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KAusl Then
+                If HVKtoVer = 30 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -773,7 +773,7 @@ Partial Friend Class H5PEinUeb
                 'Abrechungsergebnisse-
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KZiErtr1 Or HVKtoVer = KRueckE1 Or HVKtoVer = KSoErtr1 Then
+                If HVKtoVer = 41 Or HVKtoVer = 42 Or HVKtoVer = 51 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -811,7 +811,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KZiErtr2 Or HVKtoVer = KRueckE2 Or HVKtoVer = KSoErtr2 Then
+                If HVKtoVer = 43 Or HVKtoVer = 44 Or HVKtoVer = 52 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -848,7 +848,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KZiErtr3 Or HVKtoVer = KRueckE3 Or HVKtoVer = KSoErtr3 Then
+                If HVKtoVer = 45 Or HVKtoVer = 46 Or HVKtoVer = 53 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -885,7 +885,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KZiErtr4 Or HVKtoVer = KRueckE4 Or HVKtoVer = KSoErtr4 Then
+                If HVKtoVer = 54 Or HVKtoVer = 55 Or HVKtoVer = 56 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -921,7 +921,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KUmb Then
+                If HVKtoVer = 48 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)
@@ -1019,7 +1019,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KOhne Then
+                If HVKtoVer = 40 Then
                     ' Group 40 likewise writes only column 1.
                     If TAus(Z1, 1) <> 0 Then
                         HText1 = Space(1) & HVKtoKurz
@@ -1076,7 +1076,7 @@ Partial Friend Class H5PEinUeb
             Do
                 HVKtoVer = TVKtoVer(Z1)
                 HVKtoKurz = TVKtoKurz(Z1)
-                If HVKtoVer = KPriv Or HVKtoVer = KKaut Then
+                If HVKtoVer = 49 Or HVKtoVer = 33 Then
                     If TAus(Z1, 1) <> 0 Or TAus(Z1, 2) <> 0 Then
                         HText1 = Space(1) & HVKtoKurz
                         LVItemAnzeige = ListViewAnzeige.Items.Add(HText1)

@@ -220,8 +220,8 @@ Partial Class H5PEinzE
                             ' Account version 32 is the account year and 31 the previous year. The
                             ' combined option applies no version filter at all.
                             HVKtoVer = TVKtoVer(HZalVKtoNr)
-                            If RadioEinzEAbrj.Checked And HVKtoVer <> KEinA Then Continue For
-                            If RadioEinzEVorj.Checked And HVKtoVer <> KEinV Then Continue For
+                            If RadioEinzEAbrj.Checked And HVKtoVer <> 32 Then Continue For
+                            If RadioEinzEVorj.Checked And HVKtoVer <> 31 Then Continue For
                             If RadioEinzEDatum.Checked Then
                                 ' HZalDat and HZalAbMo must be readable by CDate; an unreadable
                                 ' value reaches the handler, which ends the program.

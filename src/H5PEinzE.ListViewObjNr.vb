@@ -237,7 +237,7 @@ Partial Friend Class H5PEinzE
                     H5PKonst.HVKtoVer = H5PKonst.TVKtoVer(H5PKonst.HZalVKtoNr)
                     ' Only accounts with HVKtoVer 31 or 32 are collected, matching the note on the
                     ' table above.
-                    If H5PKonst.HVKtoVer <> H5PKonst.KEinA And H5PKonst.HVKtoVer <> H5PKonst.KEinV Then GoTo Nxt_Satz
+                    If H5PKonst.HVKtoVer <> 32 And H5PKonst.HVKtoVer <> 31 Then GoTo Nxt_Satz
                     For H5PKonst.IndWoh1 = 1 To 500
                         ' A record goes to the first row whose two flat numbers both match it.
                         ' Records of flats not in the table are skipped.

@@ -198,8 +198,8 @@ Partial Friend Class H5PEinzM
                     ' The current-year option accepts only account version 32 and the
                     ' previous-year option only 31. The combined option lets every version
                     ' through.
-                    If RadioEinzMAbrj.Checked = True And H5PKonst.HVKtoVer <> H5PKonst.KEinA Then Continue For
-                    If RadioEinzMVorj.Checked = True And H5PKonst.HVKtoVer <> H5PKonst.KEinV Then Continue For
+                    If RadioEinzMAbrj.Checked = True And H5PKonst.HVKtoVer <> 32 Then Continue For
+                    If RadioEinzMVorj.Checked = True And H5PKonst.HVKtoVer <> 31 Then Continue For
                     If RadioEinzMDatum.Checked = True Then
                         ' Both bounds are inclusive, so a payment on the from or to date is
                         ' listed.

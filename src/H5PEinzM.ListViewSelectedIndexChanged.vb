@@ -179,7 +179,7 @@ Partial Friend Class H5PEinzM
                     '******************************************************************
                     HVKtoVer = TVKtoVer(HZalVKtoNr)
                     ' Only accounts whose TVKtoVer value is 31 or 32 are collected.
-                    If HVKtoVer <> KEinA And HVKtoVer <> KEinV Then
+                    If HVKtoVer <> 32 And HVKtoVer <> 31 Then
                         HFehlKz = False
                     End If
                     '******************************************************************

@@ -282,7 +282,7 @@ Partial Class H5PKaut
                                 HFehlKz = False
                             End If
                             HVKtoVer = TVKtoVer(HZalVKtoNr)
-                            If HVKtoVer = KKaut Then
+                            If HVKtoVer = 33 Then
                             Else
                                 HFehlKz = False
                             End If

@@ -159,7 +159,7 @@ Partial Friend Class H5PKonto
 									' Only ZAL62 records whose account, looked up through
 									' TVKtoVer, is of type 31 are listed.
 									HVKtoVer = TVKtoVer(HZalVKtoNr)
-									If HVKtoVer = KEinV Then
+									If HVKtoVer = 31 Then
 										HZalAbMoDate = CDate(HZalAbMo)
 										' The month range from the input is inclusive at both
 										' ends. A month outside it skips only this payment.
@@ -402,7 +402,7 @@ Partial Friend Class H5PKonto
 								'================================================
 								If HZalSKZ = "ZAL62" Then
 									HVKtoVer = TVKtoVer(HZalVKtoNr)
-									If HVKtoVer = KEinV Then
+									If HVKtoVer = 31 Then
 										HZalAbMoDate = CDate(HZalAbMo)
 										If HZalAbMoDate < HEingabeAbMoVonDate Then
 											Continue For

@@ -46,7 +46,7 @@ Fehler:
                     HZalAbMoDate = CDate(HZalAbMo)
                     If NurMonat Then
                         HVKtoVer = TVKtoVer(HZalVKtoNr)
-                        If HVKtoVer = KEinV Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
+                        If HVKtoVer = 31 Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
                     Else
                         If HZalAbMoDate < HEingabeAbMoVonDate Or HZalAbMoDate > HEingabeAbMoBisDate Then Continue For
                     End If

@@ -415,15 +415,15 @@ Partial Class H5PKonto
                                 ' es ist zu prüfen, ob das Konto eine brauchbare Verarbeitungsart enthält
                                 Select Case HVKtoVer
 
-                                    Case KAusl
+                                    Case 30
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 
-                                    Case KEinV
+                                    Case 31
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 
-                                    Case KEinA
+                                    Case 32
                                         ' bei der Miete wird nur der Übetrag (ohne Offenen) ausgewiesen
                                         ' bei den Offenen bleibt es bei der Gesamtsumme
 

@@ -49,7 +49,7 @@ Partial Class H5PManA
             For IndVKtoAnf = 1 To 99
                 If TVKto51(IndVKtoAnf) = True Then
                     HVKtoVer = TVKtoVer(IndVKtoAnf)
-                    If HVKtoVer = KManA Then
+                    If HVKtoVer = 27 Then
                         LVItemVKtoNr = ListViewVKtoNr.Items.Add(CStr(Nothing))
                         HFunAnz1 = IndVKtoAnf : LVItemVKtoNr.SubItems.Add(FunAnz3N(HFunAnz1))
                         LVItemVKtoNr.SubItems.Add(TVKtoKurz(IndVKtoAnf))

@@ -164,10 +164,10 @@ Partial Friend Class H5PSaldoaO
                 HZalAbMoDate = CDate(HZalAbMo)
                 HVKtoVer = TVKtoVer(HZalVKtoNr)
                 If RadioSaldoaONurMonat.Checked Then
-                    If HVKtoVer = KEinV Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
+                    If HVKtoVer = 31 Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
                 Else
                     If HZalAbMoDate < HEingabeAbMoVonDate Or HZalAbMoDate > HEingabeAbMoBisDate Then Continue For
-                    If RadioSaldoaONurVortraegeBis.Checked And HVKtoVer <> KEinV Then Continue For
+                    If RadioSaldoaONurVortraegeBis.Checked And HVKtoVer <> 31 Then Continue For
                 End If
                 If HEhtEM = "E" Then MBetrag1 = HZalERueck1 + HZalERueck2 + HZalERueck3 + HZalERueck4 : MBetrag2 = HZalENK + HZalEHz + HZalAusl
                 If HEhtEM = "M" Then MBetrag1 = HZalMKMiete + HZalMGSMiete : MBetrag2 = HZalMNK + HZalMHz + HZalAusl

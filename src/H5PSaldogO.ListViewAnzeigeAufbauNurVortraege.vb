@@ -49,7 +49,7 @@ Partial Friend Class H5PSaldogO
                                 ' both bounds included.
                                 If HZalSKZ = "ZAL62" Then
                                     HVKtoVer = TVKtoVer(HZalVKtoNr)
-                                    If HVKtoVer <> KEinV Then
+                                    If HVKtoVer <> 31 Then
                                         Continue For
                                     End If
                                     'ab 24.03.2019
@@ -120,7 +120,7 @@ Partial Friend Class H5PSaldogO
                                 FileClose(DNr6Zal)
                                 If HZalSKZ = "ZAL62" Then
                                     HVKtoVer = TVKtoVer(HZalVKtoNr)
-                                    If HVKtoVer <> KEinV Then
+                                    If HVKtoVer <> 31 Then
                                         Continue For
                                     End If
                                     'ab 24.03.2019

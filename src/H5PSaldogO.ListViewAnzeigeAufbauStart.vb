@@ -140,7 +140,7 @@ Partial Friend Class H5PSaldogO
                     HZalAbMoDate = CDate(HZalAbMo)
                     If NurMonat Then
                         HVKtoVer = TVKtoVer(HZalVKtoNr)
-                        If HVKtoVer = KEinV Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
+                        If HVKtoVer = 31 Or HZalAbMoDate <> HEingabeAbMoDate Then Continue For
                     ElseIf HZalAbMoDate < HEingabeAbMoVonDate Or HZalAbMoDate > HEingabeAbMoBisDate Then
                         Continue For
                     End If

@@ -244,9 +244,9 @@ Partial Friend Class H5PSaldogO
                                 ' and reach the apartment lookup. Every other type skips to the
                                 ' next ZAL record. ZAL63 records bypass this account check
                                 ' entirely.
-                                Case KAusl
-                                Case KEinV
-                                Case KEinA
+                                Case 30
+                                Case 31
+                                Case 32
                                 Case Else
                                     ' springe zum Schleifenende
                                     ' Zal-Datei weiterlesen

@@ -203,10 +203,10 @@ Partial Friend Class H5PVKto1
                 MsgBox("Das Muster kann nur übernommen werden, wenn noch keine HAUS6-Konten erfasst wurden !", MsgBoxStyle.Information, HProgBez)
                 Exit Try
             End If
-            Dim Muster(,) As Object = {{1, "Mieten", KEinA}, {2, "Abrechnung Vorj", KEinV}, {3, "Kautionen", KKaut},
-                {10, "Grundsteuer", KQM}, {11, "Wasser/Abwasser", KPers1}, {12, "Müllabfuhr", KPers1}, {13, "Versicherungen", KQM},
-                {14, "Allgemeinstrom", KEhtAnz}, {15, "Heizkosten", KManA}, {16, "Hausmeister", KQM}, {17, "Gartenpflege", KQM},
-                {20, "Reparaturen", KOhne}, {21, "Verwaltung", KOhne}, {30, "Auslagen", KAusl}, {40, "Umbuchung Bank", KUmb}}
+            Dim Muster(,) As Object = {{1, "Mieten", 32}, {2, "Abrechnung Vorj", 31}, {3, "Kautionen", 33},
+                {10, "Grundsteuer", 3}, {11, "Wasser/Abwasser", 5}, {12, "Müllabfuhr", 5}, {13, "Versicherungen", 3},
+                {14, "Allgemeinstrom", 1}, {15, "Heizkosten", 27}, {16, "Hausmeister", 3}, {17, "Gartenpflege", 3},
+                {20, "Reparaturen", 40}, {21, "Verwaltung", 40}, {30, "Auslagen", 30}, {40, "Umbuchung Bank", 48}}
             SubVKto6Open()
 100:        For Z1 = 0 To Muster.GetUpperBound(0)
                 SubVKto6Form()
@@ -214,7 +214,7 @@ Partial Friend Class H5PVKto1
                 HVKtoSKZ = "KTO61"
                 HVKtoKurz = VB.Left(Muster(Z1, 1) & Space(15), 15)
                 HVKtoVer = Muster(Z1, 2)
-                If HObjEM = "E" And HVKtoVer <> KAusl Then HVKtoE1M2 = 1
+                If HObjEM = "E" And HVKtoVer <> 30 Then HVKtoE1M2 = 1
                 SubVKto6PutH()
             Next Z1
             FileClose(DNr6VKto)

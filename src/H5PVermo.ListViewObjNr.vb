@@ -361,7 +361,7 @@ Partial Friend Class H5PVermo
                             ' Of the valid processing types only 30, 31 and 32 are kept. Continue
                             ' For moves on to the next record.
                             Select Case HVKtoVer
-                                Case KAusl, KEinV, KEinA
+                                Case 30, 31, 32
                                 Case Else
                                     Continue For
                             End Select
